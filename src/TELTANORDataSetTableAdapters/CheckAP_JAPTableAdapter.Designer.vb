@@ -1,0 +1,7 @@
+Namespace TELTANORDataSetTableAdapters
+
+    Public Class CheckAP_JAPTableAdapter
+
+    End Class
+
+End Namespace

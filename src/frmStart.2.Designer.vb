@@ -1,0 +1,50 @@
+Partial Class frmStart
+  Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+  Private WithEvents ribbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+  Private WithEvents ribbonPageAnmeldung As DevExpress.XtraBars.Ribbon.RibbonPage
+  Private WithEvents ribbonPageGroupAnmeldenMandantenmodus As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+  Friend WithEvents BarButtonItemAnmelden As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents BarButtonItemOHB As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents BarButtonItemBILMOG_JAP As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents RibbonPageArbeitsplatz As DevExpress.XtraBars.Ribbon.RibbonPage
+  Friend WithEvents RibbonPageGroupHandbücher As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+  Friend WithEvents BarButtonItemBILMOG_JAE As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents BarButtonItemBILMOG_KAP As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents BarButtonItemMandantWechseln As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents RibbonPageGroupArbeitsplatzMandan As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+  Friend WithEvents BarButtonItemEigenePraxis As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents BarButtonItemBenutzer As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents BarButtonItemMandanten As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents RibbonPageVerwaltung As DevExpress.XtraBars.Ribbon.RibbonPage
+  Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+  Friend WithEvents BarButtonItemHomepage As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents RibbonPageHilfe As DevExpress.XtraBars.Ribbon.RibbonPage
+  Friend WithEvents RibbonPageGroup3 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+  Friend WithEvents RibbonPageInfo As DevExpress.XtraBars.Ribbon.RibbonPage
+  Friend WithEvents RibbonPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+  Friend WithEvents BarButtonItemFernwartung As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents BarButtonItemInformationen As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents BarButtonItemLizenzverwaltung As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents BarButtonItemEinstellungen As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents BarButtonItemOnlineUpdate As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents BarButtonItemAbmelden As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents BarButtonItemBedienungsanleitung As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents BarButtonItem13 As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents Ko As DevExpress.XtraBars.BarSubItem
+  Friend WithEvents BarButtonItem14 As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents BarButtonItem15 As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents BarSubItemInhaltÄnderungen As DevExpress.XtraBars.BarSubItem
+  Friend WithEvents BarSubItem2 As DevExpress.XtraBars.BarSubItem
+  Friend WithEvents BarSubItem3 As DevExpress.XtraBars.BarSubItem
+  Friend WithEvents BarSubItem4 As DevExpress.XtraBars.BarSubItem
+  Friend WithEvents RibbonPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+  Friend WithEvents RibbonPageGroupVerwaltungModule As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+  Friend WithEvents BarButtonItemVerwaltungOHB As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+  Friend WithEvents PanelControlStart As DevExpress.XtraEditors.PanelControl
+  Friend WithEvents LabelTELTANOR As Label
+  Friend WithEvents LabelLANNOTRA As Label
+  Friend WithEvents BarButtonItemAssJahresübernahme As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents BarButtonItemMABV As DevExpress.XtraBars.BarButtonItem
+End Class

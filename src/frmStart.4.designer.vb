@@ -1,0 +1,51 @@
+Partial Class frmStart
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+    Friend WithEvents BarButtonItem24 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem25 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemCheckOut As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemCheckIn As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ribbonPageMobilesArbeiten As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup6 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents BarButtonItemRefresh As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemListCheck As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarButtonItemAPRe As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PopupMenuPapierkorb As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents BarButtonItemAPDelete As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemAPDel As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PopupMenuArbeitsplatz As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents BarButtonItemRename As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem7 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BarButtonItemAPF As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemAPD As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemAPQ As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem30 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemCustomerNew As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemRefreshCustomerList As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemAktu As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemAPINDDel As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem27 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PopupMenuINDArbeitsplatz As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents BarButtonItemUserNew As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemRefreshUserList As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemRollListRefresh As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemRolleNeu As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonCatPageRolleBearbeiten As DevExpress.XtraBars.Ribbon.RibbonPageCategory
+    Friend WithEvents RibbonPageRolleBearbeiten As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup10 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibboncatPageBenutzerBearbeiten As DevExpress.XtraBars.Ribbon.RibbonPageCategory
+    Friend WithEvents RibbonPageBenutzerBearbeiten As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup11 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibboncatPageMandantBearbeiten As DevExpress.XtraBars.Ribbon.RibbonPageCategory
+    Friend WithEvents RibbonPageMandantBearbeiten As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup8 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarButtonItemPraxis As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroupEigenePraxis As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageCategoryEigenePraxis As DevExpress.XtraBars.Ribbon.RibbonPageCategory
+End Class

@@ -1,0 +1,5 @@
+Partial Public Class frmStart
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+
+End Class

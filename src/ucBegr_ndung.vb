@@ -1,0 +1,179 @@
+Imports System.Data.SqlClient
+Imports System.Drawing.Text
+
+Public Class ucBegründung
+    Dim myFontFamyly As New FontFamily("Verdana")
+    Dim myFontBold As New Font(myFontFamyly, 10, FontStyle.Bold)
+    Dim myFontRegular As New Font(myFontFamyly, 10, FontStyle.Regular)
+
+    Private Sub ucBegründung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        SimpleLabelItem1.AppearanceItemCaption.Font = myFontBold
+        LayoutControlItem1.AppearanceItemCaption.Font = myFontRegular
+        LayoutControlItem2.AppearanceItemCaption.Font = myFontRegular
+        LayoutControlItem3.AppearanceItemCaption.Font = myFontRegular
+        LayoutControlItem4.AppearanceItemCaption.Font = myFontRegular
+        LayoutControlItem5.AppearanceItemCaption.Font = myFontRegular
+        LayoutControlItem6.AppearanceItemCaption.Font = myFontRegular
+        LayoutControlItem7.AppearanceItemCaption.Font = myFontRegular
+        LayoutControlItem8.AppearanceItemCaption.Font = myFontRegular
+
+        CheckEditJa.Font = myFontRegular
+        CheckEditNein.Font = myFontRegular
+        SimpleLabelItem2.AppearanceItemCaption.Font = myFontRegular
+
+
+        MemoEdit1.Font = myFontRegular
+        MemoEdit2.Font = myFontRegular
+        MemoEdit3.Font = myFontRegular
+        MemoEdit4.Font = myFontRegular
+        MemoEdit5.Font = myFontRegular
+        MemoEdit6.Font = myFontRegular
+        MemoEdit7.Font = myFontRegular
+        MemoEdit8.Font = myFontRegular
+
+    End Sub
+
+    Private _orginhalt As List(Of String)
+    Sub set_Begruendung_Liste(inhalt As List(Of String))
+        ' The caller's list is kept by reference, not copied, so clear() also empties the list the
+        ' caller passed in.
+        _orginhalt = inhalt
+        ' The list needs at least eight entries, in the same order as get_Begruendung_Liste; a
+        ' shorter list throws before the remaining fields are set.
+        MemoEdit1.Text = inhalt(0)
+        MemoEdit2.Text = inhalt(1)
+        MemoEdit3.Text = inhalt(2)
+        MemoEdit4.Text = inhalt(3)
+        MemoEdit5.Text = inhalt(4)
+        MemoEdit6.Text = inhalt(5)
+        MemoEdit7.Text = inhalt(6)
+        MemoEdit8.Text = inhalt(7)
+
+
+    End Sub
+    Sub clear()
+        _orginhalt.Clear()
+        ' Makes the current texts the new baseline, so istgeandert returns False until the next
+        ' edit.
+        _orginhalt = get_Begruendung_Liste()
+    End Sub
+    Function set_Hat_Auswirkung_auf_IT_Pruefung(value As Boolean)
+        CheckEditJa.Checked = value
+        CheckEditNein.Checked = Not value
+
+    End Function
+    ''' <summary>
+    ''' If both boxes are unchecked, this returns False, the same as Nein.
+    ''' </summary>
+    Function get_Hat_Auswirkung_auf_IT_Pruefung() As Boolean
+        Return CheckEditJa.Checked
+
+    End Function
+
+    Function get_Begruendung_Liste() As List(Of String)
+        Dim neueListe As New List(Of String)
+        neueListe.Add(MemoEdit1.Text)
+        neueListe.Add(MemoEdit2.Text)
+        neueListe.Add(MemoEdit3.Text)
+        neueListe.Add(MemoEdit4.Text)
+        neueListe.Add(MemoEdit5.Text)
+        neueListe.Add(MemoEdit6.Text)
+        neueListe.Add(MemoEdit7.Text)
+        neueListe.Add(MemoEdit8.Text)
+        Return neueListe
+    End Function
+    ''' <summary>
+    ''' Compares only the eight texts, so changing Ja or Nein alone counts as unchanged. Call loadAH
+    ''' or set_Begruendung_Liste first, or the comparison throws.
+    ''' </summary>
+    Function istgeandert() As Boolean
+        If MemoEdit1.Text = _orginhalt(0) And MemoEdit2.Text = _orginhalt(1) And
+            MemoEdit3.Text = _orginhalt(2) And MemoEdit4.Text = _orginhalt(3) And
+            MemoEdit5.Text = _orginhalt(4) And MemoEdit6.Text = _orginhalt(5) And
+            MemoEdit7.Text = _orginhalt(6) And MemoEdit8.Text = _orginhalt(7) Then
+
+            Return False
+        Else
+            Return True
+        End If
+
+
+    End Function
+    Sub loadAH(IDAH As Integer)
+        Dim con As String = My.Settings.TELTANOR_ConnectionString
+        ' The column order must match the reader indexes: 0 to 7 for the texts, 8 for the flag.
+        Dim sql As String = " Select
+      [BRB_Vollstaendigkeit]
+      ,[BRB_Eintritt]
+      ,[BRB_Periodenabgrenzung]
+      ,[BRB_Genauigkeit]
+      ,[BRB_Kontentzuordnung]
+      ,[BRB_Darstellung]
+      ,[BRB_Begruendung_des_Kontrollrisikos]
+      ,[BRB_Begruendung_IT_Risiko]
+      ,[BRB_Auswirkung_auf_IT_Pruefung]
+  FROM [TELTANOR].[dbo].[JAP_2_8_2_x_Inhalt_AH] where ID_AH = @IDAH"
+
+        Try
+
+            Using connection As New SqlConnection(con)
+                connection.Open()
+                Using readcommand As New SqlCommand(sql, connection)
+                    readcommand.Parameters.AddWithValue("@IDAH", IDAH)
+                    Dim myreader As SqlDataReader = readcommand.ExecuteReader()
+
+                    ' With no matching row, the fields keep their earlier texts, and those become
+                    ' the baseline. With several rows, the last one wins.
+                    If myreader.HasRows() Then
+                        While (myreader.Read())
+
+                            ' A NULL column throws here and goes to the catch. Fields set before
+                            ' it keep their new values.
+                            MemoEdit1.Text = myreader.GetString(0)
+                            MemoEdit2.Text = myreader.GetString(1)
+                            MemoEdit3.Text = myreader.GetString(2)
+                            MemoEdit4.Text = myreader.GetString(3)
+                            MemoEdit5.Text = myreader.GetString(4)
+                            MemoEdit6.Text = myreader.GetString(5)
+                            MemoEdit7.Text = myreader.GetString(6)
+                            MemoEdit8.Text = myreader.GetString(7)
+                            If myreader.GetBoolean(8) Then
+                                CheckEditJa.CheckState = CheckState.Checked
+                            Else
+                                CheckEditNein.CheckState = CheckState.Checked
+                            End If
+
+                        End While
+                    End If
+
+                    myreader.Close()
+
+
+                End Using
+                connection.Close()
+
+            End Using
+        Catch ex As Exception
+            MsgBox("Fehler beim Auslesen.")
+        End Try
+        ' Runs even after an error, so partly loaded texts count as unchanged.
+        _orginhalt = get_Begruendung_Liste()
+    End Sub
+
+    ''' <summary>
+    ''' Checking one box unchecks the other, but unchecking one leaves both empty.
+    ''' </summary>
+    Private Sub CheckEdit1_EditValueChanging(sender As Object, e As DevExpress.XtraEditors.Controls.ChangingEventArgs) Handles CheckEditNein.EditValueChanging
+        If e.NewValue Then
+
+            CheckEditJa.CheckState = CheckState.Unchecked
+        End If
+    End Sub
+
+    Private Sub CheckEdit2_EditValueChanging(sender As Object, e As DevExpress.XtraEditors.Controls.ChangingEventArgs) Handles CheckEditJa.EditValueChanging
+        If e.NewValue Then
+
+            CheckEditNein.CheckState = CheckState.Unchecked
+        End If
+    End Sub
+End Class
