@@ -663,7 +663,7 @@ Public Class DBBaumUpdate
     ''' seven, so a plain string sort follows numeric order for parts below 1000. "3_12_4" gives
     ''' "003.012.004.000.000.000.000." and "1__5" gives "001.000.005.000.000.000.000.".
     ''' </summary>
-    Private Function getSortIndex(meinIndex As String) As String
+    Friend Shared Function getSortIndex(meinIndex As String) As String
         Dim myList() As String
         myList = meinIndex.Split("_")
         Dim i As Integer = myList.Count()
