@@ -107,6 +107,10 @@ Public Class Benutzer
         End Get
     End Property
 
+    ''' <summary>Module and year last shown in the handbook view.</summary>
+    Public Property lastModulHandbuch As String
+    Public Property lastModulJahrHandbuch As String
+
     Public Property lastMandant As Mandant
         Get
             Return _lastMandant

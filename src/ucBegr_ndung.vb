@@ -34,11 +34,24 @@ Public Class ucBegründung
     End Sub
 
     Private _orginhalt As List(Of String)
-    Sub set_Begruendung_Liste(inhalt As List(Of String))
+    Property Begruendung_Liste As List(Of String)
+        Get
+        Dim neueListe As New List(Of String)
+        neueListe.Add(MemoEdit1.Text)
+        neueListe.Add(MemoEdit2.Text)
+        neueListe.Add(MemoEdit3.Text)
+        neueListe.Add(MemoEdit4.Text)
+        neueListe.Add(MemoEdit5.Text)
+        neueListe.Add(MemoEdit6.Text)
+        neueListe.Add(MemoEdit7.Text)
+        neueListe.Add(MemoEdit8.Text)
+        Return neueListe
+        End Get
+        Set(inhalt As List(Of String))
         ' The caller's list is kept by reference, not copied, so clear() also empties the list the
         ' caller passed in.
         _orginhalt = inhalt
-        ' The list needs at least eight entries, in the same order as get_Begruendung_Liste; a
+        ' The list needs at least eight entries, in the same order as the Get; a
         ' shorter list throws before the remaining fields are set.
         MemoEdit1.Text = inhalt(0)
         MemoEdit2.Text = inhalt(1)
@@ -50,41 +63,32 @@ Public Class ucBegründung
         MemoEdit8.Text = inhalt(7)
 
 
-    End Sub
+        End Set
+    End Property
     Sub clear()
         _orginhalt.Clear()
         ' Makes the current texts the new baseline, so istgeandert returns False until the next
         ' edit.
-        _orginhalt = get_Begruendung_Liste()
+        _orginhalt = Begruendung_Liste
     End Sub
-    Function set_Hat_Auswirkung_auf_IT_Pruefung(value As Boolean)
-        CheckEditJa.Checked = value
-        CheckEditNein.Checked = Not value
-
-    End Function
     ''' <summary>
     ''' If both boxes are unchecked, this returns False, the same as Nein.
     ''' </summary>
-    Function get_Hat_Auswirkung_auf_IT_Pruefung() As Boolean
+    Property Hat_Auswirkung_auf_IT_Pruefung As Boolean
+        Get
         Return CheckEditJa.Checked
 
-    End Function
+        End Get
+        Set(value As Boolean)
+        CheckEditJa.Checked = value
+        CheckEditNein.Checked = Not value
 
-    Function get_Begruendung_Liste() As List(Of String)
-        Dim neueListe As New List(Of String)
-        neueListe.Add(MemoEdit1.Text)
-        neueListe.Add(MemoEdit2.Text)
-        neueListe.Add(MemoEdit3.Text)
-        neueListe.Add(MemoEdit4.Text)
-        neueListe.Add(MemoEdit5.Text)
-        neueListe.Add(MemoEdit6.Text)
-        neueListe.Add(MemoEdit7.Text)
-        neueListe.Add(MemoEdit8.Text)
-        Return neueListe
-    End Function
+        End Set
+    End Property
+
     ''' <summary>
     ''' Compares only the eight texts, so changing Ja or Nein alone counts as unchanged. Call loadAH
-    ''' or set_Begruendung_Liste first, or the comparison throws.
+    ''' or set Begruendung_Liste first, or the comparison throws.
     ''' </summary>
     Function istgeandert() As Boolean
         If MemoEdit1.Text = _orginhalt(0) And MemoEdit2.Text = _orginhalt(1) And
@@ -157,7 +161,7 @@ Public Class ucBegründung
             MsgBox("Fehler beim Auslesen.")
         End Try
         ' Runs even after an error, so partly loaded texts count as unchanged.
-        _orginhalt = get_Begruendung_Liste()
+        _orginhalt = Begruendung_Liste
     End Sub
 
     ''' <summary>

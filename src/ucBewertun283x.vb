@@ -51,7 +51,7 @@ Public Class ucBewertun283x
         Return LookUpEditA.ItemIndex - 1
     End Function
 
-    Private Sub BandedGridView1_PopupMenuShowing(sender As Object, e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs)
+    Private Sub BandedGridView1_PopupMenuShowing(sender As Object, e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs) Handles BandedGridView1.PopupMenuShowing
         If e.HitInfo.InRow Then
             _klickedHandle = -1
             ' ShowPopup expects screen coordinates, which MousePosition delivers.
@@ -65,7 +65,7 @@ Public Class ucBewertun283x
         End If
     End Sub
 
-    Private Sub BandedGridView1_RowClick(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowClickEventArgs)
+    Private Sub BandedGridView1_RowClick(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowClickEventArgs) Handles BandedGridView1.RowClick
         _klickedHandle = -1
         ' Same rule as for the context menu: only data rows (handle 0 or more) are remembered.
         If e.RowHandle < 0 Then Exit Sub 'Ansonsten gibt es eine Fehlermeldung

@@ -656,7 +656,7 @@ Public Class ucBewertungRisiko
 
     End Sub
 
-    Private Sub BandedGridView1_CustomRowCellEdit(sender As Object, e As DevExpress.XtraGrid.Views.Grid.CustomRowCellEditEventArgs)
+    Private Sub BandedGridView1_CustomRowCellEdit(sender As Object, e As DevExpress.XtraGrid.Views.Grid.CustomRowCellEditEventArgs) Handles BandedGridView1.CustomRowCellEdit
         If e.Column.FieldName = colRisikofaktoren.FieldName Then
 
         End If

@@ -69,7 +69,7 @@ Public Class ucHanduch
         Call refresh_ModulTree()
 
     End Sub
-    Private Sub TreeList1_CustomDrawNodeCell(sender As Object, e As DevExpress.XtraTreeList.CustomDrawNodeCellEventArgs)
+    Private Sub TreeList1_CustomDrawNodeCell(sender As Object, e As DevExpress.XtraTreeList.CustomDrawNodeCellEventArgs) Handles TreeList2.CustomDrawNodeCell
 
         ' Other columns keep default drawing.
         If e.Column.FieldName <> "Titel" And e.Column.FieldName <> "Version" And e.Column.FieldName <> "Dateiname" Then Exit Sub
@@ -144,7 +144,7 @@ Public Class ucHanduch
 
 
     End Sub
-    Private Sub TreeList1_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub TreeList1_MouseDown(sender As Object, e As MouseEventArgs) Handles TreeList2.MouseDown
 
 
         Dim clickedTreeList As TreeList = TryCast(sender, TreeList)

@@ -25,7 +25,7 @@ Public Class ucauswirkungJA
         _orgStatus = get_Prüffeld_Liste_Ist()
     End Sub
 
-    Public Property get_Prueffeld_Name As String
+    Public Property Prueffeld_Name As String
         Get
             Return _Prueffeld_Name
         End Get
@@ -75,7 +75,8 @@ Public Class ucauswirkungJA
             End Using
         End Using
     End Sub
-    Public Sub set_Prüffeld283x(ByVal ID_AH As String, ByVal Document_Index As String)
+    Public WriteOnly Property Prüffeld283x(ByVal ID_AH As String) As String
+        Set(ByVal Document_Index As String)
         Dim nodFix As Boolean = False
         Dim connectionString As String = Settings.Default.TELTANOR_ConnectionString
         Dim last As String = Document_Index.Split(".").Last
@@ -208,12 +209,14 @@ Public Class ucauswirkungJA
             End Try
             connection.Close()
         End Using
-    End Sub
+        End Set
+    End Property
     ''' <summary>
     ''' Fills the boxes for the audit field linked to ID_AH. If no link row exists, it falls back to
     ''' the last dot-separated part of Document_Index as the field ID.
     ''' </summary>
-    Public Sub set_Prüffeld(ByVal ID_AH As String, ByVal Document_Index As String)
+    Public WriteOnly Property Prüffeld(ByVal ID_AH As String) As String
+        Set(ByVal Document_Index As String)
         Dim nodFix As Boolean = False
         Dim connectionString As String = Settings.Default.TELTANOR_ConnectionString
         Dim sql = "Select [ID_Prueffeld],b.Name as PName  From [TELTANOR].[dbo].[JAP_2_8_2_x_Inhalt_AH] a, [TELTANOR].[dbo].Prueffeld  b  where a.[ID_AH] = @ID_AH and a.ID_Prueffeld = b.ID"
@@ -351,7 +354,8 @@ Public Class ucauswirkungJA
             End Try
             connection.Close()
         End Using
-    End Sub
+        End Set
+    End Property
 
     ''' <summary>
     ''' Returns True on the first visible box whose value differs from the snapshot taken by loadAH,
@@ -393,9 +397,10 @@ Public Class ucauswirkungJA
     End Function
     ''' <summary>
     ''' Returns the strategy IDs of the visible, checked boxes. CInt(c.Name) only works after
-    ''' set_Prüffeld or set_Prüffeld283x has renamed the boxes to IDs.
+    ''' Prüffeld or Prüffeld283x has renamed the boxes to IDs.
     ''' </summary>
-    Public Function get_Prüffeld_Liste() As List(Of Integer)
+    Public ReadOnly Property Prüffeld_Liste() As List(Of Integer)
+        Get
         Dim Result As New List(Of Integer)
 
         For Each c As Control In Controls(0).Controls
@@ -409,9 +414,10 @@ Public Class ucauswirkungJA
             End If
         Next
         Return Result
-    End Function
+        End Get
+    End Property
     ''' <summary>
-    ''' Same as loadAH, but reads from the 2_8_3_x table. Call it after set_Prüffeld283x.
+    ''' Same as loadAH, but reads from the 2_8_3_x table. Call it after Prüffeld283x.
     ''' </summary>
     Public Sub loadAH283x(ByVal IDAH As Integer)
         _orgStatus.Clear()
@@ -441,7 +447,7 @@ Public Class ucauswirkungJA
 
     ''' <summary>
     ''' Ticks the boxes of the strategies stored for IDAH, then takes the baseline snapshot. Call it
-    ''' after set_Prüffeld so the box names are strategy IDs.
+    ''' after Prüffeld so the box names are strategy IDs.
     ''' </summary>
     Public Sub loadAH(ByVal IDAH As Integer)
         _orgStatus.Clear()

@@ -1,0 +1,92 @@
+Imports System.Configuration
+Imports System.Diagnostics
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+
+''' <summary>
+''' Starts the SQL Server stand-in (stubs/SqlServer, built beforehand) on a free port with a fresh database
+''' file made from src/Datenbank, and points the program's connection setting at it.
+''' </summary>
+Public Class SqlServerFixture
+    Implements IDisposable
+
+    Public ReadOnly Property Verbindung As String
+    Private ReadOnly prozess As Process
+    Private ReadOnly datei As String
+
+    Public Sub New()
+        Dim wurzel = Repository()
+        Dim exe = StandIn(wurzel)
+        Dim port = FreierPort()
+        datei = Path.Combine(Path.GetTempPath(), "teltanor-" & Guid.NewGuid().ToString("N") & ".db")
+        Dim argumente = $"{port} ""{datei}"" ""{Path.Combine(wurzel, "src", "Datenbank")}"""
+        Dim mono = Type.GetType("Mono.Runtime") IsNot Nothing
+        Dim info As New ProcessStartInfo(If(mono, "mono", exe), If(mono, $"""{exe}"" ", "") & argumente) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .CreateNoWindow = True}
+        prozess = Process.Start(info)
+        Dim bis = DateTime.Now.AddSeconds(60)
+        Do
+            If prozess.HasExited Then Throw New InvalidOperationException("SQL Server stand-in ended: " & prozess.StandardError.ReadToEnd())
+            Try
+                Using c As New TcpClient()
+                    c.Connect(IPAddress.Loopback, port)
+                End Using
+                Exit Do
+            Catch ex As SocketException
+                If DateTime.Now > bis Then Throw
+                Threading.Thread.Sleep(200)
+            End Try
+        Loop
+        Verbindung = $"Data Source=127.0.0.1,{port};Initial Catalog=TELTANOR;User ID=sa;Password=sa;Pooling=false"
+        Dim einstellungen = Reflection.Assembly.Load("TELTANOR").GetType("TELTANOR.My.MySettings")
+        Dim standard = CType(einstellungen.GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)
+        standard("TELTANOR_ConnectionString") = Verbindung
+    End Sub
+
+    ''' <summary>The test assembly's own folder (xunit may run a shadow copy elsewhere).</summary>
+    Private Shared Function Ordner() As String
+        Return Path.GetDirectoryName(New Uri(GetType(SqlServerFixture).Assembly.CodeBase).LocalPath)
+    End Function
+
+    Private Shared Function Repository() As String
+        Dim d = New DirectoryInfo(Ordner())
+        While d IsNot Nothing AndAlso Not Directory.Exists(Path.Combine(d.FullName, "stubs", "SqlServer"))
+            d = d.Parent
+        End While
+        If d Is Nothing Then Throw New DirectoryNotFoundException("stubs/SqlServer not found above the test assembly")
+        Return d.FullName
+    End Function
+
+    ''' <summary>A copy beside the tests, else the newest build under stubs/SqlServer/bin/(Configuration)/net48.</summary>
+    Private Shared Function StandIn(wurzel As String) As String
+        Dim daneben = Path.Combine(Ordner(), "SqlServer.exe")
+        If File.Exists(daneben) Then Return daneben
+        Dim bin = Path.Combine(wurzel, "stubs", "SqlServer", "bin")
+        Dim gefunden = If(Directory.Exists(bin), Directory.GetFiles(bin, "SqlServer.exe", SearchOption.AllDirectories), New String() {})
+        If gefunden.Length = 0 Then Throw New FileNotFoundException("build stubs/SqlServer first: dotnet build stubs/SqlServer/SqlServer.vbproj")
+        Return gefunden.OrderByDescending(Function(f) File.GetLastWriteTimeUtc(f)).First()
+    End Function
+
+    Private Shared Function FreierPort() As Integer
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim port = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        Return port
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Try
+            If Not prozess.HasExited Then prozess.Kill()
+            prozess.WaitForExit(5000)
+        Catch ex As InvalidOperationException
+        End Try
+        If File.Exists(datei) Then File.Delete(datei)
+    End Sub
+End Class
+
+<CollectionDefinition("SqlServer")>
+Public Class SqlServerCollection
+    Implements ICollectionFixture(Of SqlServerFixture)
+End Class
