@@ -228,6 +228,22 @@ Public Class Arbeitspapier
         End Set
     End Property
 
+    ''' <summary>
+    ''' Folder and extension (without the dot) of DateiPfad. Pfad &amp; "\" &amp; Dateiname &amp; "." &amp;
+    ''' Datei_ext is the name Word gives the open paper; frmStart finds the paper by it.
+    ''' </summary>
+    Public ReadOnly Property Pfad As String
+        Get
+            Return Left(_DateiPfad, Math.Max(0, InStrRev(_DateiPfad, "\") - 1))
+        End Get
+    End Property
+
+    Public ReadOnly Property Datei_ext As String
+        Get
+            Return Mid(_DateiPfad, InStrRev(_DateiPfad, ".") + 1)
+        End Get
+    End Property
+
     Public Property AbschlussJahr As String
         Get
             Return _AbschlussJahr
@@ -668,6 +684,76 @@ Public Class Arbeitspapier
         ' Marks the workbook as unchanged, so filling the header alone does not cause a save
         ' prompt on close.
         oExcel.Saved = True
+    End Sub
+
+    ''' <summary>
+    ''' Word counterpart of Kopfdaten_setzen_Excel: the same header data goes into the bookmarks of
+    ''' the same names.
+    ''' </summary>
+    Public Sub Kopfdaten_setzen_Word(ByRef oWord As Microsoft.Office.Interop.Word.Document)
+        Kopfdaten_Word(oWord, _LogoID, Kopfdaten())
+    End Sub
+
+    ''' <summary>The header data of Kopfdaten_setzen_Excel by the names of its fields.</summary>
+    Friend Function Kopfdaten() As Dictionary(Of String, String)
+        Return Kopfdaten(If(_letzteAenderung = Nothing, Kopfzeile(_Erstelltvon, _ErstelltAm), Kopfzeile(_letzteAenderungVon, _letzteAenderung)), Kopfzeile(_DurchgesehenVon, _DurchgesehenAm), Kopfzeile(_QSVon, _QSAm))
+    End Function
+
+    ''' <summary>
+    ''' Header data of any kind of paper. Client and closing date come from the start form's
+    ''' logged-in user, as in Kopfdaten_setzen_Excel.
+    ''' </summary>
+    Friend Shared Function Kopfdaten(Erstellt As String, Gesehen As String, QS As String) As Dictionary(Of String, String)
+        Return New Dictionary(Of String, String) From {
+            {"TELTANORMandant", frmStart.angemeldeterBenutzer.lastMandant.Name},
+            {"TELTANORAuftrag", frmStart.angemeldeterBenutzer.lastMandant.Abschlussstichtag},
+            {"TELTANORErstellt", Erstellt}, {"QSSgesehen", Gesehen}, {"QSSsicherung", QS}}
+    End Function
+
+    ''' <summary>Initials, a line break and the date as dd.MM.yyyy; empty without initials.</summary>
+    Friend Shared Function Kopfzeile(von As String, am As DateTime) As String
+        If String.IsNullOrEmpty(von) Then Return ""
+        Return von & vbNewLine & am.ToString("dd.MM.yyyy")
+    End Function
+
+    ''' <summary>
+    ''' Fills the Word header of every kind of paper through the bookmarks named like the fields and
+    ''' TELTANORLogo. A bookmark the document lacks skips only that field. Each bookmark is set again
+    ''' around its new content, because Word drops a bookmark whose text is replaced. The logo is
+    ''' &lt;QSSUSERpathLogo&gt;\&lt;LogoID&gt;.jpg; without that file the old logo stays.
+    ''' </summary>
+    Friend Shared Sub Kopfdaten_Word(oWord As Microsoft.Office.Interop.Word.Document, LogoID As Integer, Felder As Dictionary(Of String, String))
+        For Each Feld In Felder
+            Try
+                If oWord.Bookmarks.Exists(Feld.Key) Then
+                    Dim Bereich As Microsoft.Office.Interop.Word.Range = oWord.Bookmarks(Feld.Key).Range
+                    Bereich.Text = Feld.Value
+                    oWord.Bookmarks.Add(Feld.Key, Bereich)
+                End If
+            Catch ex As Exception
+            End Try
+        Next
+        Dim Logo As String = QSSUSERpathLogo & "\" & LogoID.ToString & ".jpg"
+        Try
+            If oWord.Bookmarks.Exists("TELTANORLogo") And System.IO.File.Exists(Logo) Then
+                Dim Bereich As Microsoft.Office.Interop.Word.Range = oWord.Bookmarks("TELTANORLogo").Range
+                Bereich.Text = ""
+                oWord.Bookmarks.Add("TELTANORLogo", oWord.InlineShapes.AddPicture(Logo, False, True, Bereich).Range)
+            End If
+        Catch ex As Exception
+        End Try
+        ' As in Excel, filling the header alone does not count as a change.
+        oWord.Saved = True
+    End Sub
+
+    ''' <summary>
+    ''' Writes Index (e.g. "2.8.4.3.") over the paper's own index in the Word document: the first
+    ''' number of the body in index form (numbers joined by dots), wherever it occurs.
+    ''' </summary>
+    Public Shared Sub ChangeIndexAP(Index As String, oWord As Microsoft.Office.Interop.Word.Document)
+        Dim alterIndex As String = System.Text.RegularExpressions.Regex.Match(oWord.Content.Text, "\d+(\.\d+)+\.?").Value
+        If alterIndex.Length = 0 Then Exit Sub
+        oWord.Content.Find.Execute(FindText:=alterIndex, ReplaceWith:=Index, Replace:=Microsoft.Office.Interop.Word.WdReplace.wdReplaceAll)
     End Sub
 
     ''' <summary>
@@ -3450,15 +3536,17 @@ VALUES
         Next
     End Sub
     ''' <summary>
-    ''' The temp file name is &lt;Dateiname&gt;_(&lt;random&gt;).&lt;Endung&gt; in QSSUSERpathTemp,
-    ''' e.g. Bericht_(k3j2h1g0.q9w).docx. The random part keeps two copies of the same paper apart.
-    ''' Endung is appended after a dot, so it must be stored without one.
+    ''' The temp file is &lt;random&gt;\&lt;Dateiname&gt;.&lt;Endung&gt; in QSSUSERpathTemp,
+    ''' e.g. k3j2h1g0.q9w\Bericht.docx, so Word reports it as Pfad\Dateiname.Datei_ext. The random
+    ''' folder keeps two copies of the same paper apart. Endung is appended after a dot, so it must
+    ''' be stored without one.
     ''' </summary>
     Public Sub schreibeDatei()
         'Streamy an das Dateisystem
         'Zufallsgenerator
         _RandomFileName = System.IO.Path.GetRandomFileName
-        Dim neueDatei As String = RemoveInvalidChars(_Dateiname) & "_(" & _RandomFileName & ")" & "." & _Endung
+        System.IO.Directory.CreateDirectory(QSSUSERpathTemp & "\" & _RandomFileName)
+        Dim neueDatei As String = _RandomFileName & "\" & RemoveInvalidChars(_Dateiname) & "." & _Endung
         _DateiPfad = QSSUSERpathTemp & "\" & neueDatei
         If System.IO.File.Exists(_DateiPfad) Then
             System.IO.File.Delete(_DateiPfad)

@@ -176,6 +176,31 @@ Public Class ArbeitspapierModul
             _DateiPfad = value
         End Set
     End Property
+
+    ''' <summary>
+    ''' Folder and extension (without the dot) of DateiPfad. Pfad &amp; "\" &amp; Dateiname &amp; "." &amp;
+    ''' Datei_ext is the name Word gives the open paper; frmStart finds the paper by it.
+    ''' </summary>
+    Public ReadOnly Property Pfad As String
+        Get
+            Return Left(_DateiPfad, Math.Max(0, InStrRev(_DateiPfad, "\") - 1))
+        End Get
+    End Property
+
+    Public ReadOnly Property Datei_ext As String
+        Get
+            Return Mid(_DateiPfad, InStrRev(_DateiPfad, ".") + 1)
+        End Get
+    End Property
+
+    ''' <summary>Header data of this paper in Word, as Arbeitspapier.Kopfdaten_setzen_Word.</summary>
+    Public Sub Kopfdaten_setzen_Word(ByRef oWord As Microsoft.Office.Interop.Word.Document)
+        Arbeitspapier.Kopfdaten_Word(oWord, _LogoID, Kopfdaten())
+    End Sub
+
+    Friend Function Kopfdaten() As Dictionary(Of String, String)
+        Return Arbeitspapier.Kopfdaten(If(_LetzteAenderungAM = Nothing, Arbeitspapier.Kopfzeile(_erstelltvon, _erstelltAm), Arbeitspapier.Kopfzeile(_LetzteAenderungVON, _LetzteAenderungAM)), Arbeitspapier.Kopfzeile(_DurchgesehenVon, _DurchgesehenAM), Arbeitspapier.Kopfzeile(_QSVon, _QSAM))
+    End Function
     Public Enum DateiArt
         Word = 1
         Excel = 2
@@ -408,6 +433,10 @@ Public Class ArbeitspapierModul
         Else
             ladeDateiausIND()
         End If
+    End Sub
+    ''' <summary>Loads a handbook document without group caption and sort index (handbook export).</summary>
+    Sub New(ModulDBName As String, DokID As Integer, geöffnetVonBenutzer As Benutzer, ausHandbuchJahr As String, istStd As Boolean)
+        Me.New(ModulDBName, DokID, geöffnetVonBenutzer, ausHandbuchJahr, "", "", istStd)
     End Sub
     Private Sub generateRisiken284x(id_ausgewertet As Integer, RisikoBeschreibung As String, ID As Integer, ID_Mandant As Integer)
         Dim myCount As Integer = 0
@@ -848,15 +877,28 @@ Public Class ArbeitspapierModul
         myFileStream.CopyTo(_Daten)
         myFileStream.Close()
     End Sub
+    ''' <summary>Writes the document as Dateiname.Endung into the folder Ordner.</summary>
+    Sub schreibeDateiAufFestplatte(Ordner As String)
+        If _Daten Is Nothing OrElse _Daten.Length = 0 Then
+            Exit Sub
+        End If
+        If _Daten.CanSeek Then _Daten.Position = 0
+        Using myFileStream As New System.IO.FileStream(Ordner & "" & RemoveInvalidChars(_Dateiname) & "." & _Endung, IO.FileMode.Create, IO.FileAccess.Write)
+            _Daten.CopyTo(myFileStream)
+        End Using
+    End Sub
     Sub schreibeDateiAufFestplatte()
         If _Daten Is Nothing OrElse _Daten.Length = 0 Then
             Exit Sub
         End If
         Dim name As String
-        ' The random part keeps several copies of the same paper apart in the temp folder.
-        ' "Bericht" with Endung "docx" gives a name like "Bericht_(k3j2h1g0.p9o).docx". Removing
-        ' CR first turns CR LF into a bare LF, and the last Replace strips that.
-        name = Replace(Replace(Replace(_Dateiname & "_(" & System.IO.Path.GetRandomFileName & ")", vbCr, ""), vbCrLf, ""), vbLf, "") & "." & _Endung
+        ' A random folder keeps several copies of the same paper apart in the temp folder.
+        ' "Bericht" with Endung "docx" gives a name like "k3j2h1g0.p9o\Bericht.docx", which Word
+        ' reports as Pfad\Dateiname.Datei_ext. Removing CR first turns CR LF into a bare LF, and
+        ' the last Replace strips that.
+        name = System.IO.Path.GetRandomFileName
+        System.IO.Directory.CreateDirectory(QSSUSERpathTemp & "\" & name)
+        name &= "\" & Replace(Replace(Replace(_Dateiname, vbCr, ""), vbCrLf, ""), vbLf, "") & "." & _Endung
 
         _DateiPfad = QSSUSERpathTemp & "\" & name
         If System.IO.File.Exists(_DateiPfad) = True Then

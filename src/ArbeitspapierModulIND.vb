@@ -143,6 +143,38 @@ Public Class ArbeitspapierModulIND
         End Set
     End Property
 
+    ''' <summary>
+    ''' Folder and extension (without the dot) of DateiPfad. Pfad &amp; "\" &amp; Arbeitshilfe &amp; "." &amp;
+    ''' Datei_ext is the name Word gives the open paper; frmStart finds the paper by it.
+    ''' </summary>
+    Public ReadOnly Property Pfad As String
+        Get
+            Return Left(_DateiPfad, Math.Max(0, InStrRev(_DateiPfad, "\") - 1))
+        End Get
+    End Property
+
+    Public ReadOnly Property Datei_ext As String
+        Get
+            Return Mid(_DateiPfad, InStrRev(_DateiPfad, ".") + 1)
+        End Get
+    End Property
+
+    ''' <summary>File name of DateiPfad without folder and extension.</summary>
+    Public ReadOnly Property Arbeitshilfe As String
+        Get
+            Return Mid(Left(_DateiPfad, Math.Max(0, InStrRev(_DateiPfad, ".") - 1)), InStrRev(_DateiPfad, "\") + 1)
+        End Get
+    End Property
+
+    ''' <summary>Header data of this paper in Word, as Arbeitspapier.Kopfdaten_setzen_Word.</summary>
+    Public Sub Kopfdaten_setzen_Word(ByRef oWord As Microsoft.Office.Interop.Word.Document)
+        Arbeitspapier.Kopfdaten_Word(oWord, _LogoID, Kopfdaten())
+    End Sub
+
+    Friend Function Kopfdaten() As Dictionary(Of String, String)
+        Return Arbeitspapier.Kopfdaten(If(_LetzteAenderungAM = Nothing, Arbeitspapier.Kopfzeile(_erstelltvon, _erstelltAm), Arbeitspapier.Kopfzeile(_LetzteAenderungVON, _LetzteAenderungAM)), Arbeitspapier.Kopfzeile(_DurchgesehenVon, _DurchgesehenAM), Arbeitspapier.Kopfzeile(_QSVon, _QSAM))
+    End Function
+
     Property meineDateiArt As DateiArt
         Get
             Return _meineDateiArt

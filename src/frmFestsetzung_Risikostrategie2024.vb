@@ -64,7 +64,7 @@ Partial Public Class frmRisikostrategieTabelle2024
         e.Cancel = True
     End Sub
 
-    Private Sub BandedGridView1_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles BandedGridView1.CellValueChanged
+    Private Sub BandedGridView1_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles BandedGridView1.CellValueChanged, BandedGridView1.CellValueChanging
         ' Remembers each changed row once, however many of its cells change. listHandle must be
         ' assigned before the first cell edit.
         If Not listHandle.Contains(e.RowHandle) Then

@@ -45,7 +45,7 @@ Public Class frmKommentarEdit
                 cmd.Parameters.Add("@ID", SqlDbType.Int).Value = _ID
                 ' Left caps the saved text at 255 characters, like the editor's MaxLength, even
                 ' when the comment passed in was already longer.
-                cmd.Parameters.Add("@Kommentar", SqlDbType.NVarChar).Value = Left(memoKommentar.Text, 255)
+                cmd.Parameters.Add("@Kommentar", SqlDbType.NVarChar).Value = Strings.Left(memoKommentar.Text, 255)
                 Try
                     cmd.ExecuteNonQuery()
                 Catch ex As Exception

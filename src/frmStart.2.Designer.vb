@@ -44,7 +44,7 @@ Partial Class frmStart
   Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
   Friend WithEvents PanelControlStart As DevExpress.XtraEditors.PanelControl
   Friend WithEvents LabelTELTANOR As Label
-  Friend WithEvents LabelLANNOTRA As Label
+  Friend WithEvents LabelFARRRALRETEC As Label
   Friend WithEvents BarButtonItemAssJahresübernahme As DevExpress.XtraBars.BarButtonItem
   Friend WithEvents BarButtonItemMABV As DevExpress.XtraBars.BarButtonItem
 End Class

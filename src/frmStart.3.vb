@@ -9,7 +9,7 @@ Imports DevExpress.XtraTreeList
 Partial Public Class frmStart
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs)
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The culture is set for this thread and as the default for threads that do not set their
         ' own. The connection and login threads started below therefore format numbers and dates
         ' in German as well.
@@ -75,7 +75,7 @@ Partial Public Class frmStart
         BarButtonItemLizenzverwaltung.Enabled = True
     End Sub
 
-    Private Sub Form1_Resize(sender As Object, e As EventArgs)
+    Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         PanelControlStart.Left = 0
         PanelControlStart.Height = 300
         PanelControlStart.Width = Width
@@ -276,7 +276,7 @@ Partial Public Class frmStart
     ''' <summary>
     ''' The grid layout is saved on closing only if the workspace view was created.
     ''' </summary>
-    Private Sub frmStart_Closing(sender As Object, e As ComponentModel.CancelEventArgs)
+    Private Sub frmStart_Closing(sender As Object, e As ComponentModel.CancelEventArgs) Handles Me.Closing
         If Not AnzeigeArbeitsplatz Is Nothing Then
             AnzeigeArbeitsplatz.save_Grid_Status()
         End If
@@ -324,7 +324,7 @@ Partial Public Class frmStart
         AnzeigeArbeitsplatz.restore_Grid_Status()
     End Sub
 
-    Private Sub frmStart_Shown(sender As Object, e As EventArgs)
+    Private Sub frmStart_Shown(sender As Object, e As EventArgs) Handles Me.Shown
 
     End Sub
 

@@ -216,7 +216,7 @@ Partial Public Class frmStart
 
 #End Region ' Eigene Praxis
 
-    Private Sub frmStart_RightToLeftChanged(sender As Object, e As EventArgs)
+    Private Sub frmStart_RightToLeftChanged(sender As Object, e As EventArgs) Handles Me.RightToLeftChanged
 
     End Sub
 
@@ -461,11 +461,25 @@ Partial Public Class frmStart
     End Sub
 
     ''' <summary>
-    ''' Logs in to the practice's own workspace and rebuilds the ribbon and views for this user.
+    ''' Client mode: the licensed module buttons and the client group instead of the own practice.
     ''' </summary>
-    Private Sub BarButtonItemAnmeldenEigenePraxis_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemAnmeldenEigenePraxis.ItemClick
+    Private Sub MenuMandant()
+        BarButtonItemBILMOG_JAP.Enabled = True
+        BarButtonItemBILMOG_JAE.Enabled = True
+        BarButtonItemBILMOG_KAP.Enabled = True
+        BarButtonItemMABV.Enabled = True
+        BarButtonItemAssJahresübernahme.Enabled = True
+        RibbonPageGroupArbeitsplatzMandan.Visible = True
+        RibbonPageGroupEigenePraxis.Visible = False
+    End Sub
 
-        Dim Anmeldung = New frmLogin(False)
+    ''' <summary>
+    ''' Logs in to the practice's own workspace (from BarButtonItemAnmelden: in client mode) and
+    ''' rebuilds the ribbon and views for this user.
+    ''' </summary>
+    Private Sub BarButtonItemAnmeldenEigenePraxis_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemAnmeldenEigenePraxis.ItemClick, BarButtonItemAnmelden.ItemClick
+
+        Dim Anmeldung = New frmLogin(e.Item Is BarButtonItemAnmelden)
         Anmeldung.ShowDialog()
 
 
@@ -533,9 +547,15 @@ Partial Public Class frmStart
             End If
 
 
-            ribbonPageGroupAnmeldenMandantenmodus.Visible = False
-            BarButtonItemAnmeldenEigenePraxis.Visibility = BarItemVisibility.Never
-            BarButtonItemAbmeldenEigenePraxis.Visibility = BarItemVisibility.Always
+            If angemeldeterBenutzer.EigenePraxisAngemeldet Then
+                ribbonPageGroupAnmeldenMandantenmodus.Visible = False
+                BarButtonItemAnmeldenEigenePraxis.Visibility = BarItemVisibility.Never
+                BarButtonItemAbmeldenEigenePraxis.Visibility = BarItemVisibility.Always
+            Else
+                ribbonPageGroupAnmeldenEigenePraxisModus.Visible = False
+                BarButtonItemAnmelden.Visibility = BarItemVisibility.Never
+                BarButtonItemAbmelden.Visibility = BarItemVisibility.Always
+            End If
 
             ribbonPageAnmeldung.Text = "Abmelden"
 
@@ -601,7 +621,7 @@ Partial Public Class frmStart
             ' MenuEigenePraxis runs after the licence loop. The items it disables stay disabled
             ' whatever the licence says.
             Me.clear_all()
-            Me.MenuEigenePraxis()
+            If angemeldeterBenutzer.EigenePraxisAngemeldet Then Me.MenuEigenePraxis() Else Me.MenuMandant()
 
 
             ' Reopens the last module: the first enabled link whose name contains lastModul is

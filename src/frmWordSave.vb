@@ -289,6 +289,16 @@ Public Class frmWordSave
         Me.Close()
     End Sub
 
+    ''' <summary>
+    ''' Writes the newly chosen index into the Aktennotiz and saves the file, which
+    ''' Arbeitshilfe_speichern_unter then stores.
+    ''' </summary>
+    Private Sub ChangeIndexAktennotiz(aktuellesArbeitspapier As ArbeitspapierModul, oDocument As Document)
+        If oDocument Is Nothing Then Exit Sub
+        Arbeitspapier.ChangeIndexAP(aktuellesArbeitspapier.Document_Index, oDocument)
+        oDocument.Save()
+    End Sub
+
     Protected Overrides Function CreateFormBorderPainter() As DevExpress.Skins.XtraForm.FormPainter
         ' The border is drawn by MyFormPainter instead of the default skin painter.
         Return New MyFormPainter(Me, LookAndFeel)

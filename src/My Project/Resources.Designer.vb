@@ -74,5 +74,10 @@ Namespace My.Resources
                 Return Leer(200, 60)
             End Get
         End Property
+        Friend ReadOnly Property security_key() As Global.DevExpress.Utils.Svg.SvgImage
+            Get
+                Return New Global.DevExpress.Utils.Svg.SvgImage()
+            End Get
+        End Property
     End Module
 End Namespace

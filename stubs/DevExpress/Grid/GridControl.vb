@@ -1,0 +1,210 @@
+' Stands in for DevExpress XtraGrid's GridControl: a DataGridView inside shows the visible columns of the main view over DataSource.
+Imports System.ComponentModel
+Imports System.Data
+Imports DevExpress.XtraGrid.Views.Base
+
+Namespace DevExpress.XtraGrid
+
+    Public Class GridControl
+        Inherits Control
+        Implements ISupportInitialize
+
+        Public Const InvalidRowHandle As Integer = Integer.MinValue
+        Public Const AutoFilterRowHandle As Integer = Integer.MinValue + 2
+
+        Friend ReadOnly Grid As New DataGridView
+        Private _dataSource As Object
+        Private _dataMember As String = ""
+        Private _mainView As BaseView
+        Private _initializing As Boolean
+
+        Public ReadOnly Property ViewCollection As New List(Of BaseView)
+        Public ReadOnly Property LevelTree As New GridLevelNode
+        Public ReadOnly Property RepositoryItems As New List(Of DevExpress.XtraEditors.Repository.RepositoryItem)
+        Public ReadOnly Property EmbeddedNavigator As New Control
+        Public Property MenuManager As Object
+
+        Public Sub New()
+            Grid.Dock = DockStyle.Fill
+            Grid.AutoGenerateColumns = False
+            Grid.AllowUserToAddRows = False
+            Grid.AllowUserToDeleteRows = False
+            Grid.RowHeadersVisible = False
+            Grid.SelectionMode = DataGridViewSelectionMode.FullRowSelect
+            Grid.MultiSelect = False
+            Grid.ReadOnly = True
+            Grid.BackgroundColor = SystemColors.Window
+            Controls.Add(Grid)
+            AddHandler Grid.CurrentCellChanged, Sub() View?.GridFocusMoved(If(Grid.CurrentCell Is Nothing, InvalidRowHandle, Grid.CurrentCell.RowIndex))
+            AddHandler Grid.MouseDown, Sub(s, e) View?.GridMouseDown(e)
+            AddHandler Grid.MouseUp, Sub(s, e) View?.GridMouseUp(e)
+            AddHandler Grid.MouseClick, Sub(s, e) View?.GridMouseClick(e)
+            AddHandler Grid.MouseDoubleClick, Sub(s, e) View?.GridMouseDoubleClick(e)
+            AddHandler Grid.CellFormatting, Sub(s, e) View?.GridCellFormatting(e, ColumnAt(e.ColumnIndex))
+            AddHandler Grid.CellBeginEdit, Sub(s, e) View?.CheckCanEdit(e, ColumnAt(e.ColumnIndex))
+            AddHandler Grid.EditingControlShowing, Sub() View?.OnShownEditor()
+            AddHandler Grid.CurrentCellDirtyStateChanged, AddressOf GridDirty
+            AddHandler Grid.CellValueChanged, Sub(s, e) If e.RowIndex >= 0 Then View?.OnCellValueChanged(New CellValueChangedEventArgs(e.RowIndex, ColumnAt(e.ColumnIndex), Grid(e.ColumnIndex, e.RowIndex).Value))
+            AddHandler Grid.ColumnWidthChanged, AddressOf GridColumnWidthChanged
+            AddHandler Grid.DragEnter, Sub(s, e) OnDragEnter(e)
+            AddHandler Grid.DragOver, Sub(s, e) OnDragOver(e)
+            AddHandler Grid.DragDrop, Sub(s, e) OnDragDrop(e)
+            AddHandler Grid.KeyDown, Sub(s, e) OnKeyDown(e)
+        End Sub
+
+        Private ReadOnly Property View As Views.Grid.GridView
+            Get
+                Return TryCast(_mainView, Views.Grid.GridView)
+            End Get
+        End Property
+
+        Private Function ColumnAt(index As Integer) As Columns.GridColumn
+            Return If(index >= 0, TryCast(Grid.Columns(index).Tag, Columns.GridColumn), Nothing)
+        End Function
+
+        ' A cell edit is reported as it is typed; a check box commits at once.
+        Private Sub GridDirty(sender As Object, e As EventArgs)
+            Dim cell = Grid.CurrentCell
+            If View Is Nothing OrElse cell Is Nothing OrElse Not Grid.IsCurrentCellDirty Then Return
+            View.OnCellValueChanging(New CellValueChangedEventArgs(cell.RowIndex, ColumnAt(cell.ColumnIndex), cell.EditedFormattedValue))
+            If TypeOf cell Is DataGridViewCheckBoxCell Then Grid.CommitEdit(DataGridViewDataErrorContexts.Commit)
+        End Sub
+
+        Private Sub GridColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs)
+            Dim c = ColumnAt(e.Column.Index)
+            If View Is Nothing OrElse c Is Nothing OrElse View.Syncing Then Return
+            View.Syncing = True
+            c.Width = e.Column.Width
+            View.Syncing = False
+            View.OnColumnWidthChanged(c)
+        End Sub
+
+        Public Property DataSource As Object
+            Get
+                Return _dataSource
+            End Get
+            Set(value As Object)
+                _dataSource = value
+                Bind()
+            End Set
+        End Property
+
+        Public Property DataMember As String
+            Get
+                Return _dataMember
+            End Get
+            Set(value As String)
+                _dataMember = If(value, "")
+                Bind()
+            End Set
+        End Property
+
+        Public Property MainView As BaseView
+            Get
+                Return _mainView
+            End Get
+            Set(value As BaseView)
+                _mainView = value
+                If value IsNot Nothing Then value.GridControl = Me
+                Bind()
+            End Set
+        End Property
+
+        Public ReadOnly Property DefaultView As BaseView
+            Get
+                Return _mainView
+            End Get
+        End Property
+
+        Public ReadOnly Property Views As List(Of BaseView)
+            Get
+                Return ViewCollection
+            End Get
+        End Property
+
+        Public Overrides Property AllowDrop As Boolean
+            Get
+                Return MyBase.AllowDrop
+            End Get
+            Set(value As Boolean)
+                MyBase.AllowDrop = value
+                Grid.AllowDrop = value
+            End Set
+        End Property
+
+        ''' <summary>The rows of DataSource/DataMember as a list (a DataTable is seen through its own DataView).</summary>
+        Friend Function ResolveList() As IList
+            Dim src = _dataSource
+            If src Is Nothing Then Return Nothing
+            If TypeOf src Is DataSet AndAlso _dataMember <> "" Then src = CType(src, DataSet).Tables(_dataMember)
+            If TypeOf src Is DataTable Then
+                If _ownView Is Nothing OrElse _ownView.Table IsNot src Then _ownView = New DataView(CType(src, DataTable))
+                Return _ownView
+            End If
+            If TypeOf src Is IListSource Then src = CType(src, IListSource).GetList()
+            Return TryCast(src, IList)
+        End Function
+        Private _ownView As DataView
+
+        Public Sub RefreshDataSource()
+            If _mainView IsNot Nothing Then _mainView.RefreshData()
+        End Sub
+
+        Friend Sub Bind()
+            If _initializing Then Return
+            Dim view = TryCast(_mainView, ColumnView)
+            If view Is Nothing Then Return
+            view.Syncing = True
+            Try
+                view.ApplySort()
+                Dim list = ResolveList()
+                If Grid.DataSource IsNot list Then Grid.DataSource = list
+            Finally
+                view.Syncing = False
+            End Try
+            view.SyncGrid()
+        End Sub
+
+        ' Printing is not part of this stand-in.
+        Public ReadOnly Property IsPrintingAvailable As Boolean
+            Get
+                Return False
+            End Get
+        End Property
+        Public Sub ShowPrintPreview()
+        End Sub
+        Public Sub Print()
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            _initializing = True
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            _initializing = False
+            Bind()
+        End Sub
+    End Class
+
+    Public Class GridLevelNode
+        Public Property LevelTemplate As BaseView
+        Public Property RelationName As String
+        Public ReadOnly Property Nodes As New List(Of GridLevelNode)
+    End Class
+
+    Public Enum ColumnSortMode
+        [Default]
+        Value
+    End Enum
+
+    Public Class GridGroupSummaryItem
+        Public Property FieldName As String
+        Public Property SummaryType As DevExpress.Data.SummaryItemType
+        Public Property ShowInGroupColumnFooter As Columns.GridColumn
+    End Class
+
+    Public Class GridFormatRule
+        Public Property Name As String
+        Public Property Rule As Object
+    End Class
+
+End Namespace
