@@ -229,7 +229,7 @@ Partial Public Class frmStart
     ''' "C:\Temp\Bericht.docx". Two lists take the name from Dateiname/dateiname and two from
     ''' Arbeitshilfe.
     ''' </summary>
-    Private Sub objWindowsWord_DocumentBeforeSave(Doc As Microsoft.Office.Interop.Word.Document, ByRef SaveAsUI As Boolean, ByRef Cancel As Boolean)
+    Private Sub objWindowsWord_DocumentBeforeSave(Doc As Microsoft.Office.Interop.Word.Document, ByRef SaveAsUI As Boolean, ByRef Cancel As Boolean) Handles objWindowsWord.DocumentBeforeSave
         Dim gefunden As Boolean = False
         Dim pwdStr As String = Doc.FullName
         Dim Arbeitshilfe = meineArbeitshilfen.Find(Function(p) p.Pfad & "\" & p.Dateiname & "." & p.Datei_ext = pwdStr)
@@ -354,7 +354,7 @@ Partial Public Class frmStart
     ''' <summary>
     ''' Runs before Word closes a document. Documents not opened by the system are left to Word.
     ''' </summary>
-    Private Sub objWindowsWord_DocumentBeforeClose(Doc As Microsoft.Office.Interop.Word.Document, ByRef Cancel As Boolean)
+    Private Sub objWindowsWord_DocumentBeforeClose(Doc As Microsoft.Office.Interop.Word.Document, ByRef Cancel As Boolean) Handles objWindowsWord.DocumentBeforeClose
         Dim Antwort = True
 
 

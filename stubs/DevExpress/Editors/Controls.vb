@@ -59,10 +59,6 @@ Namespace DevExpress.XtraEditors.Controls
             Me.Kind = kind
         End Sub
         Public Property Kind As ButtonPredefines
-        Public Property Caption As String = ""
-        Public Property Tag As Object
-        Public Property Visible As Boolean = True
-        Public Property Enabled As Boolean = True
     End Class
     Public Class EditorButtonCollection
         Inherits Collection(Of EditorButton)
@@ -204,15 +200,6 @@ Namespace DevExpress.XtraEditors.Controls
         End Sub
         Public ReadOnly Property OldValue As Object
         Public Property NewValue As Object
-    End Class
-
-    Public Delegate Sub ButtonPressedEventHandler(sender As Object, e As ButtonPressedEventArgs)
-    Public Class ButtonPressedEventArgs
-        Inherits EventArgs
-        Public Sub New(button As EditorButton)
-            Me.Button = button
-        End Sub
-        Public ReadOnly Property Button As EditorButton
     End Class
 
     Public Delegate Sub CustomDisplayTextEventHandler(sender As Object, e As CustomDisplayTextEventArgs)

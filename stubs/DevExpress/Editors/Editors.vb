@@ -18,9 +18,6 @@ Namespace DevExpress.XtraEditors
     Public Enum ImageLocation
         [Default]
         MiddleLeft
-        MiddleCenter
-        MiddleRight
-        TopCenter
     End Enum
 
     Friend Module EditHelper
@@ -67,7 +64,6 @@ Namespace DevExpress.XtraEditors
 
     Public Class XtraUserControl
         Inherits UserControl
-        Public Property LookAndFeel As New LookAndFeel.UserLookAndFeel
     End Class
 
     Public Class SimpleButtonImageOptions
@@ -145,7 +141,7 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
         Public Property StyleController As IStyleController
-        Public Property MenuManager As Menu.IDXMenuManager
+        Public Property MenuManager As Object
         Public Property ErrorText As String
         Public Property EditValue As Object
             Get
@@ -194,7 +190,7 @@ Namespace DevExpress.XtraEditors
         End Sub
         Public ReadOnly Property Properties As New RepositoryItemCheckEdit
         Public Property StyleController As IStyleController
-        Public Property MenuManager As Menu.IDXMenuManager
+        Public Property MenuManager As Object
         Public Property EditValue As Object
             Get
                 If CheckState = CheckState.Indeterminate Then Return Properties.ValueGrayed
@@ -257,6 +253,7 @@ Namespace DevExpress.XtraEditors
         Inherits ComboBox
         Implements IPropertiesOwner
         Private _lastValue As Object
+        Private _readOnly As Boolean
         Private _properties As RepositoryItemComboBox
         Public Sub New()
             _properties = CreateProperties()
@@ -271,7 +268,7 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
         Public Property StyleController As IStyleController
-        Public Property MenuManager As Menu.IDXMenuManager
+        Public Property MenuManager As Object
         Public Overridable Property EditValue As Object
             Get
                 If SelectedIndex >= 0 Then Return SelectedItem
@@ -311,8 +308,12 @@ Namespace DevExpress.XtraEditors
             MyBase.OnDropDown(e)
         End Sub
         Protected Overridable Sub PropertiesChanged() Implements IPropertiesOwner.PropertiesChanged
-            DropDownStyle = If(_properties.TextEditStyle = TextEditStyles.Standard, ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)
-            Enabled = Not _properties.ReadOnly
+            Dim style = If(_properties.TextEditStyle = TextEditStyles.Standard, ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)
+            If DropDownStyle <> style Then DropDownStyle = style
+            If _readOnly <> _properties.ReadOnly Then
+                _readOnly = _properties.ReadOnly
+                Enabled = Not _readOnly
+            End If
             If Not Items.Cast(Of Object).SequenceEqual(_properties.Items) Then
                 Dim v = EditValue
                 Items.Clear()
@@ -337,6 +338,7 @@ Namespace DevExpress.XtraEditors
         Private _boundList As IBindingList
         Private _pending As Object
         Private _lastValue As Object
+        Private _readOnly As Boolean
         Private ReadOnly _properties As RepositoryItemLookUpEditBase
         Public Sub New()
             _properties = CreateProperties()
@@ -357,7 +359,7 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
         Public Property StyleController As IStyleController
-        Public Property MenuManager As Menu.IDXMenuManager
+        Public Property MenuManager As Object
         Public Property ItemIndex As Integer
             Get
                 Return SelectedIndex
@@ -405,7 +407,10 @@ Namespace DevExpress.XtraEditors
             MyBase.OnDropDown(e)
         End Sub
         Private Sub PropertiesChanged() Implements IPropertiesOwner.PropertiesChanged
-            Enabled = Not _properties.ReadOnly
+            If _readOnly <> _properties.ReadOnly Then
+                _readOnly = _properties.ReadOnly
+                Enabled = Not _readOnly
+            End If
             Dim list = If(_properties.DataSource Is Nothing, Nothing, ListBindingHelper.GetList(_properties.DataSource))
             If _boundList IsNot Nothing Then RemoveHandler _boundList.ListChanged, AddressOf ListChanged
             _boundList = TryCast(list, IBindingList)
@@ -658,12 +663,6 @@ Namespace DevExpress.XtraEditors
     End Class
 End Namespace
 
-Namespace DevExpress.Utils.Menu
-    ' Marks the ribbon or bar manager an editor takes its context menus from.
-    Public Interface IDXMenuManager
-    End Interface
-End Namespace
-
 Namespace DevExpress.XtraEditors.ViewInfo
     ' How a grid cell's editor is drawn; the grid hands it to its CustomDrawCell handlers.
     Public Class BaseEditViewInfo
@@ -696,7 +695,5 @@ Namespace DevExpress.LookAndFeel
     End Class
     Public Class UserLookAndFeel
         Implements Skins.ISkinProvider
-        Public Property SkinName As String = ""
-        Public Property UseDefaultLookAndFeel As Boolean = True
     End Class
 End Namespace

@@ -9,8 +9,6 @@ Namespace DevExpress.XtraLayout.Utils
     Public Enum LayoutVisibility
         Always
         Never
-        OnlyInCustomization
-        OnlyInRuntime
     End Enum
     Public Structure Padding
         Public Sub New(left As Integer, right As Integer, top As Integer, bottom As Integer)
@@ -120,7 +118,9 @@ Namespace DevExpress.XtraLayout
         End Property
         Public Property ControlAlignment As ContentAlignment
         Protected Overrides Sub OnVisibilityChanged()
-            If _control IsNot Nothing Then _control.Visible = Visibility <> Utils.LayoutVisibility.Never
+            If _control Is Nothing Then Return
+            _control.Visible = Visibility <> Utils.LayoutVisibility.Never
+            _control.Parent?.Invalidate()
         End Sub
     End Class
 
@@ -169,7 +169,7 @@ Namespace DevExpress.XtraLayout
     Public Class LayoutControl
         Inherits Panel
         Implements IStyleController, ISupportInitialize
-        Public Const AllowCustomizationDefaultValue As Boolean = True
+        Public Shared Property AllowCustomizationDefaultValue As Boolean = True
         Public Sub New()
             DoubleBuffered = True
         End Sub
@@ -193,11 +193,13 @@ Namespace DevExpress.XtraLayout
                 Dim r As Rectangle
                 Dim ci = TryCast(item, LayoutControlItem)
                 If ci IsNot Nothing AndAlso ci.Control IsNot Nothing Then
+                    If Not ci.Control.Visible Then Continue For
                     Dim c = ci.Control.Bounds
                     If item.TextLocation = Locations.Top Then
                         r = New Rectangle(c.Left, c.Top - f.Height - 2, c.Width, f.Height + 2)
                     Else
-                        r = New Rectangle(c.Left - item.TextSize.Width - 6, c.Top, item.TextSize.Width + 4, c.Height)
+                        Dim w = Math.Max(item.TextSize.Width, TextRenderer.MeasureText(item.Text, f).Width)
+                        r = New Rectangle(Math.Max(0, c.Left - w - 4), c.Top, Math.Min(w, c.Left), c.Height)
                     End If
                 Else
                     r = New Rectangle(item.Location + New Size(2, 2), item.Size - New Size(4, 4))

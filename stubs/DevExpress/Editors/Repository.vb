@@ -27,9 +27,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property AllowHtmlDraw As DefaultBoolean = DefaultBoolean.Default
         Public Property BorderStyle As BorderStyles = BorderStyles.Default
         Public Property Appearance As New AppearanceObject
-        Public Property AppearanceDisabled As New AppearanceObject
-        Public Property AppearanceFocused As New AppearanceObject
-        Public Property AppearanceReadOnly As New AppearanceObject
         Public Property DisplayFormat As New FormatInfo
         Public Property EditFormat As New FormatInfo
         Private _readOnly As Boolean
@@ -106,10 +103,6 @@ Namespace DevExpress.XtraEditors.Repository
                 Changed()
             End Set
         End Property
-        Public Event ButtonClick As ButtonPressedEventHandler
-        Public Sub RaiseButtonClick(sender As Object, e As ButtonPressedEventArgs)
-            RaiseEvent ButtonClick(sender, e)
-        End Sub
     End Class
 
     Public Class RepositoryItemPopupBase
@@ -136,6 +129,27 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItemPopupBase
     End Class
 
+    ' A drop-down gallery editor of the spreadsheet ribbon; the gallery only keeps what the designer sets.
+    Public Class RepositoryItemPopupGalleryEdit
+        Inherits RepositoryItemPopupBase
+        Public ReadOnly Property Gallery As New PopupGallery
+    End Class
+    Public Class PopupGallery
+        Public ReadOnly Property Groups As New List(Of Object)
+        Public Property AllowFilter As Boolean = True
+        Public Property AutoFitColumns As Boolean = True
+        Public Property ColumnCount As Integer
+        Public Property RowCount As Integer
+        Public Property FixedImageSize As Boolean = True
+        Public Property ItemImageLayout As Utils.Drawing.ImageLayoutMode
+        Public Property ItemImageLocation As Locations
+        Public Property ShowGroupCaption As Boolean = True
+        Public Property ShowItemText As Boolean
+        ' A DevExpress.XtraBars.Ribbon.Gallery.ShowScrollBar value.
+        Public Property ShowScrollBar As Object
+        Public Property StretchItems As Boolean
+    End Class
+
     Public Class RepositoryItemComboBox
         Inherits RepositoryItemPopupBase
         Public ReadOnly Property Items As New ComboBoxItemCollection(Me)
@@ -147,7 +161,6 @@ Namespace DevExpress.XtraEditors.Repository
     Public Class RepositoryItemImageComboBox
         Inherits RepositoryItemComboBox
         Public Shadows ReadOnly Property Items As New ImageComboBoxItemCollection(Me)
-        Public Property SmallImages As Object
     End Class
 
     Public Class RepositoryItemCheckedComboBoxEdit
@@ -217,12 +230,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property CalendarTimeProperties As New RepositoryItemButtonEdit
     End Class
 
-    Public Class RepositoryItemSpinEdit
-        Inherits RepositoryItemButtonEdit
-        Public Property MinValue As Decimal
-        Public Property MaxValue As Decimal = 100
-    End Class
-
     Public Class RepositoryItemCheckEdit
         Inherits RepositoryItem
         Private _caption As String = ""
@@ -240,7 +247,6 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property ValueGrayed As Object
         Public Property NullStyle As StyleIndeterminate = StyleIndeterminate.Grayed
         Public Property CheckBoxOptions As New CheckBoxOptions
-        Public Property GlyphAlignment As HorzAlignment
     End Class
     Public Class CheckBoxOptions
         Public Property Style As CheckBoxStyle

@@ -67,6 +67,15 @@ Namespace DevExpress.Utils
         End Function
     End Class
 
+    ' Mouse data of a click or double click on a DevExpress control.
+    Public Class DXMouseEventArgs
+        Inherits MouseEventArgs
+        Public Sub New(button As MouseButtons, clicks As Integer, x As Integer, y As Integer, delta As Integer)
+            MyBase.New(button, clicks, x, y, delta)
+        End Sub
+        Public Property Handled As Boolean
+    End Class
+
     Public Class HyperlinkClickEventArgs
         Inherits EventArgs
         Public Property Link As String
@@ -79,7 +88,6 @@ Namespace DevExpress.Utils
         Public Property UseForeColor As Boolean
         Public Property UseBorderColor As Boolean
         Public Property UseTextOptions As Boolean
-        Public Property UseImage As Boolean
     End Class
 
     Public Class TextOptions

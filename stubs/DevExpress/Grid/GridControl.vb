@@ -1,6 +1,6 @@
 ' Stands in for DevExpress XtraGrid's GridControl: a DataGridView inside shows the visible columns of the main view over DataSource.
 Imports System.ComponentModel
-Imports System.Data
+Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.XtraGrid.Views.Base
 
 Namespace DevExpress.XtraGrid
@@ -44,6 +44,7 @@ Namespace DevExpress.XtraGrid
             AddHandler Grid.CellBeginEdit, Sub(s, e) View?.CheckCanEdit(e, ColumnAt(e.ColumnIndex))
             AddHandler Grid.EditingControlShowing, Sub() View?.OnShownEditor()
             AddHandler Grid.CurrentCellDirtyStateChanged, AddressOf GridDirty
+            AddHandler Grid.CellContentClick, Sub(s, e) If e.RowIndex >= 0 AndAlso Grid.IsCurrentCellInEditMode AndAlso TypeOf Grid.CurrentCell Is DataGridViewCheckBoxCell Then CellEdited(Grid.CurrentCell)
             AddHandler Grid.CellValueChanged, Sub(s, e) If e.RowIndex >= 0 Then View?.OnCellValueChanged(New CellValueChangedEventArgs(e.RowIndex, ColumnAt(e.ColumnIndex), Grid(e.ColumnIndex, e.RowIndex).Value))
             AddHandler Grid.ColumnWidthChanged, AddressOf GridColumnWidthChanged
             AddHandler Grid.DragEnter, Sub(s, e) OnDragEnter(e)
@@ -62,12 +63,31 @@ Namespace DevExpress.XtraGrid
             Return If(index >= 0, TryCast(Grid.Columns(index).Tag, Columns.GridColumn), Nothing)
         End Function
 
-        ' A cell edit is reported as it is typed; a check box commits at once.
+        ' A cell edit is reported as it is typed (to the column's editor item first, which may cancel it);
+        ' a check box, reported when it is clicked, commits at once.
         Private Sub GridDirty(sender As Object, e As EventArgs)
             Dim cell = Grid.CurrentCell
-            If View Is Nothing OrElse cell Is Nothing OrElse Not Grid.IsCurrentCellDirty Then Return
-            View.OnCellValueChanging(New CellValueChangedEventArgs(cell.RowIndex, ColumnAt(cell.ColumnIndex), cell.EditedFormattedValue))
-            If TypeOf cell Is DataGridViewCheckBoxCell Then Grid.CommitEdit(DataGridViewDataErrorContexts.Commit)
+            If cell Is Nothing OrElse Not Grid.IsCurrentCellDirty OrElse TypeOf cell Is DataGridViewCheckBoxCell Then Return
+            CellEdited(cell)
+        End Sub
+
+        Private Sub CellEdited(cell As DataGridViewCell)
+            If View Is Nothing Then Return
+            Dim column = ColumnAt(cell.ColumnIndex)
+            Dim edit = column?.ColumnEdit
+            If edit IsNot Nothing Then
+                Dim changing As New ChangingEventArgs(cell.Value, cell.EditedFormattedValue)
+                edit.RaiseEditValueChanging(Grid, changing)
+                If changing.Cancel Then
+                    Dim check = TryCast(cell, DataGridViewCheckBoxCell)
+                    If check IsNot Nothing Then check.EditingCellFormattedValue = check.FormattedValue
+                    Grid.CancelEdit()
+                    Return
+                End If
+            End If
+            View.OnCellValueChanging(New CellValueChangedEventArgs(cell.RowIndex, column, cell.EditedFormattedValue))
+            If TypeOf cell Is DataGridViewCheckBoxCell Then Grid.EndEdit()
+            edit?.RaiseEditValueChanged(Grid, EventArgs.Empty)
         End Sub
 
         Private Sub GridColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs)
@@ -132,19 +152,10 @@ Namespace DevExpress.XtraGrid
             End Set
         End Property
 
-        ''' <summary>The rows of DataSource/DataMember as a list (a DataTable is seen through its own DataView).</summary>
+        ''' <summary>The rows of DataSource/DataMember as a list (a DataTable is seen through its DataView).</summary>
         Friend Function ResolveList() As IList
-            Dim src = _dataSource
-            If src Is Nothing Then Return Nothing
-            If TypeOf src Is DataSet AndAlso _dataMember <> "" Then src = CType(src, DataSet).Tables(_dataMember)
-            If TypeOf src Is DataTable Then
-                If _ownView Is Nothing OrElse _ownView.Table IsNot src Then _ownView = New DataView(CType(src, DataTable))
-                Return _ownView
-            End If
-            If TypeOf src Is IListSource Then src = CType(src, IListSource).GetList()
-            Return TryCast(src, IList)
+            Return If(_dataSource Is Nothing, Nothing, TryCast(ListBindingHelper.GetList(_dataSource, _dataMember), IList))
         End Function
-        Private _ownView As DataView
 
         Public Sub RefreshDataSource()
             If _mainView IsNot Nothing Then _mainView.RefreshData()

@@ -59,7 +59,7 @@ End Namespace
 Namespace DevExpress.XtraGrid.Views.Grid
 
     Public Class RowClickEventArgs
-        Inherits MouseEventArgs
+        Inherits DXMouseEventArgs
         Public ReadOnly Property RowHandle As Integer
         Public ReadOnly Property HitInfo As GridHitInfo
         Public Sub New(e As MouseEventArgs, hitInfo As GridHitInfo)

@@ -1,6 +1,4 @@
 ' Stands in for DevExpress XtraGrid's GridView and BandedGridView (bands are kept, their columns shown side by side) with their options.
-Imports System.ComponentModel
-Imports System.Data
 Imports DevExpress.Utils
 Imports DevExpress.XtraGrid.Columns
 Imports DevExpress.XtraGrid.Views.Base
@@ -144,11 +142,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Friend Sub GridMouseClick(e As MouseEventArgs)
             Dim hit = CalcHitInfo(e.Location)
             If hit.InRow Then RaiseEvent RowClick(Me, New RowClickEventArgs(e, hit))
-            OnClick(New MouseEventArgs(e.Button, e.Clicks, e.X, e.Y, e.Delta))
+            OnClick(New DXMouseEventArgs(e.Button, e.Clicks, e.X, e.Y, e.Delta))
         End Sub
 
         Friend Sub GridMouseDoubleClick(e As MouseEventArgs)
-            OnDoubleClick(New MouseEventArgs(e.Button, e.Clicks, e.X, e.Y, e.Delta))
+            OnDoubleClick(New DXMouseEventArgs(e.Button, e.Clicks, e.X, e.Y, e.Delta))
         End Sub
 
         ''' <summary>Lets RowCellStyle handlers colour a cell before the inner grid paints it.</summary>

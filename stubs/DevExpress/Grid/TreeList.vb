@@ -98,10 +98,7 @@ Namespace DevExpress.XtraTreeList
         End Property
 
         Private Function List() As IList
-            Dim src = _dataSource
-            If TypeOf src Is DataSet AndAlso _dataMember <> "" Then src = CType(src, DataSet).Tables(_dataMember)
-            If TypeOf src Is IListSource Then src = CType(src, IListSource).GetList()
-            Return TryCast(src, IList)
+            Return If(_dataSource Is Nothing, Nothing, TryCast(ListBindingHelper.GetList(_dataSource, _dataMember), IList))
         End Function
 
         Private Function FieldProperty(fieldName As String) As PropertyDescriptor
@@ -126,8 +123,8 @@ Namespace DevExpress.XtraTreeList
         ''' <summary>Rebuilds every node from the data source, keeping expanded and focused nodes by key.</summary>
         Public Sub RefreshDataSource()
             If _initializing Then Return
-            Dim expanded = New HashSet(Of String)(_allNodes.Where(Function(n) n.Expanded).Select(Function(n) KeyText(n.Key)))
-            Dim focusedKey = If(_focusedNode Is Nothing, Nothing, KeyText(_focusedNode.Key))
+            Dim expanded = New HashSet(Of String)(_allNodes.Where(Function(n) n.Expanded).Select(Function(n) n.Key))
+            Dim focusedKey = _focusedNode?.Key
             _allNodes.Clear()
             Nodes.ClearItems()
             Dim l = List()
@@ -138,7 +135,7 @@ Namespace DevExpress.XtraTreeList
             End If
             Dim byKey As New Dictionary(Of String, TreeListNode)
             For Each n In _allNodes
-                byKey(KeyText(n.Key)) = n
+                byKey(n.Key) = n
             Next
             Dim rootText = KeyText(RootValue)
             For Each n In SortNodes(_allNodes)
@@ -158,7 +155,7 @@ Namespace DevExpress.XtraTreeList
                 For Each n In Nodes
                     Tree.Nodes.Add(BuildTreeNode(n))
                 Next
-                For Each n In _allNodes.Where(Function(x) expanded.Contains(KeyText(x.Key)))
+                For Each n In _allNodes.Where(Function(x) expanded.Contains(x.Key))
                     n.Expanded = True
                 Next
                 Tree.EndUpdate()
@@ -170,7 +167,7 @@ Namespace DevExpress.XtraTreeList
             FocusedNode = If(focus, Nodes.FirstNode)
         End Sub
 
-        Private Shared Function KeyText(value As Object) As String
+        Friend Shared Function KeyText(value As Object) As String
             Return If(value Is Nothing OrElse value Is DBNull.Value, "", Convert.ToString(value, Globalization.CultureInfo.InvariantCulture))
         End Function
 
@@ -236,7 +233,7 @@ Namespace DevExpress.XtraTreeList
         End Function
 
         Public Function FindNodeByKeyID(key As Object) As TreeListNode
-            Return _allNodes.FirstOrDefault(Function(n) KeyText(n.Key) = KeyText(key))
+            Return _allNodes.FirstOrDefault(Function(n) n.Key = KeyText(key))
         End Function
 
         ''' <summary>The node's position among the visible nodes from the top, -1 when it is hidden in a collapsed parent.</summary>
@@ -472,13 +469,11 @@ Namespace DevExpress.XtraTreeList.Nodes
             Me.Id = id
             Me.Record = record
             Nodes = New TreeListNodes(owner, Me)
+            Key = TreeList.KeyText(owner.GetFieldValue(record, owner.KeyFieldName))
         End Sub
 
-        Friend ReadOnly Property Key As Object
-            Get
-                Return TreeList.GetFieldValue(Record, TreeList.KeyFieldName)
-            End Get
-        End Property
+        ''' <summary>The key field's value as text, kept from when the node was built.</summary>
+        Friend ReadOnly Property Key As String
 
         Friend ReadOnly Property Level As Integer
             Get

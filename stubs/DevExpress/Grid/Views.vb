@@ -262,6 +262,16 @@ Namespace DevExpress.XtraGrid.Views.Base
             If FocusedRowHandle < RowCount - 1 Then FocusedRowHandle += 1
         End Sub
 
+        Public Sub MoveFirst()
+            If RowCount > 0 Then FocusedRowHandle = 0
+        End Sub
+
+        Public ReadOnly Property IsLastVisibleRow As Boolean
+            Get
+                Return FocusedRowHandle = RowCount - 1
+            End Get
+        End Property
+
         Public Function GetSelectedRows() As Integer()
             Dim g = ShownGrid()
             If g IsNot Nothing Then
