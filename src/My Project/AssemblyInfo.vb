@@ -7,3 +7,4 @@ Imports System.Runtime.InteropServices
 <Assembly: ComVisible(False)>
 <Assembly: AssemblyVersion("18.0.26.0")>
 <Assembly: AssemblyFileVersion("18.0.26.0")>
+<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("TELTANOR.Tests")>

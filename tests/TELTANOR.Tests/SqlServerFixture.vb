@@ -42,6 +42,11 @@ Public Class SqlServerFixture
         Dim einstellungen = Reflection.Assembly.Load("TELTANOR").GetType("TELTANOR.My.MySettings")
         Dim standard = CType(einstellungen.GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)
         standard("TELTANOR_ConnectionString") = Verbindung
+        ' The designers' data sources find the database by the connection name that the program's app.config holds.
+        Dim verbindungen = ConfigurationManager.ConnectionStrings
+        GetType(ConfigurationElement).GetField("readOnly", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(verbindungen, False)
+        verbindungen.Remove("localhost_TELTANOR_Connection")
+        verbindungen.Add(New ConnectionStringSettings("localhost_TELTANOR_Connection", Verbindung, "System.Data.SqlClient"))
     End Sub
 
     ''' <summary>The test assembly's own folder (xunit may run a shadow copy elsewhere).</summary>

@@ -1,0 +1,86 @@
+Imports System.Reflection
+Imports System.Threading
+Imports System.Windows.Forms
+
+''' <summary>
+''' Runs the program's code on one UI thread with a message loop, as the program itself runs, and answers
+''' the modal dialogs it opens: message boxes with the next queued answer (else their first button), the
+''' program's own dialogs with the next queued handler (else they are cancelled and noted).
+''' </summary>
+Public Module Oberflaeche
+
+    Public ReadOnly Meldungen As New List(Of String)
+    Public ReadOnly Antworten As New Queue(Of DialogResult)
+    Public ReadOnly Dialoge As New Queue(Of Action(Of Form))
+
+    Private _ui As Form
+    Private ReadOnly _bearbeitet As New Dictionary(Of Form, Date)
+
+    Public Sub Ausfuehren(aktion As Action)
+        If _ui Is Nothing Then Starten()
+        Dim fehler As Exception = Nothing
+        _ui.Invoke(Sub()
+                       Try
+                           aktion()
+                       Catch ex As Exception
+                           fehler = ex
+                       End Try
+                   End Sub)
+        If fehler IsNot Nothing Then Throw New Exception(fehler.Message, fehler)
+    End Sub
+
+    ''' <summary>Lets the message loop run for a while (timers, BeginInvoke).</summary>
+    Public Sub Warten(ms As Integer)
+        Dim bis = Date.Now.AddMilliseconds(ms)
+        While Date.Now < bis
+            Application.DoEvents()
+            Thread.Sleep(20)
+        End While
+    End Sub
+
+    Private Sub Starten()
+        Dim bereit As New ManualResetEvent(False)
+        Dim t As New Thread(Sub()
+                                _ui = New Form With {.ShowInTaskbar = False, .Opacity = 0}
+                                Dim h = _ui.Handle
+                                Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+                                AddHandler timer.Tick, AddressOf Antworten_Tick
+                                timer.Start()
+                                bereit.Set()
+                                Application.Run()
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        bereit.WaitOne()
+    End Sub
+
+    Private Sub Antworten_Tick(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Modal OrElse Not f.Visible Then Continue For
+            If _bearbeitet.ContainsKey(f) Then
+                ' A dialog the test answered but that stays open would stop the run: it is noted and closed.
+                If Date.Now > _bearbeitet(f).AddSeconds(20) Then
+                    _bearbeitet(f) = Date.MaxValue.AddDays(-1)
+                    Meldungen.Add("Dialog blieb offen: " & f.GetType().Name)
+                    f.Close()
+                End If
+                Continue For
+            End If
+            _bearbeitet(f) = Date.Now
+            Dim typ = f.GetType()
+            If typ.FullName.EndsWith("MessageBoxForm") Then
+                Meldungen.Add(CStr(typ.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                Dim knoepfe = CType(typ.GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Button())
+                Dim gewuenscht = If(Antworten.Count > 0, Antworten.Dequeue(), knoepfe.First(Function(b) b IsNot Nothing).DialogResult)
+                knoepfe.First(Function(b) b IsNot Nothing AndAlso b.DialogResult = gewuenscht).PerformClick()
+            ElseIf Dialoge.Count > 0 Then
+                Dialoge.Dequeue()(f)
+            Else
+                Meldungen.Add("unerwarteter Dialog: " & typ.Name)
+                f.DialogResult = DialogResult.Cancel
+            End If
+        Next
+    End Sub
+
+End Module

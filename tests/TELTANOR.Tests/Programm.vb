@@ -1,0 +1,75 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports TELTANOR
+
+''' <summary>
+''' Starts the program as it starts itself (frmStart's Load runs the start checks, which end at the licence
+''' check), then goes on behind that check with the steps DBCheckStart takes after a licence that passes,
+''' and signs in through frmLogin and frmMandantwechseln as a user does.
+''' </summary>
+Public Module Programm
+
+    Public ReadOnly Property Start As frmStart
+        Get
+            Return Global.TELTANOR.My.MyProject.Forms.frmStart
+        End Get
+    End Property
+
+    ''' <summary>Anmelden, Anmelden (eigene Praxis) and Lizenzverwaltung enabled right after the start checks.</summary>
+    Public FreiNachDemStart As Boolean()
+
+    ''' <summary>Shows frmStart (on the UI thread) and lets its start checks run; the licence message is answered.</summary>
+    Public Sub Starten()
+        If Start.Visible Then Return
+        Start.Show()
+        Warten(3000)
+        FreiNachDemStart = {Start.BarButtonItemAnmelden.Enabled, Start.BarButtonItemAnmeldenEigenePraxis.Enabled, Start.BarButtonItemLizenzverwaltung.Enabled}
+    End Sub
+
+    ''' <summary>What DBCheckStart does once versionCheck has passed (the licence stand-in never lets it pass).</summary>
+    Public Sub HinterDerLizenz()
+        Starten()
+        Dim f = Start
+        If Feld(Of Object)("AnzeigeArbeitsplatz") IsNot Nothing Then Return
+        f.BarButtonItemAnmelden.Enabled = True
+        f.BarButtonItemAnmeldenEigenePraxis.Enabled = True
+        If Not frmStart.TELTANORServer.ServercheckOK() Then Throw New InvalidOperationException("ServercheckOK")
+        SetzeFeld("AnzeigeArbeitsplatz", New ucArbeitsplatz)
+        SetzeFeld("AnzeigePapierkorb", New ucPapierkorb)
+        SetzeFeld("AnzeigeMandantenListe", New ucMandantenliste)
+        SetzeFeld("AnzeigeBenutzerListe", New ucBenutzerliste)
+        SetzeFeld("AnzeigeRollenListe", New ucRollenliste)
+        SetzeFeld("AnzeigeHandbuch", New ucHanduch)
+        SetzeFeld("AnzeigeArbeitsplatzHandbuch", New ucArbeitsplatzHandbuch)
+        SetzeFeld("AnzeigeEigenePraxisListe", New ucEigenePraxisListe)
+        f.test = New DBBaumUpdate
+        f.BarButtonItemAnmelden.Enabled = True
+        f.BarButtonItemLizenzverwaltung.Enabled = True
+    End Sub
+
+    ''' <summary>Signs in through the ribbon, frmLogin (user, password, Anmelden) and frmMandantwechseln (first entry of each list).</summary>
+    Public Sub Anmelden(Optional mandantenModus As Boolean = False, Optional passwort As String = "init")
+        HinterDerLizenz()
+        Dialoge.Enqueue(Sub(d)
+                            Dim login = CType(d, frmLogin)
+                            login.ComboBoxEditBenutzername.EditValue = 1
+                            login.TextEditPasswort.Text = passwort
+                            login.BtnAnmelden.PerformClick()
+                        End Sub)
+        Dialoge.Enqueue(Sub(d)
+                            Dim wechsel = CType(d, frmMandantwechseln)
+                            wechsel.CheckedComboBoxEdit1.ItemIndex = 0
+                            wechsel.BtnAnmelden.PerformClick()
+                        End Sub)
+        If mandantenModus Then Start.BarButtonItemAnmelden.PerformClick() Else Start.BarButtonItemAnmeldenEigenePraxis.PerformClick()
+    End Sub
+
+    Public Function Feld(Of T)(name As String) As T
+        Return CType(GetType(frmStart).GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(Start), T)
+    End Function
+
+    Private Sub SetzeFeld(name As String, wert As Object)
+        GetType(frmStart).GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).SetValue(Start, wert)
+    End Sub
+
+End Module
