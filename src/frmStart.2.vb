@@ -274,6 +274,7 @@ Partial Public Class frmStart
         With objWindowsWord
 
             .Documents.Open(myAp.DateiPfad)
+            inDBspeichern = True
             ' Protection is removed, and a document that is still read-only is unlocked with the
             ' password, so Kopfdaten_setzen_Word can write the header data.
             objWindowsWord.ActiveDocument.Protect(WdProtectionType.wdNoProtection)
@@ -284,7 +285,7 @@ Partial Public Class frmStart
             meineArbeitshilfenausModulHandbuchIND.Add(myAp)
             .Visible = True
             ' Brings Word in front of this form once it is visible.
-            SetForegroundWindow(.ActiveWindow.Hwnd)
+            If Environment.OSVersion.Platform = PlatformID.Win32NT Then SetForegroundWindow(.ActiveWindow.Hwnd)
         End With
     End Sub
 
@@ -301,13 +302,14 @@ Partial Public Class frmStart
         With objWindowsWord
 
             .Documents.Open(myAp.DateiPfad)
+            inDBspeichern = True
             objWindowsWord.ActiveDocument.Protect(WdProtectionType.wdNoProtection)
             If objWindowsWord.ActiveDocument.ProtectionType = WdProtectionType.wdAllowOnlyReading Then objWindowsWord.ActiveDocument.Unprotect("<DOCUMENT_PASSWORD>")
 
             myAp.Kopfdaten_setzen_Word(objWindowsWord.ActiveDocument)
             meineArbeitshilfenausModulIND.Add(myAp)
             .Visible = True
-            SetForegroundWindow(.ActiveWindow.Hwnd)
+            If Environment.OSVersion.Platform = PlatformID.Win32NT Then SetForegroundWindow(.ActiveWindow.Hwnd)
         End With
     End Sub
 
@@ -323,6 +325,7 @@ Partial Public Class frmStart
         With objWindowsWord
 
             .Documents.Open(myAP.DateiPfad)
+            inDBspeichern = True
             ' Papers of kind "RE" are locked read-only with the document password and get no
             ' header data. All other kinds are unlocked and filled.
             If myAP.Art = "RE" Then
@@ -338,7 +341,7 @@ Partial Public Class frmStart
             objWindowsWord.ActiveWindow.ActivePane.View.ShowAll = False
             meineArbeitshilfenausModul.Add(myAP)
             .Visible = True
-            SetForegroundWindow(.ActiveWindow.Hwnd)
+            If Environment.OSVersion.Platform = PlatformID.Win32NT Then SetForegroundWindow(.ActiveWindow.Hwnd)
         End With
     End Sub
 

@@ -86,6 +86,7 @@ Partial Public Class frmStart
         End If
         With objWindowsWord
             .Documents.Open(myAP.DateiPfad)
+            inDBspeichern = True
             If myAP.Art = "RE" Then
                 objWindowsWord.ActiveDocument.Protect(Microsoft.Office.Interop.Word.WdProtectionType.wdAllowOnlyReading, , "<DOCUMENT_PASSWORD>")
             Else
@@ -95,7 +96,7 @@ Partial Public Class frmStart
             End If
             meineArbeitshilfen.Add(myAP)
             .Visible = True
-            SetForegroundWindow(.ActiveWindow.Hwnd)
+            If Environment.OSVersion.Platform = PlatformID.Win32NT Then SetForegroundWindow(.ActiveWindow.Hwnd)
         End With
     End Sub
 

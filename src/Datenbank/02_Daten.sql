@@ -9,6 +9,7 @@ INSERT INTO [dbo].[User] ([Vorname], [Nachname], [kuerzel], [Passwort], [Email],
 INSERT INTO [dbo].[UserProfile] ([name], [V_Benutzer], [V_Mandanten], [V_Rollen], [V_Handbücher], [K_Fertig], [K_Durchgesehen], [K_Qualitaetssicherung], [K_DatumswerteAendern], [AH_sperren], [Zugang_Eigene_Praxis], [Zugang_Einstellungen], [AH_Uebernahme_altSystem]) VALUES (N'Administrator', 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1)
 INSERT INTO [dbo].[UserProfilMembers] ([profil_id], [user_id]) VALUES (1, 1)
 INSERT INTO [dbo].[UserMdt] ([Id_Mandant], [Id_User]) VALUES (1, 1)
+INSERT INTO [dbo].[Server] ([Name], [Server], [Pass], [aktiv]) VALUES (N'TELTANOR', N'127.0.0.1', 1, 0)
 INSERT INTO [dbo].[UserMdt] ([Id_Mandant], [Id_User]) VALUES (2, 1)
 GO
 

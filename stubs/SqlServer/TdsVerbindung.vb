@@ -32,7 +32,17 @@ Public Class TdsVerbindung
                     Case &H12 : Senden(Prelogin())
                     Case &H10 : Senden(LoginAntwort())
                     Case &H1 : Stapel(n)
-                    Case &H3 : Rpc(n)
+                    Case &H3
+                        Try
+                            Rpc(n)
+                        Catch ex As Exception When TypeOf ex Is ArgumentException OrElse TypeOf ex Is IndexOutOfRangeException
+                            ' A request this stand-in cannot read ends in an error for that request, not for the server.
+                            Console.Error.WriteLine("RPC not understood: " & ex.Message & " " & BitConverter.ToString(n, Math.Max(0, n.Length - 1500)))
+                            Dim w As New Schreiber
+                            Fehler(w, 8016, "RPC request not understood by the SQL Server stand-in: " & ex.Message)
+                            w.Bytes(Done(&HFE, 2, 0, 0))
+                            Senden(w.ToArray())
+                        End Try
                     Case &H6 : Senden(Done(&HFD, &H20, 0, 0))
                     Case &HE : Senden(Done(&HFD, 0, 0, 0)) ' transaction manager: the program uses no transactions
                     Case Else : Exit Do
@@ -77,6 +87,8 @@ Public Class TdsVerbindung
             ms.Write(rumpf, 0, rumpf.Length)
             If (kopf(1) And 1) <> 0 Then Exit Do
         Loop
+        ' status 0x02 (ignore): the client gave up the message part-way (e.g. a value it could not send); it expects no answer
+        If (kopf(1) And 2) <> 0 Then Return Lesen(typ, status)
         Return ms.ToArray()
     End Function
 

@@ -72,10 +72,12 @@ Public Module Oberflaeche
             If typ.FullName.EndsWith("MessageBoxForm") Then
                 Meldungen.Add(CStr(typ.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 Dim knoepfe = CType(typ.GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Button())
-                Dim gewuenscht = If(Antworten.Count > 0, Antworten.Dequeue(), knoepfe.First(Function(b) b IsNot Nothing).DialogResult)
-                knoepfe.First(Function(b) b IsNot Nothing AndAlso b.DialogResult = gewuenscht).PerformClick()
+                ' Mono's message box buttons set the form's DialogResult in their Click, so a queued answer is set there.
+                If Antworten.Count > 0 Then f.DialogResult = Antworten.Dequeue() Else knoepfe.First(Function(b) b IsNot Nothing).PerformClick()
             ElseIf Dialoge.Count > 0 Then
-                Dialoge.Dequeue()(f)
+                ' Posted, so the tick ends first: Mono fires no tick while one runs, and the answer may open further dialogs.
+                Dim antwort = Dialoge.Dequeue()
+                f.BeginInvoke(Sub() antwort(f))
             Else
                 Meldungen.Add("unerwarteter Dialog: " & typ.Name)
                 f.DialogResult = DialogResult.Cancel

@@ -17,6 +17,8 @@ Public Module Programm
 
     ''' <summary>Anmelden, Anmelden (eigene Praxis) and Lizenzverwaltung enabled right after the start checks.</summary>
     Public FreiNachDemStart As Boolean()
+    ''' <summary>The messages the start checks showed (tests may clear Meldungen).</summary>
+    Public MeldungenNachDemStart As List(Of String)
 
     ''' <summary>Shows frmStart (on the UI thread) and lets its start checks run; the licence message is answered.</summary>
     Public Sub Starten()
@@ -24,6 +26,7 @@ Public Module Programm
         Start.Show()
         Warten(3000)
         FreiNachDemStart = {Start.BarButtonItemAnmelden.Enabled, Start.BarButtonItemAnmeldenEigenePraxis.Enabled, Start.BarButtonItemLizenzverwaltung.Enabled}
+        MeldungenNachDemStart = Meldungen.ToList()
     End Sub
 
     ''' <summary>What DBCheckStart does once versionCheck has passed (the licence stand-in never lets it pass).</summary>
@@ -58,10 +61,21 @@ Public Module Programm
                         End Sub)
         Dialoge.Enqueue(Sub(d)
                             Dim wechsel = CType(d, frmMandantwechseln)
+                            wechsel.ComboBoxEditMandantenName.ItemIndex = 0
                             wechsel.CheckedComboBoxEdit1.ItemIndex = 0
                             wechsel.BtnAnmelden.PerformClick()
                         End Sub)
         If mandantenModus Then Start.BarButtonItemAnmelden.PerformClick() Else Start.BarButtonItemAnmeldenEigenePraxis.PerformClick()
+    End Sub
+
+    ''' <summary>Signed in as admin in the given mode: signs out through the ribbon first when signed in in the other one.</summary>
+    Public Sub AngemeldetAls(mandantenModus As Boolean)
+        Dim b = frmStart.angemeldeterBenutzer
+        If b IsNot Nothing AndAlso Benutzer.bereitsAngemeldet(b.BenutzerID) Then
+            If b.EigenePraxisAngemeldet = Not mandantenModus Then Return
+            Start.BarButtonItemAbmelden.PerformClick()
+        End If
+        Anmelden(mandantenModus)
     End Sub
 
     Public Function Feld(Of T)(name As String) As T

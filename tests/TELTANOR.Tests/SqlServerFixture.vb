@@ -23,11 +23,11 @@ Public Class SqlServerFixture
         Dim argumente = $"{port} ""{datei}"" ""{Path.Combine(wurzel, "src", "Datenbank")}"""
         Dim mono = Type.GetType("Mono.Runtime") IsNot Nothing
         Dim info As New ProcessStartInfo(If(mono, "mono", exe), If(mono, $"""{exe}"" ", "") & argumente) With {
-            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .CreateNoWindow = True}
+            .UseShellExecute = False, .CreateNoWindow = True}
         prozess = Process.Start(info)
         Dim bis = DateTime.Now.AddSeconds(60)
         Do
-            If prozess.HasExited Then Throw New InvalidOperationException("SQL Server stand-in ended: " & prozess.StandardError.ReadToEnd())
+            If prozess.HasExited Then Throw New InvalidOperationException("SQL Server stand-in ended with code " & prozess.ExitCode)
             Try
                 Using c As New TcpClient()
                     c.Connect(IPAddress.Loopback, port)

@@ -20,7 +20,7 @@ Public Class SqlServerTests
     Public Sub Top_in_einer_Unterabfrage_und_Plus_auf_Texten()
         Using cn As New SqlConnection(db.Verbindung)
             cn.Open()
-            Assert.Equal("Testmandant", Wert(cn, "select Name from [TELTANOR].[dbo].[Mandant] where ID = (select top 1 ID from Mandant order by Nr desc)"))
+            Assert.Equal("Testmandant", Wert(cn, "select Name from [TELTANOR].[dbo].[Mandant] where ID = (select top 1 ID from Mandant where Kanzlei = 0 order by ID)"))
             Assert.Equal("BILMOG_JAP 1.1. Auftragsannahme", Wert(cn, "select top 1 'BILMOG_' + @m + ' ' + Nummer + ' ' + Name from Baum where Modus = 'BILMOG_' + @m and Dokumente = '1'", New SqlParameter("@m", "JAP")))
         End Using
     End Sub

@@ -289,12 +289,15 @@ Namespace DevExpress.XtraEditors
         Public Event EditValueChanged As EventHandler
         Public Event BeforePopup As EventHandler
         Protected Sub CheckValue()
+            ' Refilling the list (Properties.Items) leaves the value as it is and raises nothing.
+            If _itemsSyncing Then Return
             Dim v = EditValue
             If Object.Equals(v, _lastValue) Then Return
             _lastValue = v
             RaiseEvent EditValueChanged(Me, EventArgs.Empty)
             _properties.RaiseEditValueChanged(Me, EventArgs.Empty)
         End Sub
+        Private _itemsSyncing As Boolean
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)
             CheckValue()
@@ -316,9 +319,11 @@ Namespace DevExpress.XtraEditors
             End If
             If Not Items.Cast(Of Object).SequenceEqual(_properties.Items) Then
                 Dim v = EditValue
+                _itemsSyncing = True
                 Items.Clear()
                 Items.AddRange(_properties.Items.ToArray())
                 If v IsNot Nothing Then EditValue = v
+                _itemsSyncing = False
             End If
         End Sub
     End Class
