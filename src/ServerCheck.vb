@@ -27,7 +27,7 @@ Public Class ServerCheck
     End Property
 
     Private _strConnectionStringServer As String = My.Settings.TELTANOR_ConnectionString
-    Private _strConnectionStringClient As String = My.Settings.TELTANOR_ConnectionString
+    Private _strConnectionStringClient As String = My.Settings.TELTANOR_Client
     Private _strConnectionStringServerAlt As String = My.Settings.TELTANOR_ConnectionString
 
     Public Property ConnectionStringClient As String

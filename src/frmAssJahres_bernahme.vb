@@ -61,7 +61,7 @@ Public Class frmAssJahresübernahme
                 Me.CheckAPTableAdapter.FillByOHB(Me.TELTANORDataSet.CheckAP, MandantenIDJahr, MandantenIDVERGLEICH)
         End Select
 
-        Me.GridControl1.DataSource = Me.CheckAPTableAdapter
+        Me.GridControl1.DataSource = Me.CheckAPBindingSource
 
 
     End Sub

@@ -76,6 +76,17 @@ Partial Public Class frmStart
     End Function
 
     Public Sub openDocument(ByVal myAP As Arbeitspapier) 'OldFS:bkWord
+        ' The workspace grid hands the paper over unwritten; Excel and PDF papers open in their forms.
+        If myAP.DateiPfad Is Nothing Then myAP.schreibeDatei()
+        If myAP.meineDateiArt = Arbeitspapier.DateiArt.Excel Then
+            Dim formular As New frmExcel(myAP, False, myAP.Mandant_Name)
+            formular.Show()
+            Return
+        ElseIf myAP.meineDateiArt = Arbeitspapier.DateiArt.PDF Then
+            Dim formular As New frmPDF(myAP, False, myAP.Mandant_Name)
+            formular.Show()
+            Return
+        End If
         If objWindowsWord Is Nothing Then
             Try
                 objWindowsWord = CreateObject("Word.Application")

@@ -110,9 +110,9 @@ Partial Public Class ucArbeitsplatz
         'von Arbeitspapier
         lngID = Convert.ToInt32(GridView1.GetRowCellValue(_klickedHandle, "ID"))
 
-        Dim ArtID = Convert.ToInt32(GridView1.GetRowCellValue(_relationDetailIndex, "ID"))
+        Dim ArtID = Convert.ToInt32(TryCast(GridView1.GetDetailView(_klickedHandle, 0), GridView).GetRowCellValue(_relationDetailIndex, "ID"))
         ' mit Zugriff auf Arbeitshilfen_ablage  werden relations aufgebaut
-        Dim newab As New Ablage(lngID, frmStart.angemeldeterBenutzer.Kuerzel, True)
+        Dim newab As New Ablage(ArtID, frmStart.angemeldeterBenutzer.Kuerzel, True)
         Dim Dateiname = ""
         ' The filter is built from the stored extension. For example, "PDF" gives "pdf Datei
         ' (*.pdf)|*.pdf".

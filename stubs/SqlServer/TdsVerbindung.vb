@@ -80,6 +80,10 @@ Public Class TdsVerbindung
                 typ = kopf(0)
                 status = kopf(1)
                 erstes = False
+            ElseIf kopf(0) = &H6 Then
+                ' ATTENTION instead of the next packet: the client gave the message up (a value it could not send)
+                typ = kopf(0) : status = kopf(1)
+                ms.SetLength(0)
             End If
             Dim laenge = (CInt(kopf(2)) << 8) Or kopf(3)
             Dim rumpf(laenge - 9) As Byte

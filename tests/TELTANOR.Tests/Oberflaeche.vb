@@ -19,13 +19,29 @@ Public Module Oberflaeche
     Public Sub Ausfuehren(aktion As Action)
         If _ui Is Nothing Then Starten()
         Dim fehler As Exception = Nothing
-        _ui.Invoke(Sub()
-                       Try
-                           aktion()
-                       Catch ex As Exception
-                           fehler = ex
-                       End Try
-                   End Sub)
+        Dim fertig As New ManualResetEvent(False)
+        _ui.BeginInvoke(Sub()
+                            Try
+                                aktion()
+                            Catch ex As Exception
+                                fehler = ex
+                            Finally
+                                ' Answers a test queued but did not use must not answer the next test's dialogs.
+                                Dialoge.Clear()
+                                Antworten.Clear()
+                                fertig.Set()
+                            End Try
+                        End Sub)
+        If Not fertig.WaitOne(TimeSpan.FromMinutes(3)) Then
+            ' A dialog nobody answers would stop the whole run: every open dialog is closed and the test fails.
+            _ui.BeginInvoke(Sub()
+                                For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                    f.Close()
+                                Next
+                            End Sub)
+            fertig.WaitOne(TimeSpan.FromSeconds(30))
+            Throw New TimeoutException("the test's program code did not end within 3 minutes; open dialogs were closed")
+        End If
         If fehler IsNot Nothing Then Throw New Exception(fehler.Message, fehler)
     End Sub
 

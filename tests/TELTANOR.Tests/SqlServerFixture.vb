@@ -16,15 +16,32 @@ Public Class SqlServerFixture
     Private ReadOnly datei As String
 
     Public Sub New()
+        datei = Path.Combine(Path.GetTempPath(), "teltanor-" & Guid.NewGuid().ToString("N") & ".db")
+        Dim port As Integer
+        prozess = StandInStarten(datei, port)
+        Verbindung = $"Data Source=127.0.0.1,{port};Initial Catalog=TELTANOR;User ID=sa;Password=sa;Pooling=false"
+        Dim einstellungen = Reflection.Assembly.Load("TELTANOR").GetType("TELTANOR.My.MySettings")
+        Dim standard = CType(einstellungen.GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)
+        standard("TELTANOR_ConnectionString") = Verbindung
+        ' The designers' data sources find the database by the connection name that the program's app.config holds.
+        Dim verbindungen = ConfigurationManager.ConnectionStrings
+        GetType(ConfigurationElement).GetField("readOnly", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(verbindungen, False)
+        verbindungen.Remove("localhost_TELTANOR_Connection")
+        verbindungen.Add(New ConnectionStringSettings("localhost_TELTANOR_Connection", Verbindung, "System.Data.SqlClient"))
+    End Sub
+
+    ''' <summary>Starts a stand-in on a free port (one whose number does not hold the text ohne) with a fresh database file datei.</summary>
+    Public Shared Function StandInStarten(datei As String, ByRef port As Integer, Optional ohne As String = Nothing) As Process
         Dim wurzel = Repository()
         Dim exe = StandIn(wurzel)
-        Dim port = FreierPort()
-        datei = Path.Combine(Path.GetTempPath(), "teltanor-" & Guid.NewGuid().ToString("N") & ".db")
+        Do
+            port = FreierPort()
+        Loop While ohne IsNot Nothing AndAlso port.ToString().Contains(ohne)
         Dim argumente = $"{port} ""{datei}"" ""{Path.Combine(wurzel, "src", "Datenbank")}"""
         Dim mono = Type.GetType("Mono.Runtime") IsNot Nothing
         Dim info As New ProcessStartInfo(If(mono, "mono", exe), If(mono, $"""{exe}"" ", "") & argumente) With {
             .UseShellExecute = False, .CreateNoWindow = True}
-        prozess = Process.Start(info)
+        Dim prozess = Process.Start(info)
         Dim bis = DateTime.Now.AddSeconds(60)
         Do
             If prozess.HasExited Then Throw New InvalidOperationException("SQL Server stand-in ended with code " & prozess.ExitCode)
@@ -38,16 +55,8 @@ Public Class SqlServerFixture
                 Threading.Thread.Sleep(200)
             End Try
         Loop
-        Verbindung = $"Data Source=127.0.0.1,{port};Initial Catalog=TELTANOR;User ID=sa;Password=sa;Pooling=false"
-        Dim einstellungen = Reflection.Assembly.Load("TELTANOR").GetType("TELTANOR.My.MySettings")
-        Dim standard = CType(einstellungen.GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)
-        standard("TELTANOR_ConnectionString") = Verbindung
-        ' The designers' data sources find the database by the connection name that the program's app.config holds.
-        Dim verbindungen = ConfigurationManager.ConnectionStrings
-        GetType(ConfigurationElement).GetField("readOnly", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(verbindungen, False)
-        verbindungen.Remove("localhost_TELTANOR_Connection")
-        verbindungen.Add(New ConnectionStringSettings("localhost_TELTANOR_Connection", Verbindung, "System.Data.SqlClient"))
-    End Sub
+        Return prozess
+    End Function
 
     ''' <summary>The test assembly's own folder (xunit may run a shadow copy elsewhere).</summary>
     Private Shared Function Ordner() As String

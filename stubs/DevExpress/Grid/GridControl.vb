@@ -12,7 +12,7 @@ Namespace DevExpress.XtraGrid
         Public Const InvalidRowHandle As Integer = Integer.MinValue
         Public Const AutoFilterRowHandle As Integer = Integer.MinValue + 2
 
-        Friend ReadOnly Grid As New DataGridView
+        Friend ReadOnly Grid As DataGridView = New Raster
         Private _dataSource As Object
         Private _dataMember As String = ""
         Private _mainView As BaseView
@@ -52,6 +52,18 @@ Namespace DevExpress.XtraGrid
             AddHandler Grid.DragDrop, Sub(s, e) OnDragDrop(e)
             AddHandler Grid.KeyDown, Sub(s, e) OnKeyDown(e)
         End Sub
+
+        ' The inner grid; a right click on one of several selected rows keeps the selection, as in the grid it stands for.
+        Private Class Raster
+            Inherits DataGridView
+            Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+                Dim auswahl = SelectedRows.Cast(Of DataGridViewRow).ToList()
+                MyBase.OnMouseDown(e)
+                If e.Button = MouseButtons.Right AndAlso auswahl.Count > 1 AndAlso auswahl.Any(Function(r) r.Index = HitTest(e.X, e.Y).RowIndex) Then
+                    auswahl.ForEach(Sub(r) r.Selected = True)
+                End If
+            End Sub
+        End Class
 
         Private ReadOnly Property View As Views.Grid.GridView
             Get
@@ -154,7 +166,13 @@ Namespace DevExpress.XtraGrid
 
         ''' <summary>The rows of DataSource/DataMember as a list (a DataTable is seen through its DataView).</summary>
         Friend Function ResolveList() As IList
-            Return If(_dataSource Is Nothing, Nothing, TryCast(ListBindingHelper.GetList(_dataSource, _dataMember), IList))
+            If _dataSource Is Nothing Then Return Nothing
+            Try
+                Return TryCast(ListBindingHelper.GetList(_dataSource, _dataMember), IList)
+            Catch ex As ArgumentException
+                ' A member the new source does not hold (a table put in place of the designer's data source) binds the source itself.
+                Return TryCast(ListBindingHelper.GetList(_dataSource), IList)
+            End Try
         End Function
 
         Public Sub RefreshDataSource()

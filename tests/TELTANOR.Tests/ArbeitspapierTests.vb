@@ -1,0 +1,385 @@
+' Working papers: opening handbook and client papers in Word, Excel and the PDF viewer, saving them
+' back, export and print, attachments and the 2.8.1.1 risks form, through the workspace's own handlers.
+Imports System.Data.SqlClient
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports ClosedXML.Excel
+Imports DocumentFormat.OpenXml.Packaging
+Imports TELTANOR
+Imports W = DocumentFormat.OpenXml.Wordprocessing
+
+<Collection("SqlServer")>
+Public Class ArbeitspapierTests
+    Private ReadOnly db As SqlServerFixture
+
+    Public Sub New(db As SqlServerFixture)
+        Me.db = db
+    End Sub
+
+#Region "Hilfen"
+    Private Shared ReadOnly Property Arbeitsplatz As ucArbeitsplatz
+        Get
+            Return Feld(Of ucArbeitsplatz)("AnzeigeArbeitsplatz")
+        End Get
+    End Property
+
+    Private Shared ReadOnly Property Mandant As String
+        Get
+            Return frmStart.angemeldeterBenutzer.lastMandant.Name
+        End Get
+    End Property
+
+    Private Shared ReadOnly Property MandantID As Integer
+        Get
+            Return frmStart.angemeldeterBenutzer.lastMandantID
+        End Get
+    End Property
+
+    ''' <summary>Signed in on the client, the audit module (BILMOG_JAP) open in the workspace.</summary>
+    Private Shared Sub ArbeitsplatzOeffnen()
+        AngemeldetAls(True)
+        Start.BarButtonItemBILMOG_JAP.PerformClick()
+        Warten(300)
+    End Sub
+
+    Private Function Sql(Of T)(text As String, ParamArray werte() As Object) As T
+        Using c As New SqlConnection(db.Verbindung)
+            c.Open()
+            Using cmd As New SqlCommand(text, c)
+                For i = 0 To werte.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, werte(i))
+                Next
+                Dim r = cmd.ExecuteScalar()
+                If TypeOf r Is IConvertible AndAlso GetType(T) IsNot GetType(Object) Then r = Convert.ChangeType(r, GetType(T))
+                Return If(r Is Nothing OrElse r Is DBNull.Value, Nothing, CType(r, T))
+            End Using
+        End Using
+    End Function
+
+    Private Function LetzteArbeitshilfe() As Integer
+        Return Sql(Of Integer)("SELECT ISNULL(MAX(ID), 0) FROM Arbeitshilfen")
+    End Function
+
+    ''' <summary>Waits (pumping messages) until a paper newer than nachID is stored for the client.</summary>
+    Private Function NeueArbeitshilfe(nachID As Integer) As Integer
+        For i = 1 To 100
+            Dim id = Sql(Of Integer)("SELECT ISNULL(MAX(ID), 0) FROM Arbeitshilfen WHERE ID > @p0 AND ID_Mandant = @p1", nachID, MandantID)
+            If id > 0 Then Return id
+            Warten(100)
+        Next
+        Return 0
+    End Function
+
+    Private Function Daten(id As Integer) As Byte()
+        Return Sql(Of Byte())("SELECT Daten FROM Arbeitshilfen WHERE ID = @p0", id)
+    End Function
+
+    ''' <summary>A Word paper whose header holds the bookmarks Kopfdaten_setzen_Word fills.</summary>
+    Private Shared Function WordMitKopf(text As String) As Byte()
+        Using ms As New MemoryStream
+            Using wd = WordprocessingDocument.Create(ms, DocumentFormat.OpenXml.WordprocessingDocumentType.Document)
+                wd.AddMainDocumentPart().Document = New W.Document(New W.Body(
+                    New W.Paragraph(New W.BookmarkStart With {.Name = "TELTANORMandant", .Id = "1"}, New W.Run(New W.Text("Mandant")), New W.BookmarkEnd With {.Id = "1"}),
+                    New W.Paragraph(New W.Run(New W.Text(text)))))
+            End Using
+            Return ms.ToArray()
+        End Using
+    End Function
+
+    Private Shared Function WordText(inhalt As Byte()) As String
+        Using ms As New MemoryStream(inhalt), wd = WordprocessingDocument.Open(ms, False)
+            Return wd.MainDocumentPart.Document.Body.InnerText
+        End Using
+    End Function
+
+    ''' <summary>An Excel paper with the defined name TELTANORMandant at B1.</summary>
+    Private Shared Function ExcelMitKopf() As Byte()
+        Using wb As New XLWorkbook, ms As New MemoryStream
+            Dim blatt = wb.AddWorksheet("AP")
+            blatt.Cell("A1").Value = "Mandant:"
+            wb.DefinedNames.Add("TELTANORMandant", blatt.Range("B1"))
+            wb.SaveAs(ms)
+            Return ms.ToArray()
+        End Using
+    End Function
+
+    Private Shared Function ExcelZelle(inhalt As Byte(), zelle As String) As String
+        Using ms As New MemoryStream(inhalt), wb As New XLWorkbook(ms)
+            Return wb.Worksheet(1).Cell(zelle).GetString()
+        End Using
+    End Function
+
+    ''' <summary>Double-clicks the tree node shown with the given name, with the mouse over it.</summary>
+    Private Shared Sub KnotenDoppelklick(name As String)
+        Dim baum = Arbeitsplatz.TreeList1
+        Dim tv = baum.Controls.OfType(Of TreeView).First()
+        tv.ExpandAll()
+        Dim knoten = Alle(tv.Nodes).First(Function(n) n.Nodes.Count = 0 AndAlso n.Text.EndsWith(name))
+        tv.SelectedNode = knoten
+        knoten.EnsureVisible()
+        Cursor.Position = tv.PointToScreen(New Drawing.Point(knoten.Bounds.X + 5, knoten.Bounds.Y + knoten.Bounds.Height \ 2))
+        Warten(100)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tv, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function Alle(knoten As TreeNodeCollection) As IEnumerable(Of TreeNode)
+        Return knoten.Cast(Of TreeNode).SelectMany(Function(n) {n}.Concat(Alle(n.Nodes)))
+    End Function
+
+    Private Shared Function Offen(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T).LastOrDefault()
+    End Function
+
+    ''' <summary>A paper of the client with the columns the program fills when it takes a handbook paper over (Daten Nothing: a report).</summary>
+    Private Function Mandantenpapier(inhalt As Byte(), endung As String, index As String, name As String) As Integer
+        Return Sql(Of Integer)("INSERT INTO Arbeitshilfen (Daten, Dateiname, Modul, Art, Document_Index, Endung, GueltigAb, GueltigBis, Eingespielt, VersionUp, VersionLo, AbschlussJahr, ID_User, ID_Mandant, letzteAenderung, Logo, gesperrt, inPapierkorb, letzteAenderungVon, ausHandbuch, letzteAenderung_AH, GroupCaptionName, SortIndex, Erstelltvon, ErstelltAm, prozent) " &
+                               "VALUES (@p0, @p1, 'BILMOG_JAP', 'AH', @p2, @p3, '2024-01-01', '2099-12-31', GETDATE(), 1, 0, '2024', 1, @p4, GETDATE(), 0, 0, 0, 'admin', '2024', GETDATE(), 'Test', '9999', 'admin', GETDATE(), 0); SELECT SCOPE_IDENTITY()",
+                               If(inhalt, CObj(DBNull.Value)), name, index, endung, MandantID)
+    End Function
+
+    Private Shared Function Zeile(id As Integer) As Integer
+        Dim ap = Arbeitsplatz
+        ap.anzeigeLaden()
+        For h = 0 To ap.GridView1.RowCount - 1
+            If Convert.ToInt32(ap.GridView1.GetRowCellValue(h, "ID")) = id Then Return h
+        Next
+        Throw New InvalidOperationException("Zeile fehlt: " & id)
+    End Function
+
+    ''' <summary>Mouse on the grid at the middle of the row (GridMouseUp with the right button: right click).</summary>
+    Private Shared Sub Maus(methode As String, zeilenHandle As Integer, Optional taste As MouseButtons = MouseButtons.Left)
+        Dim view = Arbeitsplatz.GridView1
+        Dim alle = BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public
+        Dim dgv = CType(view.GetType().GetMethod("ShownGrid", alle).Invoke(view, Nothing), DataGridView)
+        dgv.FirstDisplayedScrollingRowIndex = zeilenHandle
+        Dim r = dgv.GetCellDisplayRectangle(1, zeilenHandle, False)
+        view.GetType().GetMethod(methode, alle).Invoke(view, {New MouseEventArgs(taste, 2, r.X + 3, r.Y + r.Height \ 2, 0)})
+    End Sub
+
+    Private Shared Sub Rechtsklick(zeilenHandle As Integer)
+        Maus("GridMouseUp", zeilenHandle, MouseButtons.Right)
+    End Sub
+    Private Shared Function Knoepfe(c As Control) As IEnumerable(Of Button)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) If(TypeOf x Is Button, {CType(x, Button)}, Knoepfe(x)))
+    End Function
+
+    ''' <summary>Answers Mono's save dialog behind XtraSaveFileDialog1 as a user: file name typed, Save clicked.</summary>
+    Private Shared Sub Speichern(ziel As String)
+        Dim alle = BindingFlags.NonPublic Or BindingFlags.Instance
+        ' Mono's dialog starts on the desktop folder and refuses to save while that is missing.
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
+        Dim dlg = CType(GetType(DevExpress.XtraEditors.XtraSaveFileDialog).GetField("dlg", alle).GetValue(Arbeitsplatz.XtraSaveFileDialog1), FileDialog)
+        CType(GetType(FileDialog).GetField("fileNameComboBox", alle).GetValue(dlg), ComboBox).Text = ziel
+        CType(GetType(FileDialog).GetField("openSaveButton", alle).GetValue(dlg), Button).PerformClick()
+    End Sub
+#End Region
+
+    <Fact>
+    Public Sub Handbuchpapier_Word_oeffnet_aus_dem_Baum_und_landet_mit_Kopfdaten_in_den_Arbeitshilfen()
+        Sql(Of Object)("UPDATE BILMOG_JAP_Handbuch SET Daten = @p0 WHERE Document_Index = '1_1'", WordMitKopf("Vorlage"))
+        Ausfuehren(Sub()
+                       ArbeitsplatzOeffnen()
+                       Dim vorher = LetzteArbeitshilfe()
+                       KnotenDoppelklick("Auftragsannahme")
+                       Dim doc = Start.objWindowsWord.ActiveDocument
+                       Assert.Equal(Mandant, doc.Bookmarks("TELTANORMandant").Range.Text)
+                       doc.Content.InsertAfter(" geändert")
+                       Dialoge.Enqueue(Sub(f) CType(f, frmWordSave).BtnSpeichern.PerformClick())
+                       doc.Save()
+                       Dim neu = NeueArbeitshilfe(vorher)
+                       Assert.NotEqual(0, neu)
+                       Dim text = WordText(Daten(neu))
+                       Assert.Contains(Mandant, text)
+                       Assert.Contains("geändert", text)
+                       doc.Close()
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Handbuchpapier_Excel_oeffnet_in_frmExcel_und_landet_mit_Kopfdaten_in_den_Arbeitshilfen()
+        Sql(Of Object)("UPDATE BILMOG_JAP_Handbuch SET Daten = @p0 WHERE Document_Index = '2_1'", ExcelMitKopf())
+        Ausfuehren(Sub()
+                       ArbeitsplatzOeffnen()
+                       Dim vorher = LetzteArbeitshilfe()
+                       KnotenDoppelklick("Wesentlichkeit")
+                       Dim formular = Offen(Of frmExcel)()
+                       Assert.NotNull(formular)
+                       Dim blatt = formular.SpreadsheetControl1.Document.Worksheets(0)
+                       blatt.Cells("A2").Value = "Wesentlichkeit 1000"
+                       formular.SpreadsheetControl1.Modified = True
+                       formular.Close()
+                       Dim neu = NeueArbeitshilfe(vorher)
+                       Assert.NotEqual(0, neu)
+                       Assert.Equal(Mandant, ExcelZelle(Daten(neu), "B1"))
+                       Assert.Equal("Wesentlichkeit 1000", ExcelZelle(Daten(neu), "A2"))
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Handbuchpapier_PDF_oeffnet_in_frmPDF_und_ungeaendert_wird_nichts_gespeichert()
+        Ausfuehren(Sub()
+                       ArbeitsplatzOeffnen()
+                       Dim vorher = LetzteArbeitshilfe()
+                       KnotenDoppelklick("Prüfungsbericht Vorlage")
+                       Dim formular = Offen(Of frmPDF)()
+                       Assert.NotNull(formular)
+                       Dim pfad = formular.Text
+                       Assert.Contains("Prüfungsbericht Vorlage", pfad)
+                       formular.Close()
+                       Assert.Equal(0, Sql(Of Integer)("SELECT COUNT(*) FROM Arbeitshilfen WHERE ID > @p0", vorher))
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Mandantenpapier_Word_wird_geaendert_und_ueber_DocumentBeforeSave_zurueckgespeichert()
+        Ausfuehren(Sub()
+                       ArbeitsplatzOeffnen()
+                       Dim id = Mandantenpapier(WordMitKopf("Mandantenpapier"), "docx", "3_1", "Bericht Word")
+                       Maus("GridMouseDoubleClick", Zeile(id))
+                       Dim doc = Start.objWindowsWord.ActiveDocument
+                       Assert.Equal(Mandant, doc.Bookmarks("TELTANORMandant").Range.Text)
+                       doc.Content.InsertAfter(" Prüfung erledigt")
+                       Dialoge.Enqueue(Sub(f) CType(f, frmWordSave).BtnSpeichern.PerformClick())
+                       doc.Save()
+                       For i = 1 To 50
+                           If WordText(Daten(id)).Contains("Prüfung erledigt") Then Exit For
+                           Warten(100)
+                       Next
+                       Assert.Contains("Prüfung erledigt", WordText(Daten(id)))
+                       doc.Close()
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Mandantenpapier_Excel_wird_in_frmExcel_geaendert_und_beim_Schliessen_zurueckgespeichert()
+        Ausfuehren(Sub()
+                       ArbeitsplatzOeffnen()
+                       Dim id = Mandantenpapier(ExcelMitKopf(), "xlsx", "3_2", "Bericht Excel")
+                       Maus("GridMouseDoubleClick", Zeile(id))
+                       Dim formular = Offen(Of frmExcel)()
+                       formular.SpreadsheetControl1.Document.Worksheets(0).Cells("A3").Value = "Saldo 42"
+                       formular.SpreadsheetControl1.Modified = True
+                       formular.Close()
+                       Assert.Equal("Saldo 42", ExcelZelle(Daten(id), "A3"))
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Mandantenpapier_PDF_wird_in_frmPDF_beim_Schliessen_zurueckgespeichert_wenn_die_Datei_sich_aenderte()
+        Ausfuehren(Sub()
+                       ArbeitsplatzOeffnen()
+                       Dim pdf = Sql(Of Byte())("SELECT Daten FROM BILMOG_JAP_Handbuch WHERE Document_Index = '2_2'")
+                       Dim id = Mandantenpapier(pdf, "pdf", "3_3", "Bericht PDF")
+                       Maus("GridMouseDoubleClick", Zeile(id))
+                       Dim formular = Offen(Of frmPDF)()
+                       ' The viewer stand-in edits nothing: the user's change is written into the file it shows.
+                       Dim ap = CType(GetType(frmPDF).GetField("_meinArbeitspapier", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(formular), Arbeitspapier)
+                       Dim geaendert = pdf.Concat(Text.Encoding.ASCII.GetBytes("% Kommentar" & vbLf)).ToArray()
+                       File.WriteAllBytes(ap.DateiPfad, geaendert)
+                       File.SetLastWriteTime(ap.DateiPfad, Date.Now.AddMinutes(1))
+                       formular.Close()
+                       Assert.Equal(geaendert, Daten(id))
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Export_eines_282x_Berichts_als_PDF()
+        Dim ziel = Path.Combine(Path.GetTempPath(), "ap_bericht_" & Guid.NewGuid().ToString("N") & ".pdf")
+        Ausfuehren(Sub()
+                       ArbeitsplatzOeffnen()
+                       Dim id = Mandantenpapier(Nothing, "pdf", "2_8_2_1", "Vorraete")
+                       Rechtsklick(Zeile(id))
+                       Dialoge.Enqueue(Sub(f) Speichern(ziel))
+                       Start.BarButtonItemAPExport.PerformClick()
+                   End Sub)
+        Dim inhalt = Text.Encoding.ASCII.GetString(File.ReadAllBytes(ziel))
+        Assert.StartsWith("%PDF", inhalt)
+        Assert.Contains("Vorraete", inhalt)
+    End Sub
+
+    <Fact>
+    Public Sub Drucken_eines_Papiers_ueber_das_Popup()
+        Ausfuehren(Sub()
+                       ArbeitsplatzOeffnen()
+                       Meldungen.Clear()
+                       Dim id = Mandantenpapier(ExcelMitKopf(), "xlsx", "3_5", "Druck Excel")
+                       Rechtsklick(Zeile(id))
+                       Start.BarButtonItemAPPrint.PerformClick()
+                       Warten(200)
+                       Assert.Empty(Meldungen)
+                       Assert.Empty(Application.OpenForms.OfType(Of frmExcel))
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Auswahl_exportieren_schreibt_jedes_Papier_in_den_Ordner()
+        Dim ordner = Path.Combine(Path.GetTempPath(), "ap_auswahl_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(ordner)
+        Dim name = ""
+        Ausfuehren(Sub()
+                       ArbeitsplatzOeffnen()
+                       name = Mandant
+                       Dim a = Mandantenpapier(WordMitKopf("Erstes"), "docx", "4_1", "Auswahl Word")
+                       Dim b = Mandantenpapier(ExcelMitKopf(), "xlsx", "4_2", "Auswahl Excel")
+                       Dim ha = Zeile(a), hb = Zeile(b)
+                       Dim view = Arbeitsplatz.GridView1
+                       view.ClearSelection()
+                       view.SelectRow(ha)
+                       view.SelectRow(hb)
+                       Rechtsklick(hb)
+                       Arbeitsplatz.XtraFolderBrowserDialog1.SelectedPath = ordner
+                       Dialoge.Enqueue(Sub(f) f.DialogResult = DialogResult.OK)
+                       Start.BarButtonItem43.PerformClick()
+                   End Sub)
+        Dim dateien = Directory.GetFiles(ordner).Select(Function(d) Path.GetFileName(d)).OrderBy(Function(d) d).ToArray()
+        Assert.Equal({"4.1 Auswahl Word.docx", "4.2 Auswahl Excel.xlsx"}, dateien)
+        Assert.Equal(name, ExcelZelle(File.ReadAllBytes(Path.Combine(ordner, "4.2 Auswahl Excel.xlsx")), "B1"))
+    End Sub
+
+    <Fact>
+    Public Sub Risiken_2811_speichert_das_Papier_des_Mandanten()
+        Ausfuehren(Sub()
+                       AngemeldetAls(True)
+                       If Sql(Of Integer)("SELECT COUNT(*) FROM Baum WHERE Modus = 'BILMOG_JAP' AND Name = N'Risiken 2811'") = 0 Then
+                           Dim hb = Sql(Of Integer)("INSERT INTO BILMOG_JAP_Handbuch (Dateiname, Modul, Art, Document_Index, Endung, name, STD, GueltigAb, GueltigBis, Eingespielt, letzteAenderung, VersionUp, VersionLo, Logo, Vorgaenger) " &
+                                                    "VALUES (N'2.8.1.1 Risiken', 'BILMOG_JAP', 'AH', '2_8_1_1', 'pdf', N'Risiken', 1, '2024-01-01', '2099-12-31', GETDATE(), GETDATE(), 1, 0, 0, 0); SELECT SCOPE_IDENTITY()")
+                           Sql(Of Object)("INSERT INTO Baum (ID_Index, ID_Parent, SuchIndex, Nummer, Name, Jahr, Icon, Modus, Dokumente, Sortindex, ROOT_Name, AktualisiertAm, istSTD, istSichtbar) " &
+                                          "VALUES (90, 3, '2_8_1_1', '2.8.1.1.', N'Risiken 2811', 2024, 6, 'BILMOG_JAP', @p0, '0002.0090...Risiken', N'Handbuch Jahresabschlussprüfung', GETDATE(), 1, 1)", hb.ToString)
+                       End If
+                       Start.BarButtonItemBILMOG_JAP.PerformClick()
+                       Warten(300)
+                       Dim vorher = LetzteArbeitshilfe()
+                       Dialoge.Enqueue(Sub(f)
+                                           Dim risiken = CType(f, frmRisikostrategieRisiken)
+                                           risiken.BarButtonItemSpeichern.PerformClick()
+                                           risiken.Close()
+                                       End Sub)
+                       KnotenDoppelklick("Risiken 2811")
+                       Dim neu = NeueArbeitshilfe(vorher)
+                       Assert.NotEqual(0, neu)
+                       Assert.Equal("2_8_1_1", Sql(Of String)("SELECT Document_Index FROM Arbeitshilfen WHERE ID = @p0", neu))
+                   End Sub)
+    End Sub
+
+    ''' <summary>Issue 6: the Excel host stand-in with the program's own header code.</summary>
+    <Fact>
+    Public Sub Kopfdaten_setzen_Excel_schreibt_den_Kopf_in_die_Arbeitsmappe_im_Excel_Stand_in()
+        Dim datei = Path.Combine(Path.GetTempPath(), "ap_kopf_" & Guid.NewGuid().ToString("N") & ".xlsx")
+        File.WriteAllBytes(datei, ExcelMitKopf())
+        Dim name = ""
+        Ausfuehren(Sub()
+                       AngemeldetAls(True)
+                       name = Mandant
+                       Dim id = Mandantenpapier(ExcelMitKopf(), "xlsx", "6_1", "Kopf Excel")
+                       Dim ap As New Arbeitspapier(id.ToString, frmStart.angemeldeterBenutzer)
+                       Dim excel = CreateObject("Excel.Application")
+                       Dim mappe As Microsoft.Office.Interop.Excel.Workbook = excel.Workbooks.Open(datei)
+                       ap.Kopfdaten_setzen_Excel(mappe)
+                       mappe.Save()
+                       mappe.Close()
+                   End Sub)
+        Assert.Equal(name, ExcelZelle(File.ReadAllBytes(datei), "B1"))
+    End Sub
+
+End Class
