@@ -55,6 +55,8 @@ Public Module Oberflaeche
     End Sub
 
     Private Sub Starten()
+        ' Mono's file dialogs start on the user's desktop folder and refuse to save while it is missing.
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         Dim bereit As New ManualResetEvent(False)
         Dim t As New Thread(Sub()
                                 _ui = New Form With {.ShowInTaskbar = False, .Opacity = 0}
@@ -72,6 +74,10 @@ Public Module Oberflaeche
     End Sub
 
     Private Sub Antworten_Tick(sender As Object, e As EventArgs)
+        ' A dialog form that was closed or hidden may be shown again (Mono reuses a file dialog's form): it is new then.
+        For Each weg In _bearbeitet.Keys.Where(Function(x) x.IsDisposed OrElse Not x.Visible).ToList()
+            _bearbeitet.Remove(weg)
+        Next
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Modal OrElse Not f.Visible Then Continue For
             If _bearbeitet.ContainsKey(f) Then

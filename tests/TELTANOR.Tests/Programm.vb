@@ -61,7 +61,8 @@ Public Module Programm
                         End Sub)
         Dialoge.Enqueue(Sub(d)
                             Dim wechsel = CType(d, frmMandantwechseln)
-                            wechsel.ComboBoxEditMandantenName.ItemIndex = 0
+                            ' the seeded client (tests add clients of their own), or the first practice row
+                            If mandantenModus Then wechsel.ComboBoxEditMandantenName.EditValue = "Testmandant (1)" Else wechsel.ComboBoxEditMandantenName.ItemIndex = 0
                             wechsel.CheckedComboBoxEdit1.ItemIndex = 0
                             wechsel.BtnAnmelden.PerformClick()
                         End Sub)
