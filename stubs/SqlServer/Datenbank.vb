@@ -288,9 +288,9 @@ Public Class Datenbank
                     Else
                         sp.Tag = decl(c)
                     End If
-                    ' an expression without alias has no name in SQL Server
+                    ' an expression without alias has no name in SQL Server; a column named [1] keeps its name
                     sp.Name = r.GetName(c)
-                    If Regex.IsMatch(sp.Name, "[('""|+*/]|^[\d.]+$|^NULL$", RegexOptions.IgnoreCase) Then sp.Name = ""
+                    If Regex.IsMatch(sp.Name, "[('""|+*/]|^NULL$", RegexOptions.IgnoreCase) OrElse (decl(c) = "" AndAlso Regex.IsMatch(sp.Name, "^[\d.]+$")) Then sp.Name = ""
                     e.Spalten.Add(sp)
                 Next
             End Using

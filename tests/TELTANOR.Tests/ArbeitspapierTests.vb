@@ -382,4 +382,88 @@ Public Class ArbeitspapierTests
         Assert.Equal(name, ExcelZelle(File.ReadAllBytes(datei), "B1"))
     End Sub
 
+    <Fact>
+    Public Sub Export_eines_Word_Papiers_ueber_das_Popup_mit_Kopfdaten()
+        Dim ziel = Path.Combine(Path.GetTempPath(), "ap_export_" & Guid.NewGuid().ToString("N") & ".docx")
+        Dim name = ""
+        Ausfuehren(Sub()
+                       ArbeitsplatzOeffnen()
+                       name = Mandant
+                       Dim id = Mandantenpapier(WordMitKopf("Exportiert"), "docx", "7_1", "Export Word")
+                       Rechtsklick(Zeile(id))
+                       Dialoge.Enqueue(Sub(f) Speichern(ziel))
+                       Start.BarButtonItemAPExport.PerformClick()
+                   End Sub)
+        Assert.Equal(name & "Exportiert", WordText(File.ReadAllBytes(ziel)))
+    End Sub
+
+    <Fact>
+    Public Sub Anhang_Word_oeffnet_ueber_das_Anhang_Popup_in_frmWord()
+        Dim ordner = Path.Combine(Path.GetTempPath(), "ap_anhang_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(ordner)
+        Dim anhang = Path.Combine(ordner, "Anlage Bericht.docx")
+        File.WriteAllBytes(anhang, WordMitKopf("Inhalt der Anlage"))
+        Ausfuehren(Sub()
+                       ArbeitsplatzOeffnen()
+                       Dim id = Mandantenpapier(WordMitKopf("Mit Anlage"), "docx", "7_2", "Mit Anlage")
+                       ' dragged from the desktop onto the paper's row
+                       Dim dgv = CType(Arbeitsplatz.GridControlArbeitshilfe.Controls(0), DataGridView)
+                       Dim h = Zeile(id)
+                       dgv.FirstDisplayedScrollingRowIndex = h
+                       Dim r = dgv.GetRowDisplayRectangle(h, True)
+                       Dim s = dgv.PointToScreen(New Drawing.Point(r.X + 20, r.Y + r.Height \ 2))
+                       Dim ziehen As New DragEventArgs(New DataObject(DataFormats.FileDrop, {anhang}), 0, s.X, s.Y, DragDropEffects.All, DragDropEffects.None)
+                       For Each m In {"OnDragEnter", "OnDragOver", "OnDragDrop"}
+                           GetType(Control).GetMethod(m, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(dgv, {ziehen})
+                       Next
+                       ' the grid stand-in shows no detail rows: the attachment's right click is raised as the grid reports it
+                       Dim detail = CType(Arbeitsplatz.GridView1.GetDetailView(Zeile(id), 0), DevExpress.XtraGrid.Views.Grid.GridView)
+                       Dim treffer As New DevExpress.XtraGrid.Views.Grid.ViewInfo.GridHitInfo With {.RowHandle = 0, .InRow = True, .InRowCell = True}
+                       For Each ereignis In {"RowClick", "PopupMenuShowing"}
+                           Dim e As EventArgs = If(ereignis = "RowClick", New DevExpress.XtraGrid.Views.Grid.RowClickEventArgs(New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0), treffer),
+                                                   New DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs(treffer, DevExpress.XtraGrid.Views.Grid.GridMenuType.Row, Drawing.Point.Empty))
+                           CType(GetType(DevExpress.XtraGrid.Views.Grid.GridView).GetField(ereignis & "Event", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(detail), [Delegate]).DynamicInvoke(detail, e)
+                       Next
+                       Start.BarButtonItemAnhangOpen.PerformClick()
+                       Dim formular = Offen(Of frmWord)()
+                       Assert.True(formular IsNot Nothing AndAlso formular.Visible)
+                       Assert.Equal("Anlage Bericht.docx (Schreibgeschützt)", formular.Text)
+                       Dim word = CType(GetType(frmWord).GetField("_wordApp", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(formular), Microsoft.Office.Interop.Word.Application)
+                       Dim doc = word.Documents(1)
+                       Assert.EndsWith("_Anlage Bericht.docx", doc.FullName)
+                       Assert.Contains("Inhalt der Anlage", doc.Content.Text)
+                       formular.Close()
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Auswahl_drucken_ueber_den_Druckdialog()
+        Ausfuehren(Sub()
+                       ArbeitsplatzOeffnen()
+                       Dim pdf = Sql(Of Byte())("SELECT Daten FROM BILMOG_JAP_Handbuch WHERE Document_Index = '2_2'")
+                       Dim ids = {Mandantenpapier(WordMitKopf("Druck"), "docx", "7_3", "Auswahldruck Word"), Mandantenpapier(ExcelMitKopf(), "xlsx", "7_4", "Auswahldruck Excel"), Mandantenpapier(pdf, "pdf", "7_5", "Auswahldruck PDF")}
+                       Dim zeilen = ids.Select(Function(id) Zeile(id)).ToArray()
+                       Dim view = Arbeitsplatz.GridView1
+                       view.ClearSelection()
+                       For Each h In zeilen
+                           view.SelectRow(h)
+                       Next
+                       Rechtsklick(zeilen(2))
+                       Meldungen.Clear()
+                       Dim drucker As String = Nothing
+                       ' Mono's print dialog opens without an installed printer as well; OK is clicked
+                       Dialoge.Enqueue(Sub(f)
+                                           drucker = f.Text
+                                           CType(f.AcceptButton, Button).PerformClick()
+                                       End Sub)
+                       Start.BarButtonItem42.PerformClick()
+                       Assert.Equal("Print", drucker)
+                       Assert.Empty(Meldungen)
+                       Assert.Empty(Application.OpenForms.OfType(Of frmExcel))
+                       ' the Excel paper is printed with its header; the Word paper's file and printed copy are removed
+                       Assert.Equal(Mandant, ExcelZelle(File.ReadAllBytes(Directory.GetFiles(modFunction.QSSUSERpathTemp, "Auswahldruck Excel.xlsx", SearchOption.AllDirectories).OrderBy(Function(d) File.GetLastWriteTime(d)).Last()), "B1"))
+                       Assert.Empty(Directory.GetFiles(modFunction.QSSUSERpathTemp, "*Auswahldruck Word*", SearchOption.AllDirectories))
+                   End Sub)
+    End Sub
+
 End Class
