@@ -883,7 +883,7 @@ Public Class ArbeitspapierModul
             Exit Sub
         End If
         If _Daten.CanSeek Then _Daten.Position = 0
-        Using myFileStream As New System.IO.FileStream(Ordner & "" & RemoveInvalidChars(_Dateiname) & "." & _Endung, IO.FileMode.Create, IO.FileAccess.Write)
+        Using myFileStream As New System.IO.FileStream(Ordner & "\" & RemoveInvalidChars(_Dateiname) & "." & _Endung, IO.FileMode.Create, IO.FileAccess.Write)
             _Daten.CopyTo(myFileStream)
         End Using
     End Sub
