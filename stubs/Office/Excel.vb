@@ -2,6 +2,7 @@
 ' and pictures as TELTANOR drives them; cells, names and pictures live in the .xlsx through ClosedXML.
 ' CreateObject("Excel.Application") finds the class through its ProgId.
 Imports System.IO
+Imports Microsoft.Office.Core
 Imports System.Runtime.InteropServices
 Imports ClosedXML.Excel
 
@@ -111,20 +112,16 @@ Namespace Microsoft.Office.Interop.Excel
             AktivesBlatt = If(Mappe.Worksheets.FirstOrDefault(Function(w) w.TabActive), Mappe.Worksheet(1))
         End Sub
 
-        ''' <summary>Excel accepts \ and / alike; on this machine the file is found with the local separator.</summary>
-        Friend Shared Function DateiPfad(name As String) As String
-            Return name.Replace("\"c, System.IO.Path.DirectorySeparatorChar).Replace("/"c, System.IO.Path.DirectorySeparatorChar)
-        End Function
 
         Public ReadOnly Property Name As String
             Get
-                Return FullName.Substring(FullName.LastIndexOfAny({"\"c, "/"c}) + 1)
+                Return DateiName(FullName)
             End Get
         End Property
 
         Public ReadOnly Property Path As String
             Get
-                Return FullName.Substring(0, Math.Max(0, FullName.LastIndexOfAny({"\"c, "/"c})))
+                Return Ordner(FullName)
             End Get
         End Property
 
@@ -464,7 +461,7 @@ Namespace Microsoft.Office.Interop.Excel
         End Property
 
         Public Function Insert(Filename As String, Optional Converter As Object = Nothing) As Picture
-            Dim p = _ws.Blatt.AddPicture(Workbook.DateiPfad(Filename))
+            Dim p = _ws.Blatt.AddPicture(DateiPfad(Filename))
             Dim sel = TryCast(_ws.Application.Selection, Range)
             If sel IsNot Nothing AndAlso sel.Worksheet.Blatt Is _ws.Blatt Then
                 Dim z = sel.Bereich.FirstCell().Address

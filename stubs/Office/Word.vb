@@ -1,6 +1,7 @@
 ' Stand-in for Microsoft Word (a host): Application, Documents and Document as TELTANOR drives them,
 ' early- and late-bound; CreateObject("Word.Application") finds the class through its ProgId.
 Imports System.IO
+Imports Microsoft.Office.Core
 Imports System.Runtime.InteropServices
 Imports System.Xml.Linq
 Imports DocumentFormat.OpenXml.Packaging
@@ -173,20 +174,16 @@ Namespace Microsoft.Office.Interop.Word
             Return {".docx", ".docm", ".dotx", ".dotm"}.Contains(System.IO.Path.GetExtension(DateiPfad(FullName)).ToLowerInvariant())
         End Function
 
-        ''' <summary>Word accepts \ and / alike; on this machine the file is found with the local separator.</summary>
-        Friend Shared Function DateiPfad(name As String) As String
-            Return name.Replace("\"c, System.IO.Path.DirectorySeparatorChar).Replace("/"c, System.IO.Path.DirectorySeparatorChar)
-        End Function
 
         Public ReadOnly Property Name As String
             Get
-                Return FullName.Substring(FullName.LastIndexOfAny({"\"c, "/"c}) + 1)
+                Return DateiName(FullName)
             End Get
         End Property
 
         Public ReadOnly Property Path As String
             Get
-                Return FullName.Substring(0, Math.Max(0, FullName.LastIndexOfAny({"\"c, "/"c})))
+                Return Ordner(FullName)
             End Get
         End Property
 
@@ -508,7 +505,7 @@ Namespace Microsoft.Office.Interop.Word
         End Property
 
         Public Function AddPicture(FileName As String, Optional LinkToFile As Object = Nothing, Optional SaveWithDocument As Object = Nothing, Optional Range As Object = Nothing) As InlineShape
-            If Not File.Exists(Document.DateiPfad(FileName)) Then Throw New COMException("Die Datei konnte nicht gefunden werden: " & FileName)
+            If Not File.Exists(DateiPfad(FileName)) Then Throw New COMException("Die Datei konnte nicht gefunden werden: " & FileName)
             Dim s As New InlineShape With {.FileName = FileName, .Range = TryCast(Range, Range)}
             _liste.Add(s)
             Return s
