@@ -44,17 +44,9 @@ Public Class ArbeitspapierTests
     End Sub
 
     Private Function Sql(Of T)(text As String, ParamArray werte() As Object) As T
-        Using c As New SqlConnection(db.Verbindung)
-            c.Open()
-            Using cmd As New SqlCommand(text, c)
-                For i = 0 To werte.Length - 1
-                    cmd.Parameters.AddWithValue("@p" & i, werte(i))
-                Next
-                Dim r = cmd.ExecuteScalar()
-                If TypeOf r Is IConvertible AndAlso GetType(T) IsNot GetType(Object) Then r = Convert.ChangeType(r, GetType(T))
-                Return If(r Is Nothing OrElse r Is DBNull.Value, Nothing, CType(r, T))
-            End Using
-        End Using
+        Dim r = db.Wert(text, werte)
+        If TypeOf r Is IConvertible AndAlso GetType(T) IsNot GetType(Object) Then r = Convert.ChangeType(r, GetType(T))
+        Return If(r Is Nothing OrElse r Is DBNull.Value, Nothing, CType(r, T))
     End Function
 
     Private Function LetzteArbeitshilfe() As Integer

@@ -21,15 +21,6 @@ Public Class ArbeitsplatzTests
         End Get
     End Property
 
-    Private Function Wert(sql As String, ParamArray p() As Object) As Object
-        Using c As New SqlConnection(db.Verbindung), cmd As New SqlCommand(sql, c)
-            For i = 0 To p.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, p(i))
-            Next
-            c.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
 
     ''' <summary>Signed in on the client, the JAP module opened through its ribbon button.</summary>
     Private Shared Sub ImModulJAP()
@@ -145,14 +136,14 @@ Public Class ArbeitsplatzTests
                             d.BtnAnmelden.PerformClick()
                         End Sub)
         Start.BarButtonItem57.PerformClick()
-        Dim id = CInt(Wert("select max(ID) from Arbeitshilfen where Dateiname=@p0 and ID_Mandant=2", name))
+        Dim id = CInt(db.Wert("select max(ID) from Arbeitshilfen where Dateiname=@p0 and ID_Mandant=2", name))
         AP.anzeigeLaden()
         Return id
     End Function
 
     <Fact>
     Public Sub Baum_und_Liste_laden_fuer_Modul_und_Jahr_und_Jahreswechsel_laedt_neu()
-        Wert("insert into Baum (ID_Index, ID_Parent, SuchIndex, Nummer, Name, Jahr, Icon, Modus, Dokumente, Sortindex, ROOT_Name, istSTD, istSichtbar) values " &
+        db.Wert("insert into Baum (ID_Index, ID_Parent, SuchIndex, Nummer, Name, Jahr, Icon, Modus, Dokumente, Sortindex, ROOT_Name, istSTD, istSichtbar) values " &
              "(1, 0, '0', '', 'Jahresabschlussprüfung 2023', 2023, 0, 'BILMOG_JAP', '0', '0000', 'Handbuch Jahresabschlussprüfung', 1, 1), " &
              "(2, 1, '0', '1.', 'Planung 2023', 2023, 0, 'BILMOG_JAP', '0', '0001', 'Handbuch Jahresabschlussprüfung', 1, 1)")
         Try
@@ -162,7 +153,7 @@ Public Class ArbeitsplatzTests
                            ImModulJAP()
                            Assert.Equal("BILMOG_JAP", frmStart.angemeldeterBenutzer.lastModul)
                            Assert.Equal("2024", AP.ComboBoxEditJahr.Text)
-                           Assert.Equal(CInt(Wert("select count(*) from Baum where Modus='BILMOG_JAP' and Jahr=2024")), AP.TELTANORDataSet.Baum.Rows.Count)
+                           Assert.Equal(CInt(db.Wert("select count(*) from Baum where Modus='BILMOG_JAP' and Jahr=2024")), AP.TELTANORDataSet.Baum.Rows.Count)
                            Assert.Equal("Jahresabschlussprüfung", CStr(AP.TreeList1.Nodes(0).GetValue("Name")))
                            Dim id = PapierImportieren("Liste laden")
                            Assert.Equal("Liste laden", CStr(AP.GridView1.GetRowCellValue(Zeile(id), "Dateiname")))
@@ -174,7 +165,7 @@ Public Class ArbeitsplatzTests
                            Assert.Equal("Jahresabschlussprüfung", CStr(AP.TreeList1.Nodes(0).GetValue("Name")))
                        End Sub)
         Finally
-            Wert("delete from Baum where Jahr=2023 and Modus='BILMOG_JAP'")
+            db.Wert("delete from Baum where Jahr=2023 and Modus='BILMOG_JAP'")
         End Try
     End Sub
 
@@ -208,7 +199,7 @@ Public Class ArbeitsplatzTests
                        DateienFallenLassen(baum, Punkt(Knoten("Risikobeurteilung")), pfad)
                        ' the tree's drag-and-drop behaviour asks "Copy?" afterwards as well
                        Assert.Equal("Datei erfolgreich importiert!", Meldungen(0))
-                       Assert.Equal("WI|2|DOCX|BILMOG_JAP", CStr(Wert("select Art + '|' + Document_Index + '|' + Endung + '|' + Modul from Arbeitshilfen where Dateiname='Gezogene Vorlage' and ID_Mandant=2")))
+                       Assert.Equal("WI|2|DOCX|BILMOG_JAP", CStr(db.Wert("select Art + '|' + Document_Index + '|' + Endung + '|' + Modul from Arbeitshilfen where Dateiname='Gezogene Vorlage' and ID_Mandant=2")))
                        ' the temporary copy beside the file is gone again
                        Assert.Equal({pfad}, Directory.GetFiles(Path.GetDirectoryName(pfad)))
                        Warten(1500)
@@ -224,7 +215,7 @@ Public Class ArbeitsplatzTests
                        Dim pfad = Datei("Notiz.txt", "Text")
                        DateienFallenLassen(AP.TreeList1.Controls(0), Punkt(Knoten("Risikobeurteilung")), pfad)
                        Assert.Equal("Dateiformat wird nicht unterstützt.", Meldungen(0))
-                       Assert.Equal(0, CInt(Wert("select count(*) from Arbeitshilfen where Dateiname='Notiz'")))
+                       Assert.Equal(0, CInt(db.Wert("select count(*) from Arbeitshilfen where Dateiname='Notiz'")))
                    End Sub)
     End Sub
 
@@ -243,7 +234,7 @@ Public Class ArbeitsplatzTests
                                        End Sub)
                        Start.BarButtonItemRename.PerformClick()
                        Assert.Empty(Meldungen)
-                       Assert.Equal("Neuer Name", Wert("select Dateiname from Arbeitshilfen where ID=@p0", id))
+                       Assert.Equal("Neuer Name", db.Wert("select Dateiname from Arbeitshilfen where ID=@p0", id))
                        Assert.Equal("Neuer Name", AP.GridView1.GetRowCellValue(Zeile(id), "Dateiname"))
                    End Sub)
     End Sub
@@ -263,7 +254,7 @@ Public Class ArbeitsplatzTests
                                        End Sub)
                        Start.BarButtonItemRename.PerformClick()
                        Assert.Equal({"Kein regulärer Dateiname. Bitte überprüfen Sie die verwendeten Zeichen."}, Meldungen)
-                       Assert.Equal("Bleibt", Wert("select Dateiname from Arbeitshilfen where ID=@p0", id))
+                       Assert.Equal("Bleibt", db.Wert("select Dateiname from Arbeitshilfen where ID=@p0", id))
                    End Sub)
     End Sub
 
@@ -279,7 +270,7 @@ Public Class ArbeitsplatzTests
                                            d.BtnAnmelden.PerformClick()
                                        End Sub)
                        Start.BarButtonItem47.PerformClick()
-                       Assert.Equal("Bitte noch prüfen", Wert("select Kommentar from Arbeitshilfen where ID=@p0", id))
+                       Assert.Equal("Bitte noch prüfen", db.Wert("select Kommentar from Arbeitshilfen where ID=@p0", id))
                        Assert.Equal("Bitte noch prüfen", AP.GridView1.GetRowCellValue(Zeile(id), "Kommentar"))
                    End Sub)
     End Sub
@@ -297,7 +288,7 @@ Public Class ArbeitsplatzTests
                        RechtsklickAufPapier(id)
                        Start.BarButtonItemAPQ.PerformClick()
                        Assert.Empty(Meldungen)
-                       Assert.Equal("admin|admin|admin|100", Wert("select FreigabeVon + '|' + DurchgesehenVon + '|' + QSVon + '|' + cast(prozent as varchar) from Arbeitshilfen where ID=@p0 and FreigabeAM is not null and DurchgesehenAm is not null and QSAm is not null", id))
+                       Assert.Equal("admin|admin|admin|100", db.Wert("select FreigabeVon + '|' + DurchgesehenVon + '|' + QSVon + '|' + cast(prozent as varchar) from Arbeitshilfen where ID=@p0 and FreigabeAM is not null and DurchgesehenAm is not null and QSAm is not null", id))
                        Dim h = Zeile(id)
                        Assert.Equal({True, True, True}, {"F", "D", "Q"}.Select(Function(f) CBool(AP.GridView1.GetRowCellValue(h, f))).ToArray())
                    End Sub)
@@ -312,7 +303,7 @@ Public Class ArbeitsplatzTests
                        RechtsklickAufPapier(id)
                        Start.BarButtonItemAPD.PerformClick()
                        Assert.Equal({"Durchsicht kann nur bei fertiggestellten Arbeitspapieren gesetzt werden."}, Meldungen)
-                       Assert.Equal("", Wert("select DurchgesehenVon from Arbeitshilfen where ID=@p0", id))
+                       Assert.Equal("", db.Wert("select DurchgesehenVon from Arbeitshilfen where ID=@p0", id))
                    End Sub)
     End Sub
 
@@ -332,7 +323,7 @@ Public Class ArbeitsplatzTests
                        Next
                        Assert.Empty(Meldungen)
                        For Each id In ids
-                           Assert.Equal("admin|admin|admin", Wert("select FreigabeVon + '|' + DurchgesehenVon + '|' + QSVon from Arbeitshilfen where ID=@p0", id))
+                           Assert.Equal("admin|admin|admin", db.Wert("select FreigabeVon + '|' + DurchgesehenVon + '|' + QSVon from Arbeitshilfen where ID=@p0", id))
                        Next
                    End Sub)
     End Sub
@@ -352,7 +343,7 @@ Public Class ArbeitsplatzTests
                                            d.BtnAnmelden.PerformClick()
                                        End Sub)
                        Start.BarButtonItem30.PerformClick()
-                       Assert.Equal("admin|15.03.2024|admin|20.03.2024||100", Wert("select FreigabeVon + '|' + convert(varchar, FreigabeAM, 104) + '|' + DurchgesehenVon + '|' + convert(varchar, DurchgesehenAm, 104) + '|' + QSVon + '|' + cast(prozent as varchar) from Arbeitshilfen where ID=@p0 and QSAm is null", id))
+                       Assert.Equal("admin|15.03.2024|admin|20.03.2024||100", db.Wert("select FreigabeVon + '|' + convert(varchar, FreigabeAM, 104) + '|' + DurchgesehenVon + '|' + convert(varchar, DurchgesehenAm, 104) + '|' + QSVon + '|' + cast(prozent as varchar) from Arbeitshilfen where ID=@p0 and QSAm is null", id))
                    End Sub)
     End Sub
 
@@ -372,7 +363,7 @@ Public Class ArbeitsplatzTests
                                        End Sub)
                        Start.BarButtonItem30.PerformClick()
                        Assert.Equal({"QS ohne Freigabe nicht möglich!"}, Meldungen)
-                       Assert.Equal("", Wert("select QSVon from Arbeitshilfen where ID=@p0", id))
+                       Assert.Equal("", db.Wert("select QSVon from Arbeitshilfen where ID=@p0", id))
                    End Sub)
     End Sub
 
@@ -385,7 +376,7 @@ Public Class ArbeitsplatzTests
                        Meldungen.Clear()
                        DateienFallenLassen(AP.GridControlArbeitshilfe.Controls(0), ZeilenPunkt(id), anhang)
                        Assert.Empty(Meldungen)
-                       Assert.Equal("Anlage.txt", Wert("select Anzeigename from Arbeitshilfen_Ablage where ID_Arbeitshilfen=@p0", id))
+                       Assert.Equal("Anlage.txt", db.Wert("select Anzeigename from Arbeitshilfen_Ablage where ID_Arbeitshilfen=@p0", id))
 
                        ' the grid stand-in shows no detail rows: the attachment row is clicked and its popup opened as the grid reports it
                        Dim detail = CType(AP.GridView1.GetDetailView(Zeile(id), 0), DevExpress.XtraGrid.Views.Grid.GridView)
@@ -402,7 +393,7 @@ Public Class ArbeitsplatzTests
                        Antworten.Enqueue(DialogResult.Yes)
                        Start.BarButtonItemAnhangDelete.PerformClick()
                        Assert.Equal({"Wollen Sie wirklich die Datei: Anlage.txt wirklich löschen?"}, Meldungen)
-                       Assert.Equal(0, CInt(Wert("select count(*) from Arbeitshilfen_Ablage where ID_Arbeitshilfen=@p0", id)))
+                       Assert.Equal(0, CInt(db.Wert("select count(*) from Arbeitshilfen_Ablage where ID_Arbeitshilfen=@p0", id)))
                    End Sub)
     End Sub
 

@@ -34,15 +34,6 @@ Public Class PapierkorbHandbuchTests
         End Get
     End Property
 
-    Private Function Wert(sql As String, ParamArray p() As Object) As Object
-        Using c As New SqlConnection(db.Verbindung), cmd As New SqlCommand(sql, c)
-            For i = 0 To p.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, p(i))
-            Next
-            c.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
 
 #Region "Maus"
     Private Shared Sub Ereignis(c As Control, methode As String, e As EventArgs)
@@ -92,7 +83,7 @@ Public Class PapierkorbHandbuchTests
                             d.BtnAnmelden.PerformClick()
                         End Sub)
         Start.BarButtonItem57.PerformClick()
-        Return CInt(Wert("select max(ID) from Arbeitshilfen where Dateiname=@p0 and ID_Mandant=@p1", name, frmStart.angemeldeterBenutzer.lastMandantID))
+        Return CInt(db.Wert("select max(ID) from Arbeitshilfen where Dateiname=@p0 and ID_Mandant=@p1", name, frmStart.angemeldeterBenutzer.lastMandantID))
     End Function
 
     Private Shared Function Datei(name As String, inhalt As String) As String
@@ -121,7 +112,7 @@ Public Class PapierkorbHandbuchTests
                        Antworten.Enqueue(DialogResult.OK)
                        Start.BarButtonItemAPDel.PerformClick()
                        Assert.Contains("Wollen Sie wirklich das Arbeitspapier: Korb verschieben in den Papierkorb verschieben?", Meldungen)
-                       Assert.True(CBool(Wert("select inPapierkorb from Arbeitshilfen where ID=@p0", id)))
+                       Assert.True(CBool(db.Wert("select inPapierkorb from Arbeitshilfen where ID=@p0", id)))
                        Start.BarButtonItemPapierkorb.PerformClick()
                        Assert.Contains(Enumerable.Range(0, Korb.GridView1.RowCount), Function(h) CInt(Korb.GridView1.GetRowCellValue(h, "ID")) = id)
                    End Sub)
@@ -134,7 +125,7 @@ Public Class PapierkorbHandbuchTests
                        InDenPapierkorb(id)
                        RechtsklickAufZeile(Korb.GridControl1, Korb.GridView1, id)
                        Start.BarButtonItemAPRe.PerformClick()
-                       Assert.False(CBool(Wert("select inPapierkorb from Arbeitshilfen where ID=@p0", id)))
+                       Assert.False(CBool(db.Wert("select inPapierkorb from Arbeitshilfen where ID=@p0", id)))
                        Assert.DoesNotContain(Enumerable.Range(0, Korb.GridView1.RowCount), Function(h) CInt(Korb.GridView1.GetRowCellValue(h, "ID")) = id)
                    End Sub)
     End Sub
@@ -147,7 +138,7 @@ Public Class PapierkorbHandbuchTests
                        RechtsklickAufZeile(Korb.GridControl1, Korb.GridView1, id)
                        Antworten.Enqueue(DialogResult.OK)
                        Start.BarButtonItemAPDelete.PerformClick()
-                       Assert.Equal(0, CInt(Wert("select count(*) from Arbeitshilfen where ID=@p0", id)))
+                       Assert.Equal(0, CInt(db.Wert("select count(*) from Arbeitshilfen where ID=@p0", id)))
                    End Sub)
     End Sub
 
@@ -159,7 +150,7 @@ Public Class PapierkorbHandbuchTests
                        RechtsklickAufZeile(Korb.GridControl1, Korb.GridView1, id)
                        Antworten.Enqueue(DialogResult.Cancel)
                        Start.BarButtonItemAPDelete.PerformClick()
-                       Assert.True(CBool(Wert("select inPapierkorb from Arbeitshilfen where ID=@p0", id)))
+                       Assert.True(CBool(db.Wert("select inPapierkorb from Arbeitshilfen where ID=@p0", id)))
                    End Sub)
     End Sub
 
@@ -179,7 +170,7 @@ Public Class PapierkorbHandbuchTests
                        RechtsklickAufZeile(Korb.GridControl1, v, id2)
                        Antworten.Enqueue(DialogResult.OK)
                        Start.BarButtonItem44.PerformClick()
-                       Assert.Equal(0, CInt(Wert("select count(*) from Arbeitshilfen where ID in (@p0, @p1)", id1, id2)))
+                       Assert.Equal(0, CInt(db.Wert("select count(*) from Arbeitshilfen where ID in (@p0, @p1)", id1, id2)))
                    End Sub)
     End Sub
 #End Region
@@ -204,7 +195,7 @@ Public Class PapierkorbHandbuchTests
                             d.BtnAnmelden.PerformClick()
                         End Sub)
         Start.BarButtonItem46.PerformClick()
-        Return CInt(Wert("select max(ID) from IND_Handbuch where Dateiname=@p0 and Modul='BILMOG_KAP'", name))
+        Return CInt(db.Wert("select max(ID) from IND_Handbuch where Dateiname=@p0 and Modul='BILMOG_KAP'", name))
     End Function
 
     <Fact>
@@ -213,8 +204,8 @@ Public Class PapierkorbHandbuchTests
                        HandbuchKAP()
                        Assert.True(HB.Visible)
                        Assert.Equal("2024", HB.ComboBoxEditJahr.Text)
-                       Assert.Equal(CInt(Wert("select count(*) from Baum where Modus='BILMOG_KAP' and Jahr=2024")), HB.TELTANORDataSet.Baum.Rows.Count)
-                       Assert.Equal(CInt(Wert("select count(*) from IND_Handbuch where Modul='BILMOG_KAP' and Jahr=2024")), HB.TELTANORDataSet.IND_Handbuch.Rows.Count)
+                       Assert.Equal(CInt(db.Wert("select count(*) from Baum where Modus='BILMOG_KAP' and Jahr=2024")), HB.TELTANORDataSet.Baum.Rows.Count)
+                       Assert.Equal(CInt(db.Wert("select count(*) from IND_Handbuch where Modul='BILMOG_KAP' and Jahr=2024")), HB.TELTANORDataSet.IND_Handbuch.Rows.Count)
                        Assert.Equal("Konzernabschlussprüfung", CStr(HB.TreeList1.Nodes(0).GetValue("Name")))
                    End Sub)
     End Sub
@@ -224,8 +215,8 @@ Public Class PapierkorbHandbuchTests
         Ausfuehren(Sub()
                        Dim id = HandbuchPapierNeu("Eigene Checkliste")
                        Assert.True(id > 0)
-                       Assert.Equal("PDF", CStr(Wert("select Endung from IND_Handbuch where ID=@p0", id)))
-                       Assert.Equal("Eigene Checkliste", CStr(Wert("select Name from Baum where Dokumente=@p0 and Modus='BILMOG_KAP' and istSTD=0", id)))
+                       Assert.Equal("PDF", CStr(db.Wert("select Endung from IND_Handbuch where ID=@p0", id)))
+                       Assert.Equal("Eigene Checkliste", CStr(db.Wert("select Name from Baum where Dokumente=@p0 and Modus='BILMOG_KAP' and istSTD=0", id)))
                        Assert.Contains(Enumerable.Range(0, HB.GridView1.RowCount), Function(h) CInt(HB.GridView1.GetRowCellValue(h, "ID")) = id)
                    End Sub)
     End Sub
@@ -241,8 +232,8 @@ Public Class PapierkorbHandbuchTests
                                            d.BtnAnmelden.PerformClick()
                                        End Sub)
                        Start.BarButtonItem27.PerformClick()
-                       Assert.Equal("Neuer Name", CStr(Wert("select Dateiname from IND_Handbuch where ID=@p0", id)))
-                       Assert.Equal("Neuer Name", CStr(Wert("select Name from Baum where Dokumente=@p0 and Modus='BILMOG_KAP' and istSTD=0", id)))
+                       Assert.Equal("Neuer Name", CStr(db.Wert("select Dateiname from IND_Handbuch where ID=@p0", id)))
+                       Assert.Equal("Neuer Name", CStr(db.Wert("select Name from Baum where Dokumente=@p0 and Modus='BILMOG_KAP' and istSTD=0", id)))
                    End Sub)
     End Sub
 
@@ -253,8 +244,8 @@ Public Class PapierkorbHandbuchTests
                        RechtsklickAufZeile(HB.GridControl1, HB.GridView1, id)
                        Antworten.Enqueue(DialogResult.OK)
                        Start.BarButtonItemAPINDDel.PerformClick()
-                       Assert.Equal(0, CInt(Wert("select count(*) from IND_Handbuch where ID=@p0", id)))
-                       Assert.Equal(0, CInt(Wert("select count(*) from Baum where Dokumente=@p0 and Modus='BILMOG_KAP' and istSTD=0", id)))
+                       Assert.Equal(0, CInt(db.Wert("select count(*) from IND_Handbuch where ID=@p0", id)))
+                       Assert.Equal(0, CInt(db.Wert("select count(*) from Baum where Dokumente=@p0 and Modus='BILMOG_KAP' and istSTD=0", id)))
                        Assert.DoesNotContain(Enumerable.Range(0, HB.GridView1.RowCount), Function(h) CInt(HB.GridView1.GetRowCellValue(h, "ID")) = id)
                    End Sub)
     End Sub
@@ -298,8 +289,8 @@ Public Class PapierkorbHandbuchTests
                                        End Sub)
                        Start.BarButtonItemAssJahresübernahme.PerformClick()
                        Assert.Contains("Jahresübernahme abgeschlossen.", Meldungen)
-                       Assert.Equal(2, CInt(Wert("select count(*) from Arbeitshilfen where Dateiname=N'Übernahme' and ID_Mandant=@p0 and inPapierkorb=0", frmStart.angemeldeterBenutzer.lastMandantID)))
-                       Assert.Equal(33, CInt(Wert("select prozent from Arbeitshilfen where ID=(select max(ID) from Arbeitshilfen where Dateiname=N'Übernahme')")))
+                       Assert.Equal(2, CInt(db.Wert("select count(*) from Arbeitshilfen where Dateiname=N'Übernahme' and ID_Mandant=@p0 and inPapierkorb=0", frmStart.angemeldeterBenutzer.lastMandantID)))
+                       Assert.Equal(33, CInt(db.Wert("select prozent from Arbeitshilfen where ID=(select max(ID) from Arbeitshilfen where Dateiname=N'Übernahme')")))
                    End Sub)
     End Sub
 

@@ -15,16 +15,8 @@ Public Class Pruefungsstrategie342Tests
     End Sub
 
     Private Function Sql(Of T)(text As String, ParamArray werte() As Object) As T
-        Using c As New SqlConnection(db.Verbindung)
-            c.Open()
-            Using cmd As New SqlCommand(text, c)
-                For i = 0 To werte.Length - 1
-                    cmd.Parameters.AddWithValue("@p" & i, werte(i))
-                Next
-                Dim r = cmd.ExecuteScalar()
-                Return If(r Is Nothing OrElse r Is DBNull.Value, Nothing, CType(Convert.ChangeType(r, GetType(T)), T))
-            End Using
-        End Using
+        Dim r = db.Wert(text, werte)
+        Return If(r Is Nothing OrElse r Is DBNull.Value, Nothing, CType(Convert.ChangeType(r, GetType(T)), T))
     End Function
 
     ''' <summary>Double-clicks the tree node shown with the given name, with the mouse over it (as ArbeitspapierTests).</summary>

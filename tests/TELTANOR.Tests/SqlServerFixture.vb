@@ -5,33 +5,36 @@ Imports System.Net
 Imports System.Net.Sockets
 
 ''' <summary>
-''' Starts the SQL Server stand-in (stubs/SqlServer, built beforehand) on a free port with a fresh database
-''' file made from src/Datenbank, and points the program's connection setting at it.
+''' A SQL Server stand-in (stubs/SqlServer, built beforehand) on a free port, one whose number does not hold the
+''' text ohne, with a fresh database file made from src/Datenbank.
 ''' </summary>
-Public Class SqlServerFixture
+Public Class SqlServerStandIn
     Implements IDisposable
 
     Public ReadOnly Property Verbindung As String
+    Public ReadOnly Property Adresse As String
     Private ReadOnly prozess As Process
-    Private ReadOnly datei As String
+    Private ReadOnly datei As String = Path.Combine(Path.GetTempPath(), "teltanor-" & Guid.NewGuid().ToString("N") & ".db")
 
-    Public Sub New()
-        datei = Path.Combine(Path.GetTempPath(), "teltanor-" & Guid.NewGuid().ToString("N") & ".db")
+    Public Sub New(Optional ohne As String = Nothing)
         Dim port As Integer
-        prozess = StandInStarten(datei, port)
-        Verbindung = $"Data Source=127.0.0.1,{port};Initial Catalog=TELTANOR;User ID=sa;Password=sa;Pooling=false"
-        Dim einstellungen = Reflection.Assembly.Load("TELTANOR").GetType("TELTANOR.My.MySettings")
-        Dim standard = CType(einstellungen.GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)
-        standard("TELTANOR_ConnectionString") = Verbindung
-        ' The designers' data sources find the database by the connection name that the program's app.config holds.
-        Dim verbindungen = ConfigurationManager.ConnectionStrings
-        GetType(ConfigurationElement).GetField("readOnly", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(verbindungen, False)
-        verbindungen.Remove("localhost_TELTANOR_Connection")
-        verbindungen.Add(New ConnectionStringSettings("localhost_TELTANOR_Connection", Verbindung, "System.Data.SqlClient"))
+        prozess = StandInStarten(datei, port, ohne)
+        Adresse = "127.0.0.1," & port
+        Verbindung = $"Data Source={Adresse};Initial Catalog=TELTANOR;User ID=sa;Password=sa;Pooling=false"
     End Sub
 
-    ''' <summary>Starts a stand-in on a free port (one whose number does not hold the text ohne) with a fresh database file datei.</summary>
-    Public Shared Function StandInStarten(datei As String, ByRef port As Integer, Optional ohne As String = Nothing) As Process
+    ''' <summary>The first value of sql's result; p holds the values of @p0, @p1, ...</summary>
+    Public Function Wert(sql As String, ParamArray p() As Object) As Object
+        Using c As New SqlClient.SqlConnection(Verbindung), cmd As New SqlClient.SqlCommand(sql, c)
+            For i = 0 To p.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, p(i))
+            Next
+            c.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Private Shared Function StandInStarten(datei As String, ByRef port As Integer, Optional ohne As String = Nothing) As Process
         Dim wurzel = Repository()
         Dim exe = StandIn(wurzel)
         Do
@@ -60,7 +63,7 @@ Public Class SqlServerFixture
 
     ''' <summary>The test assembly's own folder (xunit may run a shadow copy elsewhere).</summary>
     Private Shared Function Ordner() As String
-        Return Path.GetDirectoryName(New Uri(GetType(SqlServerFixture).Assembly.CodeBase).LocalPath)
+        Return Path.GetDirectoryName(New Uri(GetType(SqlServerStandIn).Assembly.CodeBase).LocalPath)
     End Function
 
     Private Shared Function Repository() As String
@@ -97,6 +100,22 @@ Public Class SqlServerFixture
         Catch ex As InvalidOperationException
         End Try
         If File.Exists(datei) Then File.Delete(datei)
+    End Sub
+End Class
+
+''' <summary>The program's database: a stand-in that the program's connection setting points at.</summary>
+Public Class SqlServerFixture
+    Inherits SqlServerStandIn
+
+    Public Sub New()
+        Dim einstellungen = Reflection.Assembly.Load("TELTANOR").GetType("TELTANOR.My.MySettings")
+        Dim standard = CType(einstellungen.GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)
+        standard("TELTANOR_ConnectionString") = Verbindung
+        ' The designers' data sources find the database by the connection name that the program's app.config holds.
+        Dim verbindungen = ConfigurationManager.ConnectionStrings
+        GetType(ConfigurationElement).GetField("readOnly", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(verbindungen, False)
+        verbindungen.Remove("localhost_TELTANOR_Connection")
+        verbindungen.Add(New ConnectionStringSettings("localhost_TELTANOR_Connection", Verbindung, "System.Data.SqlClient"))
     End Sub
 End Class
 

@@ -6,28 +6,11 @@ Imports TELTANOR
 
 ''' <summary>A second SQL Server stand-in with a fresh database: the local server of a check-out, or the old system.</summary>
 Public Class ZweiterSqlServer
-    Implements IDisposable
+    Inherits SqlServerStandIn
 
-    Public ReadOnly Property Verbindung As String
-    Public ReadOnly Property Adresse As String
-    Private ReadOnly prozess As Diagnostics.Process
-    Private ReadOnly datei As String = IO.Path.Combine(IO.Path.GetTempPath(), "teltanor2-" & Guid.NewGuid().ToString("N") & ".db")
-
+    ' The old-system connection string has every "24" replaced by the Pass value (ServerCheck.ladeQSSaltServerDaten).
     Public Sub New()
-        Dim port As Integer
-        ' The old-system connection string has every "24" replaced by the Pass value (ServerCheck.ladeQSSaltServerDaten).
-        prozess = SqlServerFixture.StandInStarten(datei, port, "24")
-        Adresse = "127.0.0.1," & port
-        Verbindung = $"Data Source={Adresse};Initial Catalog=TELTANOR;User ID=sa;Password=sa;Pooling=false"
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Try
-            If Not prozess.HasExited Then prozess.Kill()
-            prozess.WaitForExit(5000)
-        Catch ex As InvalidOperationException
-        End Try
-        If IO.File.Exists(datei) Then IO.File.Delete(datei)
+        MyBase.New("24")
     End Sub
 End Class
 
@@ -45,15 +28,6 @@ Public Class VerwaltungServerTests
         Me.zweiter = zweiter
     End Sub
 
-    Private Shared Function Wert(verbindung As String, sql As String, ParamArray p() As Object) As Object
-        Using c As New SqlConnection(verbindung), cmd As New SqlCommand(sql, c)
-            For i = 0 To p.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, p(i))
-            Next
-            c.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
 
     ''' <summary>Clicks a dialog's button once the answering timer has returned, so message boxes it opens get answered too.</summary>
     Private Shared Sub Klick(b As Control, Optional danach As Action = Nothing)
@@ -122,7 +96,7 @@ Public Class VerwaltungServerTests
     Public Sub Mandanten_Check_Out_kopiert_den_Baum_auf_den_lokalen_Server()
         Ausfuehren(Sub()
                        Programm.AngemeldetAls(True)
-                       Wert(zweiter.Verbindung, "delete from BAUM")
+                       zweiter.Wert("delete from BAUM")
                        MitLokalemServer(zweiter.Verbindung,
                                         Sub()
                                             Meldungen.Clear()
@@ -139,8 +113,8 @@ Public Class VerwaltungServerTests
                                             Assert.NotEqual(0, zeilen)
                                         End Sub)
                        Dim baum = "select count(*) from BAUM b where b.Modus=@p0 and b.Nummer=@p1 and b.Name=@p2 and b.Jahr=2024"
-                       Assert.Equal(CInt(Wert(db.Verbindung, "select count(*) from BAUM")), CInt(Wert(zweiter.Verbindung, "select count(*) from BAUM")))
-                       Assert.Equal(1, CInt(Wert(zweiter.Verbindung, baum, "BILMOG_JAP", "2.1.", "Wesentlichkeit")))
+                       Assert.Equal(CInt(db.Wert("select count(*) from BAUM")), CInt(zweiter.Wert("select count(*) from BAUM")))
+                       Assert.Equal(1, CInt(zweiter.Wert(baum, "BILMOG_JAP", "2.1.", "Wesentlichkeit")))
                    End Sub)
     End Sub
 
@@ -172,11 +146,11 @@ Public Class VerwaltungServerTests
 #Region "Import aus dem Altsystem"
     ''' <summary>The Server row as it was, put back after a test that names another old server.</summary>
     Private Sub MitAltemServer(aktion As Action)
-        Dim server = Wert(db.Verbindung, "select Server from Server")
+        Dim server = db.Wert("select Server from Server")
         Try
             aktion()
         Finally
-            Wert(db.Verbindung, "update Server set Server=@p0, aktiv=0", server)
+            db.Wert("update Server set Server=@p0, aktiv=0", server)
             frmStart.TELTANORServer.ladeQSSaltServerDaten()
         End Try
     End Sub
@@ -184,14 +158,13 @@ Public Class VerwaltungServerTests
     <Fact>
     Public Sub Import_aus_dem_Altsystem_uebernimmt_ein_Arbeitspapier()
         ' The old system: a client with one closing date and one paper.
-        Dim alt = zweiter.Verbindung
         Dim name = "Altmandant " & Guid.NewGuid().ToString("N").Substring(0, 6)
-        Dim nr = CInt(Wert(alt, "select isnull(max(Nr),0)+1 from Mandant"))
-        Dim altID = CInt(Wert(alt, "insert into Mandant (Nr, Name, Abschlussstichtag, Kanzlei, Ausgelagert) values (@p0, @p1, '2023-12-31', 0, 0); select cast(scope_identity() as int)", nr, name))
-        Wert(alt, "insert into UserMdt (ID_Mandant, ID_User) values (@p0, 1)", altID)
+        Dim nr = CInt(zweiter.Wert("select isnull(max(Nr),0)+1 from Mandant"))
+        Dim altID = CInt(zweiter.Wert("insert into Mandant (Nr, Name, Abschlussstichtag, Kanzlei, Ausgelagert) values (@p0, @p1, '2023-12-31', 0, 0); select cast(scope_identity() as int)", nr, name))
+        zweiter.Wert("insert into UserMdt (ID_Mandant, ID_User) values (@p0, 1)", altID)
         Dim daten = Text.Encoding.UTF8.GetBytes("Papier aus dem Altsystem")
         Dim papier = "Altpapier " & name
-        Wert(alt, "insert into Arbeitshilfen (Daten, Dateiname, Modul, Art, Document_Index, Endung, GueltigAb, GueltigBis, Eingespielt, VersionUp, VersionLo, ID_Mandant, AbschlussJahr, Logo, gesperrt, inPapierkorb, GroupCaptionName, ausHandbuch, Kommentar) " &
+        zweiter.Wert("insert into Arbeitshilfen (Daten, Dateiname, Modul, Art, Document_Index, Endung, GueltigAb, GueltigBis, Eingespielt, VersionUp, VersionLo, ID_Mandant, AbschlussJahr, Logo, gesperrt, inPapierkorb, GroupCaptionName, ausHandbuch, Kommentar) " &
                   "values (@p0, @p1, 'BILMOG_JAP', 'AH', '1_1', 'docx', '2023-01-01', '2023-12-31', '2023-01-02', 1, 0, @p2, '31.12.2023', 0, 0, 0, '1. Auftragsannahme und Planung', '2023', 'aus dem Altsystem')", daten, papier, altID)
         Ausfuehren(Sub()
                        Programm.AngemeldetAls(True)
@@ -244,7 +217,7 @@ Public Class VerwaltungServerTests
                                                             angehakt = d.CheckEdit5.Checked
                                                         End Sub)
                                           Assert.False(angehakt)
-                                          Assert.False(CBool(Wert(db.Verbindung, "select aktiv from Server")))
+                                          Assert.False(CBool(db.Wert("select aktiv from Server")))
                                           Assert.False(frmStart.TELTANORServer.aktiv)
                                       End Sub)
                        keiner.Stop()

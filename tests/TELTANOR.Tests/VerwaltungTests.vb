@@ -15,15 +15,6 @@ Public Class VerwaltungTests
         Me.db = db
     End Sub
 
-    Private Function Wert(sql As String, ParamArray p() As Object) As Object
-        Using c As New SqlConnection(db.Verbindung), cmd As New SqlCommand(sql, c)
-            For i = 0 To p.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, p(i))
-            Next
-            c.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
 
     ''' <summary>A left click on the row whose field holds the value, as the grid reports it to the view.</summary>
     Private Shared Sub ZeileKlicken(view As GridView, feld As String, wert As Object)
@@ -85,8 +76,8 @@ Public Class VerwaltungTests
                                        End Sub)
                        Start.BarButtonItem29.PerformClick()
                        Assert.Empty(Meldungen)
-                       Dim id = CInt(Wert("select ID from [User] where kuerzel='emu'"))
-                       Assert.Equal(CalculateMD5("geheim"), Wert("select Passwort from [User] where ID=@p0", id))
+                       Dim id = CInt(db.Wert("select ID from [User] where kuerzel='emu'"))
+                       Assert.Equal(CalculateMD5("geheim"), db.Wert("select Passwort from [User] where ID=@p0", id))
 
                        ZeileKlicken(liste.GridView1, "kuerzel", "emu")
                        Dim vorname = ""
@@ -98,7 +89,7 @@ Public Class VerwaltungTests
                                        End Sub)
                        Start.BarButtonItem31.PerformClick()
                        Assert.Equal("Erika", vorname)
-                       Assert.Equal("erika@example.org", Wert("select Email from [User] where ID=@p0", id))
+                       Assert.Equal("erika@example.org", db.Wert("select Email from [User] where ID=@p0", id))
 
                        ZeileKlicken(liste.GridView1, "kuerzel", "emu")
                        Dialoge.Enqueue(Sub(f)
@@ -108,13 +99,13 @@ Public Class VerwaltungTests
                                            Klick(d.BtnAnmelden)
                                        End Sub)
                        Start.BarButtonItem33.PerformClick()
-                       Assert.Equal(CalculateMD5("neu123"), Wert("select Passwort from [User] where ID=@p0", id))
+                       Assert.Equal(CalculateMD5("neu123"), db.Wert("select Passwort from [User] where ID=@p0", id))
                        Assert.Contains("Passwort erfolgreich geändert!", Meldungen)
 
                        ZeileKlicken(liste.GridView1, "kuerzel", "emu")
                        Antworten.Enqueue(DialogResult.OK)
                        Start.BarButtonItem32.PerformClick()
-                       Assert.Equal(0, CInt(Wert("select count(*) from [User] where ID=@p0", id)))
+                       Assert.Equal(0, CInt(db.Wert("select count(*) from [User] where ID=@p0", id)))
                    End Sub)
     End Sub
 
@@ -122,7 +113,7 @@ Public Class VerwaltungTests
     Public Sub Benutzer_ohne_Kuerzel_wird_nicht_angelegt()
         Ausfuehren(Sub()
                        BenutzerVerwaltung()
-                       Dim vorher = CInt(Wert("select count(*) from [User]"))
+                       Dim vorher = CInt(db.Wert("select count(*) from [User]"))
                        Meldungen.Clear()
                        Dialoge.Enqueue(Sub(f)
                                            Dim d = CType(f, frmBenutzer)
@@ -132,7 +123,7 @@ Public Class VerwaltungTests
                                        End Sub)
                        Start.BarButtonItem29.PerformClick()
                        Assert.Contains("Bitte ein Kürzel eingeben.", Meldungen)
-                       Assert.Equal(vorher, CInt(Wert("select count(*) from [User]")))
+                       Assert.Equal(vorher, CInt(db.Wert("select count(*) from [User]")))
                    End Sub)
     End Sub
 #End Region
@@ -158,8 +149,8 @@ Public Class VerwaltungTests
                                        End Sub)
                        Start.BarButtonItemCustomerNew.PerformClick()
                        Assert.Empty(Meldungen)
-                       Dim id = CInt(Wert("select ID from Mandant where Name='Verwaltungstest GmbH'"))
-                       Assert.Equal(1, CInt(Wert("select count(*) from UserMdt where Id_Mandant=@p0 and Id_User=1", id)))
+                       Dim id = CInt(db.Wert("select ID from Mandant where Name='Verwaltungstest GmbH'"))
+                       Assert.Equal(1, CInt(db.Wert("select count(*) from UserMdt where Id_Mandant=@p0 and Id_User=1", id)))
 
                        ZeileKlicken(liste.GridView1, "Id", id)
                        Dialoge.Enqueue(Sub(f)
@@ -169,15 +160,15 @@ Public Class VerwaltungTests
                                        End Sub)
                        Start.BarButtonItem36.PerformClick()
                        Assert.Empty(Meldungen)
-                       Assert.Equal("Musterstadt", Wert("select Sitz from Mandant where ID=@p0", id))
+                       Assert.Equal("Musterstadt", db.Wert("select Sitz from Mandant where ID=@p0", id))
 
                        ZeileKlicken(liste.GridView1, "Id", id)
                        Dialoge.Enqueue(Sub(f) Klick(CType(f, frmNeuAuftrag).BtnAnmelden))
                        Start.BarButtonItem35.PerformClick()
-                       Dim neu = CInt(Wert("select max(ID) from Mandant where Name='Verwaltungstest GmbH'"))
-                       Assert.Equal(New Date(2025, 12, 31), CDate(Wert("select Abschlussstichtag from Mandant where ID=@p0", neu)))
-                       Assert.Equal("Musterstadt", Wert("select Sitz from Mandant where ID=@p0", neu))
-                       Assert.Equal(1, CInt(Wert("select count(*) from UserMdt where Id_Mandant=@p0 and Id_User=1", neu)))
+                       Dim neu = CInt(db.Wert("select max(ID) from Mandant where Name='Verwaltungstest GmbH'"))
+                       Assert.Equal(New Date(2025, 12, 31), CDate(db.Wert("select Abschlussstichtag from Mandant where ID=@p0", neu)))
+                       Assert.Equal("Musterstadt", db.Wert("select Sitz from Mandant where ID=@p0", neu))
+                       Assert.Equal(1, CInt(db.Wert("select count(*) from UserMdt where Id_Mandant=@p0 and Id_User=1", neu)))
                        Assert.Empty(Meldungen)
 
                        For Each m In {id, neu}
@@ -185,8 +176,8 @@ Public Class VerwaltungTests
                            Antworten.Enqueue(DialogResult.OK)
                            Start.BarButtonItem37.PerformClick()
                        Next
-                       Assert.Equal(0, CInt(Wert("select count(*) from Mandant where Name='Verwaltungstest GmbH'")))
-                       Assert.Equal(0, CInt(Wert("select count(*) from UserMdt where Id_Mandant in (@p0,@p1)", id, neu)))
+                       Assert.Equal(0, CInt(db.Wert("select count(*) from Mandant where Name='Verwaltungstest GmbH'")))
+                       Assert.Equal(0, CInt(db.Wert("select count(*) from UserMdt where Id_Mandant in (@p0,@p1)", id, neu)))
                    End Sub)
     End Sub
 
@@ -194,7 +185,7 @@ Public Class VerwaltungTests
     Public Sub Mandant_ohne_Namen_wird_nicht_angelegt()
         Ausfuehren(Sub()
                        MandantenVerwaltung()
-                       Dim vorher = CInt(Wert("select count(*) from Mandant"))
+                       Dim vorher = CInt(db.Wert("select count(*) from Mandant"))
                        Meldungen.Clear()
                        Dialoge.Enqueue(Sub(f)
                                            Dim d = CType(f, frmMandanten)
@@ -203,7 +194,7 @@ Public Class VerwaltungTests
                                        End Sub)
                        Start.BarButtonItemCustomerNew.PerformClick()
                        Assert.Contains("Bitte einen Namen eingeben.", Meldungen)
-                       Assert.Equal(vorher, CInt(Wert("select count(*) from Mandant")))
+                       Assert.Equal(vorher, CInt(db.Wert("select count(*) from Mandant")))
                    End Sub)
     End Sub
 #End Region
@@ -223,8 +214,8 @@ Public Class VerwaltungTests
                                            Klick(d.BtnAnmelden)
                                        End Sub)
                        Start.BarButtonItemRolleNeu.PerformClick()
-                       Dim id = CInt(Wert("select profil_id from UserProfile where name='Prüfer'"))
-                       Assert.True(CBool(Wert("select K_Fertig from UserProfile where profil_id=@p0", id)))
+                       Dim id = CInt(db.Wert("select profil_id from UserProfile where name='Prüfer'"))
+                       Assert.True(CBool(db.Wert("select K_Fertig from UserProfile where profil_id=@p0", id)))
 
                        ZeileKlicken(liste.BandedGridView1, "profil_id", id)
                        Dialoge.Enqueue(Sub(f)
@@ -233,12 +224,12 @@ Public Class VerwaltungTests
                                            Klick(d.BtnAnmelden)
                                        End Sub)
                        Start.BarButtonItem39.PerformClick()
-                       Assert.True(CBool(Wert("select K_Durchgesehen from UserProfile where profil_id=@p0", id)))
+                       Assert.True(CBool(db.Wert("select K_Durchgesehen from UserProfile where profil_id=@p0", id)))
 
                        ZeileKlicken(liste.BandedGridView1, "profil_id", id)
                        Antworten.Enqueue(DialogResult.OK)
                        Start.BarButtonItem40.PerformClick()
-                       Assert.Equal(0, CInt(Wert("select count(*) from UserProfile where profil_id=@p0", id)))
+                       Assert.Equal(0, CInt(db.Wert("select count(*) from UserProfile where profil_id=@p0", id)))
                        Assert.Empty(Meldungen.Where(Function(m) Not m.Contains("wirklich gelöscht")))
                    End Sub)
     End Sub
@@ -248,7 +239,7 @@ Public Class VerwaltungTests
         Ausfuehren(Sub()
                        Programm.AngemeldetAls(False)
                        Start.BarButtonItemRolle.PerformClick()
-                       Dim vorher = CInt(Wert("select count(*) from UserProfile"))
+                       Dim vorher = CInt(db.Wert("select count(*) from UserProfile"))
                        Dim fehler = ""
                        Dialoge.Enqueue(Sub(f)
                                            Dim d = CType(f, frmRolle)
@@ -259,7 +250,7 @@ Public Class VerwaltungTests
                                        End Sub)
                        Start.BarButtonItemRolleNeu.PerformClick()
                        Assert.Equal("Falsche Länge!", fehler)
-                       Assert.Equal(vorher, CInt(Wert("select count(*) from UserProfile")))
+                       Assert.Equal(vorher, CInt(db.Wert("select count(*) from UserProfile")))
                    End Sub)
     End Sub
 #End Region
@@ -283,7 +274,7 @@ Public Class VerwaltungTests
                                            Klick(d.BtnAnmelden)
                                        End Sub)
                        Start.BarButtonItemVerwaltungEPBearbeiten.PerformClick()
-                       Assert.Equal("Praxisweg 2", Wert("select Adresse_str from Mandant where ID=1"))
+                       Assert.Equal("Praxisweg 2", db.Wert("select Adresse_str from Mandant where ID=1"))
 
                        Rechtsklick(liste.GridView1, "Id", 1, Start.PopupMenuVerwaltungEigenePraxisListe)
                        Dim titel = ""
@@ -293,13 +284,13 @@ Public Class VerwaltungTests
                                        End Sub)
                        Start.BarButtonItemNewYear.PerformClick()
                        Assert.Equal("NEUES JAHR ANLEGEN", titel)
-                       Dim neu = CInt(Wert("select max(ID) from Mandant where Kanzlei=1"))
+                       Dim neu = CInt(db.Wert("select max(ID) from Mandant where Kanzlei=1"))
                        Assert.NotEqual(1, neu)
-                       Assert.Equal(New Date(2025, 12, 31), CDate(Wert("select Abschlussstichtag from Mandant where ID=@p0", neu)))
+                       Assert.Equal(New Date(2025, 12, 31), CDate(db.Wert("select Abschlussstichtag from Mandant where ID=@p0", neu)))
                        Assert.Empty(Meldungen)
                        ' The new year is taken out again, so signing in still finds the seeded practice first.
-                       Wert("delete from UserMdt where Id_Mandant=@p0", neu)
-                       Wert("delete from Mandant where ID=@p0", neu)
+                       db.Wert("delete from UserMdt where Id_Mandant=@p0", neu)
+                       db.Wert("delete from Mandant where ID=@p0", neu)
                    End Sub)
     End Sub
 
@@ -316,7 +307,7 @@ Public Class VerwaltungTests
                                        End Sub)
                        Start.BarButtonItemVerwaltungEPBearbeiten.PerformClick()
                        Assert.Contains("Bitte einen Namen eingeben.", Meldungen)
-                       Assert.Equal("Eigene Praxis", Wert("select Name from Mandant where ID=1"))
+                       Assert.Equal("Eigene Praxis", db.Wert("select Name from Mandant where ID=1"))
                    End Sub)
     End Sub
 
@@ -352,10 +343,10 @@ Public Class VerwaltungTests
                                                                                  Klick(lv.SimpleButton1, Sub() Klick(lv.BtnAnmelden))
                                                                              End Sub)
                                                              l.BarButtonItem1.PerformClick()
-                                                             id = CInt(Wert("select max(ID) from Logo where Logoname=@p0", name))
+                                                             id = CInt(db.Wert("select max(ID) from Logo where Logoname=@p0", name))
                                                              Rechtsklick(l.GridView1, "ID", id, l.PopupMenu1)
                                                              l.BarButtonItem5.PerformClick()
-                                                             istStandard = CBool(Wert("select STD from Logo where ID=@p0", id))
+                                                             istStandard = CBool(db.Wert("select STD from Logo where ID=@p0", id))
                                                              Rechtsklick(l.GridView1, "ID", id, l.PopupMenu1)
                                                              l.BarButtonItem4.PerformClick()
                                                              Catch ex As Exception
@@ -368,8 +359,8 @@ Public Class VerwaltungTests
                        Assert.Empty(Meldungen)
                        Assert.NotEqual(0, id)
                        Assert.True(istStandard)
-                       Assert.True(CBool(Wert("select deleted from Logo where ID=@p0", id)))
-                       Assert.True(CType(Wert("select Logo from Logo where ID=@p0", id), Byte()).SequenceEqual(IO.File.ReadAllBytes(bild)))
+                       Assert.True(CBool(db.Wert("select deleted from Logo where ID=@p0", id)))
+                       Assert.True(CType(db.Wert("select Logo from Logo where ID=@p0", id), Byte()).SequenceEqual(IO.File.ReadAllBytes(bild)))
                    End Sub)
         IO.File.Delete(bild)
     End Sub
@@ -391,9 +382,9 @@ Public Class VerwaltungTests
                                        End Sub)
                        Start.BarButtonItemEinstellungen.PerformClick()
                        Assert.Equal(addIns, TELTANOR.My.Settings.Default.mitWordPlugIns)
-                       Assert.Equal(server, Wert("select Server from Server"))
-                       Assert.Equal({True, True, True}, {CBool(Wert("select aktiv from Server")), frmStart.TELTANORServer.aktiv, Start.BarButtonItemImportAltsystem.Enabled})
-                       Wert("update Server set aktiv=0")
+                       Assert.Equal(server, db.Wert("select Server from Server"))
+                       Assert.Equal({True, True, True}, {CBool(db.Wert("select aktiv from Server")), frmStart.TELTANORServer.aktiv, Start.BarButtonItemImportAltsystem.Enabled})
+                       db.Wert("update Server set aktiv=0")
                    End Sub)
     End Sub
 #End Region
