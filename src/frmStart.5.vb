@@ -223,10 +223,10 @@ Partial Public Class frmStart
         ' The branches differ only in K_Client: 1 for the alpha/beta channel, 0 otherwise. With
         ' blnAlphaBeta fixed to False, channel 0 is requested.
         If blnAlphaBeta = True Then
-            strRequest = "https://updates.example/anmeldung_update.aspx?K_ID=" & modLizenzverwaltung.meineLizenz.regNumber & "&K_Client=1&QS=" & strProgID
+            strRequest = My.Settings.UpdateAdresse & "?K_ID=" & modLizenzverwaltung.meineLizenz.regNumber & "&K_Client=1&QS=" & strProgID
             tmpListe = LeseUpdate(strRequest)
         Else
-            strRequest = "https://updates.example/anmeldung_update.aspx?K_ID=" & modLizenzverwaltung.meineLizenz.regNumber & "&K_Client=0&QS=" & strProgID
+            strRequest = My.Settings.UpdateAdresse & "?K_ID=" & modLizenzverwaltung.meineLizenz.regNumber & "&K_Client=0&QS=" & strProgID
             tmpListe = LeseUpdate(strRequest)
         End If
 

@@ -58,6 +58,17 @@ Namespace My
                 Me("mitWordPlugIns") = value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("https://updates.example/anmeldung_update.aspx")>
+        Public Property UpdateAdresse() As String
+            Get
+                Return CType(Me("UpdateAdresse"), String)
+            End Get
+            Set(value As String)
+                Me("UpdateAdresse") = value
+            End Set
+        End Property
     End Class
 
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),

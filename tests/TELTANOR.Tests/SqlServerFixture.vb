@@ -35,19 +35,22 @@ Public Class SqlServerStandIn
     End Function
 
     Private Shared Function StandInStarten(datei As String, ByRef port As Integer, Optional ohne As String = Nothing) As Process
-        Dim wurzel = Repository()
-        Dim exe = StandIn(wurzel)
         Do
             port = FreierPort()
         Loop While ohne IsNot Nothing AndAlso port.ToString().Contains(ohne)
-        Dim argumente = $"{port} ""{datei}"" ""{Path.Combine(wurzel, "src", "Datenbank")}"""
+        Return Starten("SqlServer", $"{port} ""{datei}"" ""{Path.Combine(Repository(), "src", "Datenbank")}""", port)
+    End Function
+
+    ''' <summary>Starts the stand-in stubs/(name) with the arguments and waits until it listens on 127.0.0.1:port.</summary>
+    Friend Shared Function Starten(name As String, argumente As String, port As Integer) As Process
+        Dim exe = StandIn(Repository(), name)
         Dim mono = Type.GetType("Mono.Runtime") IsNot Nothing
         Dim info As New ProcessStartInfo(If(mono, "mono", exe), If(mono, $"""{exe}"" ", "") & argumente) With {
             .UseShellExecute = False, .CreateNoWindow = True}
         Dim prozess = Process.Start(info)
         Dim bis = DateTime.Now.AddSeconds(60)
         Do
-            If prozess.HasExited Then Throw New InvalidOperationException("SQL Server stand-in ended with code " & prozess.ExitCode)
+            If prozess.HasExited Then Throw New InvalidOperationException(name & " stand-in ended with code " & prozess.ExitCode)
             Try
                 Using c As New TcpClient()
                     c.Connect(IPAddress.Loopback, port)
@@ -75,17 +78,17 @@ Public Class SqlServerStandIn
         Return d.FullName
     End Function
 
-    ''' <summary>A copy beside the tests, else the newest build under stubs/SqlServer/bin/(Configuration)/net48.</summary>
-    Private Shared Function StandIn(wurzel As String) As String
-        Dim daneben = Path.Combine(Ordner(), "SqlServer.exe")
+    ''' <summary>A copy beside the tests, else the newest build under stubs/(name)/bin/(Configuration)/net48.</summary>
+    Private Shared Function StandIn(wurzel As String, name As String) As String
+        Dim daneben = Path.Combine(Ordner(), name & ".exe")
         If File.Exists(daneben) Then Return daneben
-        Dim bin = Path.Combine(wurzel, "stubs", "SqlServer", "bin")
-        Dim gefunden = If(Directory.Exists(bin), Directory.GetFiles(bin, "SqlServer.exe", SearchOption.AllDirectories), New String() {})
-        If gefunden.Length = 0 Then Throw New FileNotFoundException("build stubs/SqlServer first: dotnet build stubs/SqlServer/SqlServer.vbproj")
+        Dim bin = Path.Combine(wurzel, "stubs", name, "bin")
+        Dim gefunden = If(Directory.Exists(bin), Directory.GetFiles(bin, name & ".exe", SearchOption.AllDirectories), New String() {})
+        If gefunden.Length = 0 Then Throw New FileNotFoundException($"build stubs/{name} first: dotnet build stubs/{name}/{name}.vbproj")
         Return gefunden.OrderByDescending(Function(f) File.GetLastWriteTimeUtc(f)).First()
     End Function
 
-    Private Shared Function FreierPort() As Integer
+    Friend Shared Function FreierPort() As Integer
         Dim l As New TcpListener(IPAddress.Loopback, 0)
         l.Start()
         Dim port = CType(l.LocalEndpoint, IPEndPoint).Port
