@@ -294,6 +294,7 @@ Public Class ArbeitspapierModulHandbuchIND
     Sub New(ModulDBName As String, DokID As Integer, geöffnetVonBenutzer As Benutzer, ausHandbuchJahr As String, Rootname As String, Sortindex As String, istStd As Boolean, Dateiname As String, Nummer As String, Suchindex As String, Parent_ID As Integer)
         _Modul = ModulDBName
         _ID = DokID
+        _NEUE_AP_ID = DokID
 
         _erstelltvon = geöffnetVonBenutzer.Kuerzel
         _erstelltAm = Now

@@ -107,6 +107,16 @@ Public Class frmPDF
                 AxCoPDFXCview1.SetProperty("View.ShowShortcutsInMenus", 1)
             End If
 
+            If Not _meinArbeitspapierausModulHandbuchIND Is Nothing Then
+                AxCoPDFXCview1.OpenDocument(_meinArbeitspapierausModulHandbuchIND.DateiPfad, "", lngDocNum, 0)
+
+                Me.Text = _meinArbeitspapierausModulHandbuchIND.Document_Index & " " & _meinArbeitspapierausModulHandbuchIND.Dateiname & IIf(AxCoPDFXCview1.ReadOnly = True, " (Schreibgeschützt)", "")
+                strPfadDateiThread = _meinArbeitspapierausModulHandbuchIND.DateiPfad
+
+                AxCoPDFXCview1.SetProperty("View.Bars[#33009].Visible", 1)
+                AxCoPDFXCview1.SetProperty("View.ShowShortcutsInMenus", 1)
+            End If
+
             ' The baseline is taken after opening, so only writes made later count as changes on
             ' close.
             Dim fiFileInfoStart As New System.IO.FileInfo(strPfadDateiThread)
