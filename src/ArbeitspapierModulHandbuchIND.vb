@@ -406,7 +406,7 @@ Public Class ArbeitspapierModulHandbuchIND
         Dim Art As String = _Art
         Dim Datei As String = _DateiPfad
         Dim DateiPfad As String
-        Dim DokumentenID As String = _Document_Index
+        Dim DokumentenID As String = _Document_IndexDB
         Dim Datendatei As Byte()
         Dim Document_neuesDatum As Date
         Dim DurchDringungsebene As String
@@ -423,9 +423,9 @@ Public Class ArbeitspapierModulHandbuchIND
         ' stored in the Endung column.
         Dim Endung As String = Path.GetExtension(Datei).TrimStart("."c).ToUpper
         Dim Jahr As String = _ausHandbuchJahr
-        ' This is the stored form of the index. Outer dots are trimmed and inner dots become
-        ' underscores, so "3.1.2." becomes "3_1_2". The load methods turn underscores back into
-        ' dots.
+        ' This is the stored form of the index: the copy keeps the standard paper's Document_Index
+        ' (for JAE with the two leading characters the load methods strip), which the handbook's
+        ' version check compares with the standard row. Dots would become underscores.
         Dim Indexfixed As String = DokumentenID.Trim(".".ToCharArray()).Replace(".", "_")
 
         Dim sfilename As String

@@ -208,7 +208,7 @@ Public Class frmHandbuchAPNeu
 
         Dim DocumentId As Integer
 
-        ' Further node columns by position: 0 number, 1 ID index, 13 parent ID.
+        ' Further node columns by position: 0 SuchIndex, 1 Nummer, 13 ID_Index (the new row's parent).
         Dim id_index As String = _Node(1).ToString
         Dim nummer As String = _Node(0).ToString
         Dim rootName As String = _Node(8).ToString

@@ -103,8 +103,8 @@ Public Class ArbeitspapierTests
     End Function
 
     ''' <summary>Double-clicks the tree node shown with the given name, with the mouse over it.</summary>
-    Private Shared Sub KnotenDoppelklick(name As String)
-        Dim baum = Arbeitsplatz.TreeList1
+    Friend Shared Sub KnotenDoppelklick(name As String, Optional liste As DevExpress.XtraTreeList.TreeList = Nothing)
+        Dim baum = If(liste, Arbeitsplatz.TreeList1)
         Dim tv = baum.Controls.OfType(Of TreeView).First()
         tv.ExpandAll()
         Dim knoten = Alle(tv.Nodes).First(Function(n) n.Nodes.Count = 0 AndAlso n.Text.EndsWith(name))
@@ -216,8 +216,7 @@ Public Class ArbeitspapierTests
                        KnotenDoppelklick("Prüfungsbericht Vorlage")
                        Dim formular = Offen(Of frmPDF)()
                        Assert.NotNull(formular)
-                       Dim pfad = formular.Text
-                       Assert.Contains("Prüfungsbericht Vorlage", pfad)
+                       Assert.Equal("2.2 Prüfungsbericht Vorlage", formular.Text)
                        formular.Close()
                        Assert.Equal(0, Sql(Of Integer)("SELECT COUNT(*) FROM Arbeitshilfen WHERE ID > @p0", vorher))
                    End Sub)

@@ -41,7 +41,7 @@ Public Class PapierkorbHandbuchTests
     End Sub
 
     ''' <summary>A right click on the tree's line of the node with that name.</summary>
-    Private Shared Sub RechtsklickAufKnoten(liste As TreeList, name As String)
+    Friend Shared Sub RechtsklickAufKnoten(liste As TreeList, name As String)
         Dim baum = CType(liste.Controls(0), TreeView)
         Dim finden As Func(Of TreeNodeCollection, TreeNode) = Function(ns)
                                                                   For Each t As TreeNode In ns
