@@ -76,6 +76,29 @@ Partial Public Class frmStart
     End Function
 
     Public Sub openDocument(ByVal myAP As Arbeitspapier) 'OldFS:bkWord
+        ' A paper without a file (Daten NULL) is one of the audit-strategy forms' papers: it opens in its form by its index.
+        If myAP.istReport Then
+            Dim formular As Form = Nothing
+            If myAP.Document_Index = "3.4.2" Then
+                Dim tabelle As New frmRisikostrategieTabelle2024(myAP, AnzeigeArbeitsplatz)
+                tabelle.Visible = False
+                tabelle.ladealles()
+                formular = tabelle
+            ElseIf myAP.Document_Index = "2.8.1.1" Then
+                formular = New frmRisikostrategieRisiken(myAP, AnzeigeArbeitsplatz)
+            ElseIf myAP.Document_Index.StartsWith("2.8.2.") Then
+                formular = New frm2821(myAP, AnzeigeArbeitsplatz)
+            ElseIf myAP.Document_Index.StartsWith("2.8.3.") Then
+                formular = New frm2831(myAP, AnzeigeArbeitsplatz)
+            ElseIf myAP.Document_Index = "2.8.5" Then
+                formular = New frm285(myAP, AnzeigeArbeitsplatz)
+            End If
+            If formular IsNot Nothing Then
+                formular.ShowDialog()
+                AHAnzeigeRefresh = True
+                Return
+            End If
+        End If
         ' The workspace grid hands the paper over unwritten; Excel and PDF papers open in their forms.
         If myAP.DateiPfad Is Nothing Then myAP.schreibeDatei()
         If myAP.meineDateiArt = Arbeitspapier.DateiArt.Excel Then

@@ -1,17 +1,25 @@
 ''' <summary>
 ''' Word counterpart of frmExcel: opens a working paper in its own Word, fills the header data and
-''' prints it or saves it to its file (DateiPfad), or shows an attachment in Word while the form is
-''' open. Nothing is saved back to the database here.
+''' prints it or saves it to its file (DateiPfad), or shows an attachment: its text in the form, Word
+''' holding the document while the form is open. Nothing is saved back to the database here.
 ''' </summary>
 Public Class frmWord
     Inherits DevExpress.XtraEditors.XtraForm
 
     Dim _wordApp As Microsoft.Office.Interop.Word.Application
     Dim _Dokument As Microsoft.Office.Interop.Word.Document
+    ''' <summary>The attachment's text as Word holds it (paragraphs end with a carriage return there).</summary>
+    Friend WithEvents MemoEditDokument As New DevExpress.XtraEditors.MemoEdit With {.Dock = DockStyle.Fill}
 
     Public Sub New(ByVal meineAblage As Ablage)
         Me.Text = meineAblage.Dateiname & IIf(meineAblage.hatSchreibschutz, " (Schreibgeschützt)", "")
+        ' As frmExcel: its size, maximized where a window manager does it.
+        Me.ClientSize = New Size(1024, 768)
+        Me.WindowState = FormWindowState.Maximized
         WordÖffnen(meineAblage.Dateipfad, meineAblage.hatSchreibschutz)
+        MemoEditDokument.Text = _Dokument.Content.Text.Replace(vbCr, vbCrLf)
+        MemoEditDokument.Properties.ReadOnly = True
+        Controls.Add(MemoEditDokument)
         _wordApp.Visible = True
     End Sub
 

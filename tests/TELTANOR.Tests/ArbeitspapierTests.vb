@@ -1,5 +1,5 @@
 ' Working papers: opening handbook and client papers in Word, Excel and the PDF viewer, saving them
-' back, export and print, attachments and the 2.8.1.1 risks form, through the workspace's own handlers.
+' back, export and print, attachments, through the workspace's own handlers.
 Imports System.Data.SqlClient
 Imports System.IO
 Imports System.Reflection
@@ -103,7 +103,7 @@ Public Class ArbeitspapierTests
     End Function
 
     ''' <summary>Double-clicks the tree node shown with the given name, with the mouse over it.</summary>
-    Private Shared Sub KnotenDoppelklick(name As String)
+    Friend Shared Sub KnotenDoppelklick(name As String)
         Dim baum = Arbeitsplatz.TreeList1
         Dim tv = baum.Controls.OfType(Of TreeView).First()
         tv.ExpandAll()
@@ -130,7 +130,7 @@ Public Class ArbeitspapierTests
                                If(inhalt, CObj(DBNull.Value)), name, index, endung, MandantID)
     End Function
 
-    Private Shared Function Zeile(id As Integer) As Integer
+    Friend Shared Function Zeile(id As Integer) As Integer
         Dim ap = Arbeitsplatz
         ap.anzeigeLaden()
         For h = 0 To ap.GridView1.RowCount - 1
@@ -140,7 +140,7 @@ Public Class ArbeitspapierTests
     End Function
 
     ''' <summary>Mouse on the grid at the middle of the row (GridMouseUp with the right button: right click).</summary>
-    Private Shared Sub Maus(methode As String, zeilenHandle As Integer, Optional taste As MouseButtons = MouseButtons.Left)
+    Friend Shared Sub Maus(methode As String, zeilenHandle As Integer, Optional taste As MouseButtons = MouseButtons.Left)
         Dim view = Arbeitsplatz.GridView1
         Dim alle = BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public
         Dim dgv = CType(view.GetType().GetMethod("ShownGrid", alle).Invoke(view, Nothing), DataGridView)
@@ -250,6 +250,8 @@ Public Class ArbeitspapierTests
                        Dim id = Mandantenpapier(ExcelMitKopf(), "xlsx", "3_2", "Bericht Excel")
                        Maus("GridMouseDoubleClick", Zeile(id))
                        Dim formular = Offen(Of frmExcel)()
+                       ' the size of its resources, not the 300 x 300 of a form without one
+                       Assert.Equal(New Drawing.Size(1024, 768), formular.ClientSize)
                        formular.SpreadsheetControl1.Document.Worksheets(0).Cells("A3").Value = "Saldo 42"
                        formular.SpreadsheetControl1.Modified = True
                        formular.Close()
@@ -329,31 +331,6 @@ Public Class ArbeitspapierTests
         Assert.Equal(name, ExcelZelle(File.ReadAllBytes(Path.Combine(ordner, "4.2 Auswahl Excel.xlsx")), "B1"))
     End Sub
 
-    <Fact>
-    Public Sub Risiken_2811_speichert_das_Papier_des_Mandanten()
-        Ausfuehren(Sub()
-                       AngemeldetAls(True)
-                       If Sql(Of Integer)("SELECT COUNT(*) FROM Baum WHERE Modus = 'BILMOG_JAP' AND Name = N'Risiken 2811'") = 0 Then
-                           Dim hb = Sql(Of Integer)("INSERT INTO BILMOG_JAP_Handbuch (Dateiname, Modul, Art, Document_Index, Endung, name, STD, GueltigAb, GueltigBis, Eingespielt, letzteAenderung, VersionUp, VersionLo, Logo, Vorgaenger) " &
-                                                    "VALUES (N'2.8.1.1 Risiken', 'BILMOG_JAP', 'AH', '2_8_1_1', 'pdf', N'Risiken', 1, '2024-01-01', '2099-12-31', GETDATE(), GETDATE(), 1, 0, 0, 0); SELECT SCOPE_IDENTITY()")
-                           Sql(Of Object)("INSERT INTO Baum (ID_Index, ID_Parent, SuchIndex, Nummer, Name, Jahr, Icon, Modus, Dokumente, Sortindex, ROOT_Name, AktualisiertAm, istSTD, istSichtbar) " &
-                                          "VALUES (90, 3, '2_8_1_1', '2.8.1.1.', N'Risiken 2811', 2024, 6, 'BILMOG_JAP', @p0, '0002.0090...Risiken', N'Handbuch Jahresabschlussprüfung', GETDATE(), 1, 1)", hb.ToString)
-                       End If
-                       Start.BarButtonItemBILMOG_JAP.PerformClick()
-                       Warten(300)
-                       Dim vorher = LetzteArbeitshilfe()
-                       Dialoge.Enqueue(Sub(f)
-                                           Dim risiken = CType(f, frmRisikostrategieRisiken)
-                                           risiken.BarButtonItemSpeichern.PerformClick()
-                                           risiken.Close()
-                                       End Sub)
-                       KnotenDoppelklick("Risiken 2811")
-                       Dim neu = NeueArbeitshilfe(vorher)
-                       Assert.NotEqual(0, neu)
-                       Assert.Equal("2_8_1_1", Sql(Of String)("SELECT Document_Index FROM Arbeitshilfen WHERE ID = @p0", neu))
-                   End Sub)
-    End Sub
-
     ''' <summary>Issue 6: the Excel host stand-in with the program's own header code.</summary>
     <Fact>
     Public Sub Kopfdaten_setzen_Excel_schreibt_den_Kopf_in_die_Arbeitsmappe_im_Excel_Stand_in()
@@ -424,6 +401,9 @@ Public Class ArbeitspapierTests
                        Dim doc = word.Documents(1)
                        Assert.EndsWith("_Anlage Bericht.docx", doc.FullName)
                        Assert.Contains("Inhalt der Anlage", doc.Content.Text)
+                       ' the form shows the document, at frmExcel's size
+                       Assert.Contains("Inhalt der Anlage", formular.MemoEditDokument.Text)
+                       Assert.Equal(New Drawing.Size(1024, 768), formular.ClientSize)
                        formular.Close()
                    End Sub)
     End Sub
