@@ -116,17 +116,27 @@ Public Class StrategiePapiereTests
                                            tabelle.BarButtonItemclose.PerformClick()
                                        End Sub)
                        ArbeitspapierTests.KnotenDoppelklick("Prüfungsstrategie")
-                       ' the client's paper from the grid: the table with the saved value
+                       ' the client's paper from the grid: the table with the saved value; then S3 with the
+                       ' Nachweis approach rated 1 instead, saved and evaluated: the Vorräte S3 paper, marked
                        Oeffnen(Papier("3_4_2"), Sub(f)
                                                     Dim tabelle = CType(f, frmRisikostrategieTabelle2024)
                                                     Dim v = tabelle.BandedGridView1
                                                     Dim z = Enumerable.Range(0, v.DataRowCount).First(Function(i) CStr(v.GetRowCellValue(i, "Name")) = "Vorräte")
                                                     wieder = v.GetRowCellValue(z, "STD_S0")
+                                                    v.FocusedRowHandle = z
+                                                    v.SetRowCellValue(z, "STD_S0", False)
+                                                    v.SetRowCellValue(z, "STD_Nachweis", 1)
+                                                    tabelle.BarButtonItem1.PerformClick()
+                                                    tabelle.BarButtonItem2.PerformClick()
                                                     tabelle.BarButtonItemclose.PerformClick()
                                                 End Sub)
                    End Sub)
         Assert.Equal(True, gespeichert)
         Assert.Equal(True, wieder)
+        Dim s3 = Sql(Of Byte())("SELECT Daten FROM Arbeitshilfen WHERE ID = (SELECT MAX(ID) FROM Arbeitshilfen WHERE Document_Index = '5_2__VO_S3')")
+        Using ms As New IO.MemoryStream(s3), wd = DocumentFormat.OpenXml.Packaging.WordprocessingDocument.Open(ms, False)
+            Assert.Contains("Strategie 2/3X", wd.MainDocumentPart.Document.Body.InnerText)
+        End Using
     End Sub
 
 End Class
