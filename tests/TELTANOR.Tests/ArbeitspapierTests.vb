@@ -146,7 +146,9 @@ Public Class ArbeitspapierTests
         Dim dgv = CType(view.GetType().GetMethod("ShownGrid", alle).Invoke(view, Nothing), DataGridView)
         dgv.FirstDisplayedScrollingRowIndex = zeilenHandle
         Dim r = dgv.GetCellDisplayRectangle(1, zeilenHandle, False)
-        view.GetType().GetMethod(methode, alle).Invoke(view, {New MouseEventArgs(taste, 2, r.X + 3, r.Y + r.Height \ 2, 0)})
+        ' Scrolled near the end, Mono's grid gives the rectangle as if unscrolled: the row is looked for by its own hit test.
+        Dim y = Enumerable.Range(0, dgv.Height).First(Function(p) dgv.HitTest(r.X + 3, p).RowIndex = zeilenHandle)
+        view.GetType().GetMethod(methode, alle).Invoke(view, {New MouseEventArgs(taste, 2, r.X + 3, y + 2, 0)})
     End Sub
 
     Private Shared Sub Rechtsklick(zeilenHandle As Integer)
