@@ -124,8 +124,9 @@ Public Class StrategiePapiereTests
                                                     Dim z = Enumerable.Range(0, v.DataRowCount).First(Function(i) CStr(v.GetRowCellValue(i, "Name")) = "Vorräte")
                                                     wieder = v.GetRowCellValue(z, "STD_S0")
                                                     v.FocusedRowHandle = z
-                                                    v.SetRowCellValue(z, "STD_S0", False)
-                                                    v.SetRowCellValue(z, "STD_Nachweis", 1)
+                                                    v.FocusedColumn = tabelle.colSTD_Nachweis
+                                                    tabelle.RepositoryItemLookUpEdit3.RaiseEditValueChanging(tabelle.GridControl1, New ChangingEventArgs(-1, 1))
+                                                    v.SetRowCellValue(z, tabelle.colSTD_Nachweis, 1)
                                                     tabelle.BarButtonItem1.PerformClick()
                                                     tabelle.BarButtonItem2.PerformClick()
                                                     tabelle.BarButtonItemclose.PerformClick()
