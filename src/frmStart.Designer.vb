@@ -1169,7 +1169,7 @@ Partial Class frmStart
         Me.RibbonPageRolleBearbeiten.Groups.AddRange(New DevExpress.XtraBars.Ribbon.RibbonPageGroup() {Me.RibbonPageGroup10})
         Me.RibbonPageRolleBearbeiten.Name = "RibbonPageRolleBearbeiten"
         Me.RibbonPageRolleBearbeiten.Text = "Rolle bearbeiten"
-        Me.RibbonPageRolleBearbeiten.Visible = False
+        Me.RibbonPageRolleBearbeiten.Visible = True
         '
         'RibbonPageGroup10
         '
@@ -1189,7 +1189,7 @@ Partial Class frmStart
         Me.RibbonPageBenutzerBearbeiten.Groups.AddRange(New DevExpress.XtraBars.Ribbon.RibbonPageGroup() {Me.RibbonPageGroup11})
         Me.RibbonPageBenutzerBearbeiten.Name = "RibbonPageBenutzerBearbeiten"
         Me.RibbonPageBenutzerBearbeiten.Text = "Benutzer bearbeiten"
-        Me.RibbonPageBenutzerBearbeiten.Visible = False
+        Me.RibbonPageBenutzerBearbeiten.Visible = True
         '
         'RibbonPageGroup11
         '
@@ -1209,7 +1209,7 @@ Partial Class frmStart
         Me.RibbonPageMandantBearbeiten.Groups.AddRange(New DevExpress.XtraBars.Ribbon.RibbonPageGroup() {Me.RibbonPageGroup8})
         Me.RibbonPageMandantBearbeiten.Name = "RibbonPageMandantBearbeiten"
         Me.RibbonPageMandantBearbeiten.Text = "Mandant bearbeiten"
-        Me.RibbonPageMandantBearbeiten.Visible = False
+        Me.RibbonPageMandantBearbeiten.Visible = True
         '
         'RibbonPageGroup8
         '
@@ -1229,7 +1229,7 @@ Partial Class frmStart
         Me.RibbonPageEigenePraxis.Groups.AddRange(New DevExpress.XtraBars.Ribbon.RibbonPageGroup() {Me.RibbonPageGroup7})
         Me.RibbonPageEigenePraxis.Name = "RibbonPageEigenePraxis"
         Me.RibbonPageEigenePraxis.Text = "Eigene Praxis bearbeiten"
-        Me.RibbonPageEigenePraxis.Visible = False
+        Me.RibbonPageEigenePraxis.Visible = True
         '
         'RibbonPageGroup7
         '

@@ -1,5 +1,6 @@
 ' Stand-in for DevExpress.XtraLayout: a LayoutControl is a Panel (the designer already places its controls);
-' its items keep what the designer sets, hide their control when made invisible, and their captions are painted.
+' its items keep what the designer sets, scale with the form as its controls do, hide their control when made
+' invisible, and their captions are painted.
 Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 Imports DevExpress.Utils
@@ -181,6 +182,20 @@ Namespace DevExpress.XtraLayout
                 Return Root.AllItems().ToList()
             End Get
         End Property
+        ' A form shown at another font or DPI than its designer's scales its controls; the items scale with them,
+        ' and so do the minimum and maximum sizes of the controls they hold (which Mono's scaling leaves as designed).
+        Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
+            MyBase.ScaleControl(factor, specified)
+            For Each c As Control In Controls
+                c.MinimumSize = New Size(CInt(c.MinimumSize.Width * factor.Width), CInt(c.MinimumSize.Height * factor.Height))
+                c.MaximumSize = New Size(CInt(c.MaximumSize.Width * factor.Width), CInt(c.MaximumSize.Height * factor.Height))
+            Next
+            For Each item In Items
+                item.Location = New Point(CInt(item.Location.X * factor.Width), CInt(item.Location.Y * factor.Height))
+                item.Size = New Size(CInt(item.Size.Width * factor.Width), CInt(item.Size.Height * factor.Height))
+                item.TextSize = New Size(CInt(item.TextSize.Width * factor.Width), CInt(item.TextSize.Height * factor.Height))
+            Next
+        End Sub
         Public Function GetItemByControl(c As Control) As LayoutControlItem
             Return Items.OfType(Of LayoutControlItem)().FirstOrDefault(Function(i) i.Control Is c)
         End Function
