@@ -44,7 +44,8 @@ Public Class OberflaecheEinstellungenTests
                            einstellungen.Reload()
                            Assert.Equal({addIns, True}, {einstellungen.mitWordPlugIns, einstellungen.LokalerServerAktiviert})
                            Assert.Equal(db.Verbindung, einstellungen.TELTANOR_Client)
-                           Assert.Equal({server, "True"}, {CStr(db.Wert("select Server from Server")), CStr(CBool(db.Wert("select aktiv from Server")))})
+                           Assert.Equal(server, db.Wert("select Server from Server"))
+                           Assert.True(CBool(db.Wert("select aktiv from Server")))
                        Finally
                            ' Reload also dropped the test's connection to its database.
                            einstellungen("TELTANOR_ConnectionString") = db.Verbindung
