@@ -94,13 +94,22 @@ Public Class OberflaecheEinstellungenTests
         Assert.Empty(unlesbar)
     End Sub
 
+    ''' <summary>The items on the ribbon page that is open.</summary>
+    Private Shared Function GewaehlteSeite() As List(Of BarItem)
+        Return Start.Controls.OfType(Of DevExpress.XtraBars.Ribbon.RibbonControl)().Single().SelectedPage.Groups.
+            SelectMany(Function(g) g.ItemLinks).Select(Function(l) l.Item).ToList()
+    End Function
+
     <Fact>
-    Public Sub Eigene_Praxis_zeigt_ihre_Seite_mit_Logo_verwalten()
+    Public Sub Verwaltung_zeigt_die_Seite_ihrer_Befehle_und_Logo_verwalten_oeffnet_die_Liste()
         Ausfuehren(Sub()
                        Programm.AngemeldetAls(False)
+                       For Each befehl In {(Start.BarButtonItemBenutzer, "Benutzer anlegen"), (Start.BarButtonItemMandanten, "Mandant anlegen"), (Start.BarButtonItemRolle, "Rolle anlegen")}
+                           befehl.Item1.PerformClick()
+                           Assert.Contains(befehl.Item2, GewaehlteSeite().Select(Function(i) i.Caption))
+                       Next
                        Start.BarButtonItemVerwaltungEigenePraxis.PerformClick()
-                       Dim logo = Start.Controls.OfType(Of DevExpress.XtraBars.Ribbon.RibbonControl)().Single().SelectedPage.Groups.SelectMany(Function(g) g.ItemLinks).Select(Function(l) l.Item).
-                           Single(Function(i) i.Caption = "Logo verwalten")
+                       Dim logo = GewaehlteSeite().Single(Function(i) i.Caption = "Logo verwalten")
                        Dim geoeffnet As Form = Nothing
                        Dialoge.Enqueue(Sub(f)
                                            geoeffnet = f
