@@ -41,6 +41,7 @@ Public Class OberflaecheEinstellungenTests
                                                Klick(d.BtnAnmelden)
                                            End Sub)
                            Start.BarButtonItemEinstellungen.PerformClick()
+                           Assert.Equal({True, True}, {frmStart.TELTANORServer.aktiv, Start.BarButtonItemImportAltsystem.Enabled})
                            einstellungen.Reload()
                            Assert.Equal({addIns, True}, {einstellungen.mitWordPlugIns, einstellungen.LokalerServerAktiviert})
                            Assert.Equal(db.Verbindung, einstellungen.TELTANOR_Client)

@@ -366,27 +366,4 @@ Public Class VerwaltungTests
     End Sub
 #End Region
 
-#Region "Einstellungen"
-    <Fact>
-    Public Sub Einstellungen_speichern_den_alten_Server_und_die_Word_AddIns()
-        Ausfuehren(Sub()
-                       Programm.AngemeldetAls(False)
-                       Dim addIns = Not TELTANOR.My.Settings.Default.mitWordPlugIns
-                       Dim server = New SqlConnectionStringBuilder(db.Verbindung).DataSource
-                       Dialoge.Enqueue(Sub(f)
-                                           Dim d = CType(f, frmEinstellungen)
-                                           d.CheckEditAddIn.Checked = addIns
-                                           d.TextEditSever_QSSalt.Text = server
-                                           d.CheckEdit5.Checked = True
-                                           Klick(d.BtnAnmelden)
-                                       End Sub)
-                       Start.BarButtonItemEinstellungen.PerformClick()
-                       Assert.Equal(addIns, TELTANOR.My.Settings.Default.mitWordPlugIns)
-                       Assert.Equal(server, db.Wert("select Server from Server"))
-                       Assert.Equal({True, True, True}, {CBool(db.Wert("select aktiv from Server")), frmStart.TELTANORServer.aktiv, Start.BarButtonItemImportAltsystem.Enabled})
-                       db.Wert("update Server set aktiv=0")
-                   End Sub)
-    End Sub
-#End Region
-
 End Class
