@@ -17,6 +17,14 @@ Namespace My
             End Get
         End Property
 
+        ' Mono's settings provider saves a user setting that was never set as empty (UpdateAdresse lost its address):
+        ' each is set to its value before a save.
+        Private Sub MySettings_SettingsSaving(sender As Object, e As Global.System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
+            For Each einstellung As Global.System.Configuration.SettingsProperty In Me.Properties
+                If einstellung.Attributes.Contains(GetType(Global.System.Configuration.UserScopedSettingAttribute)) Then Me(einstellung.Name) = Me(einstellung.Name)
+            Next
+        End Sub
+
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),
          Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,14330;Initial Catalog=TELTANOR;User ID=sa;Password=sa")>

@@ -26,6 +26,7 @@ Public Class OberflaecheEinstellungenTests
                        Programm.AngemeldetAls(False)
                        Dim einstellungen = TELTANOR.My.Settings.Default
                        Dim addIns = Not einstellungen.mitWordPlugIns
+                       Dim adresse = einstellungen.UpdateAdresse
                        Dim server = New SqlConnectionStringBuilder(db.Verbindung).DataSource
                        Dim vorher = frmStart.TELTANORServer
                        ' the local server: the program's own database answers as one
@@ -44,6 +45,7 @@ Public Class OberflaecheEinstellungenTests
                            Assert.Equal({True, True}, {frmStart.TELTANORServer.aktiv, Start.BarButtonItemImportAltsystem.Enabled})
                            einstellungen.Reload()
                            Assert.Equal({addIns, True}, {einstellungen.mitWordPlugIns, einstellungen.LokalerServerAktiviert})
+                           Assert.Equal(adresse, einstellungen.UpdateAdresse)
                            Assert.Equal(db.Verbindung, einstellungen.TELTANOR_Client)
                            Assert.Equal(server, db.Wert("select Server from Server"))
                            Assert.True(CBool(db.Wert("select aktiv from Server")))
