@@ -459,14 +459,71 @@ Namespace DevExpress.XtraEditors
         End Property
     End Class
 
+    ' Bound to Properties.DataSource, Properties.Items holds one item a row (Value = ValueMember, Description =
+    ' DisplayMember); EditValue is the ticked items' values joined by ", ". Picking an item
+    ' in the drop-down ticks or unticks it.
     Public Class CheckedComboBoxEdit
         Inherits ComboBox
+        Implements IPropertiesOwner
+        Private _boundList As IBindingList
+        Private _editValue As Object
+        Public Sub New()
+            Properties.Owner = Me
+        End Sub
         Public ReadOnly Property Properties As New RepositoryItemCheckedComboBoxEdit
         Public Property StyleController As IStyleController
         Public Property EditValue As Object
+            Get
+                Return _editValue
+            End Get
+            Set(value As Object)
+                _editValue = value
+                Dim werte = If(IsEmpty(value), {}, value.ToString().Split(","c).Select(Function(t) t.Trim()).ToArray())
+                For Each item In Properties.Items
+                    item.CheckState = If(werte.Any(Function(w) SameValue(item.Value, w)), CheckState.Checked, CheckState.Unchecked)
+                Next
+                Text = String.Join(", ", Properties.Items.Where(Function(i) i.CheckState = CheckState.Checked))
+            End Set
+        End Property
         Public Sub SetEditValue(value As Object)
             EditValue = value
-            Text = If(IsEmpty(value), "", value.ToString())
+        End Sub
+        ' The edit value made from the items' ticks.
+        Private Sub RefreshEditValue()
+            EditValue = String.Join(", ", Properties.Items.Where(Function(i) i.CheckState = CheckState.Checked).Select(Function(i) i.Value))
+        End Sub
+        Protected Overrides Sub OnSelectionChangeCommitted(e As EventArgs)
+            MyBase.OnSelectionChangeCommitted(e)
+            Dim item = TryCast(SelectedItem, CheckedListBoxItem)
+            If item Is Nothing Then Return
+            item.CheckState = If(item.CheckState = CheckState.Checked, CheckState.Unchecked, CheckState.Checked)
+            BeginInvoke(New Action(AddressOf RefreshEditValue))
+        End Sub
+        Private Sub PropertiesChanged() Implements IPropertiesOwner.PropertiesChanged
+            Dim list = If(Properties.DataSource Is Nothing, Nothing, ListBindingHelper.GetList(Properties.DataSource))
+            If _boundList IsNot list Then
+                If _boundList IsNot Nothing Then RemoveHandler _boundList.ListChanged, AddressOf ListChanged
+                _boundList = TryCast(list, IBindingList)
+                If _boundList IsNot Nothing Then AddHandler _boundList.ListChanged, AddressOf ListChanged
+            End If
+            Fill()
+        End Sub
+        Private Sub ListChanged(sender As Object, e As ListChangedEventArgs)
+            Fill()
+        End Sub
+        Private Sub Fill()
+            Dim list = TryCast(If(Properties.DataSource Is Nothing, Nothing, ListBindingHelper.GetList(Properties.DataSource)), IList)
+            If list Is Nothing Then Return
+            Dim props = ListBindingHelper.GetListItemProperties(list)
+            Dim dp = If(Properties.DisplayMember = "", Nothing, props.Find(Properties.DisplayMember, True))
+            Dim vp = If(Properties.ValueMember = "", Nothing, props.Find(Properties.ValueMember, True))
+            Properties.Items.Clear()
+            For Each row In list
+                Properties.Items.Add(New CheckedListBoxItem(If(vp Is Nothing, row, vp.GetValue(row)), Convert.ToString(If(dp Is Nothing, row, dp.GetValue(row)))))
+            Next
+            Items.Clear()
+            Items.AddRange(Properties.Items.ToArray())
+            EditValue = _editValue
         End Sub
     End Class
 

@@ -46,6 +46,7 @@ Namespace DevExpress.XtraGrid
             AddHandler Grid.CurrentCellDirtyStateChanged, AddressOf GridDirty
             AddHandler Grid.CellContentClick, Sub(s, e) If e.RowIndex >= 0 AndAlso Grid.IsCurrentCellInEditMode AndAlso TypeOf Grid.CurrentCell Is DataGridViewCheckBoxCell Then CellEdited(Grid.CurrentCell)
             AddHandler Grid.CellValueChanged, Sub(s, e) If e.RowIndex >= 0 Then View?.OnCellValueChanged(New CellValueChangedEventArgs(e.RowIndex, ColumnAt(e.ColumnIndex), Grid(e.ColumnIndex, e.RowIndex).Value))
+            AddHandler Grid.CellClick, Sub(s, e) If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso Grid.Columns(e.ColumnIndex).Name = ColumnView.CheckBoxSelectorName Then View?.ToggleRow(e.RowIndex)
             AddHandler Grid.ColumnWidthChanged, AddressOf GridColumnWidthChanged
             AddHandler Grid.DragEnter, Sub(s, e) OnDragEnter(e)
             AddHandler Grid.DragOver, Sub(s, e) OnDragOver(e)

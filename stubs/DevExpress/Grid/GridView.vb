@@ -77,6 +77,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return OptionsSelection.MultiSelect
         End Function
 
+        Friend Overrides Function CheckBoxSelect() As Boolean
+            Return OptionsSelection.MultiSelect AndAlso OptionsSelection.MultiSelectMode = GridMultiSelectMode.CheckBoxRowSelect
+        End Function
+
 #Region "Master-detail"
         Private Function ChildRows(rowHandle As Integer, relationIndex As Integer) As DataView
             Dim row = TryCast(GetRow(rowHandle), DataRowView)
@@ -145,12 +149,37 @@ Namespace DevExpress.XtraGrid.Views.Grid
             OnClick(New DXMouseEventArgs(e.Button, e.Clicks, e.X, e.Y, e.Delta))
         End Sub
 
+        ' The images of the bytes shown, read once per byte array.
+        Private Shared ReadOnly Bilder As New Runtime.CompilerServices.ConditionalWeakTable(Of Byte(), Object)
+
+        ''' <summary>The image the bytes hold; Nothing where they hold none.</summary>
+        Private Shared Function Bild(daten As Byte()) As Image
+            Return CType(Bilder.GetValue(daten, Function(d)
+                                                    Try
+                                                        Using ms As New IO.MemoryStream(d), i = Image.FromStream(ms)
+                                                            Return New Bitmap(i)
+                                                        End Using
+                                                    Catch ex As Exception
+                                                        Return Nothing ' not an image
+                                                    End Try
+                                                End Function), Image)
+        End Function
+
         Friend Sub GridMouseDoubleClick(e As MouseEventArgs)
             OnDoubleClick(New DXMouseEventArgs(e.Button, e.Clicks, e.X, e.Y, e.Delta))
         End Sub
 
-        ''' <summary>Lets RowCellStyle handlers colour a cell before the inner grid paints it.</summary>
+        ''' <summary>Lets RowCellStyle handlers colour a cell before the inner grid paints it; the selector column shows the ticks, a picture column the image.</summary>
         Friend Sub GridCellFormatting(e As DataGridViewCellFormattingEventArgs, column As GridColumn)
+            If column Is Nothing AndAlso CheckBoxSelect() AndAlso e.ColumnIndex = 0 AndAlso IsDataRow(e.RowIndex) Then
+                e.Value = IsRowTicked(e.RowIndex)
+                e.FormattingApplied = True
+                Return
+            End If
+            If TypeOf ShownGrid()?.Columns(e.ColumnIndex) Is DataGridViewImageColumn Then
+                e.Value = If(TypeOf e.Value Is Byte(), Bild(CType(e.Value, Byte())), TryCast(e.Value, Image))
+                e.FormattingApplied = True
+            End If
             If RowCellStyleEvent Is Nothing OrElse column Is Nothing OrElse Not IsDataRow(e.RowIndex) Then Return
             Dim a As New AppearanceObject With {.BackColor = e.CellStyle.BackColor, .ForeColor = e.CellStyle.ForeColor, .Font = If(e.CellStyle.Font, Control.DefaultFont)}
             RaiseEvent RowCellStyle(Me, New RowCellStyleEventArgs(e.RowIndex, column, e.Value, a))
@@ -209,7 +238,16 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 Changed?.Invoke()
             End Set
         End Property
+        Private _multiSelectMode As GridMultiSelectMode
         Public Property MultiSelectMode As GridMultiSelectMode
+            Get
+                Return _multiSelectMode
+            End Get
+            Set(value As GridMultiSelectMode)
+                _multiSelectMode = value
+                Changed?.Invoke()
+            End Set
+        End Property
         Public Property EnableAppearanceFocusedCell As Boolean = True
         Public Property ShowCheckBoxSelectorInColumnHeader As DefaultBoolean = DefaultBoolean.Default
         Public Property ShowCheckBoxSelectorInGroupRow As DefaultBoolean = DefaultBoolean.Default

@@ -295,13 +295,15 @@ Namespace DevExpress.XtraTreeList
         End Sub
 
         Public Sub CollapseAll()
-            Tree.CollapseAll()
+            For Each n In _allNodes
+                n.Expanded = False
+            Next
         End Sub
 
-        ''' <summary>Expands the nodes above the level and collapses the others.</summary>
+        ''' <summary>Expands the nodes from the root level down to the level (0: the root nodes); deeper nodes stay as they are.</summary>
         Public Sub ExpandToLevel(level As Integer)
-            For Each n In _allNodes
-                n.Expanded = n.Level < level
+            For Each n In _allNodes.Where(Function(x) x.Level <= level)
+                n.Expanded = True
             Next
         End Sub
 

@@ -216,6 +216,11 @@ Namespace DevExpress.XtraGrid.Views.Base
             Set(value As Integer)
                 _focused = value
                 _focusSet = True
+                ' Outside CheckBoxRowSelect the focused row is the selected one.
+                If Not CheckBoxSelect() Then
+                    _selected.Clear()
+                    If IsDataRow(value) Then _selected.Add(value)
+                End If
                 Dim g = ShownGrid()
                 If g IsNot Nothing Then
                     Syncing = True
@@ -223,6 +228,10 @@ Namespace DevExpress.XtraGrid.Views.Base
                         If IsDataRow(value) Then
                             Dim cell = g.Rows(value).Cells.Cast(Of DataGridViewCell).FirstOrDefault(Function(c) c.Visible)
                             If cell IsNot Nothing Then g.CurrentCell = cell
+                            If Not CheckBoxSelect() Then
+                                g.ClearSelection()
+                                g.Rows(value).Selected = True
+                            End If
                         Else
                             g.CurrentCell = Nothing
                         End If
@@ -272,15 +281,17 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
         End Property
 
+        ''' <summary>
+        ''' Without multi-select the focused row; in CheckBoxRowSelect the ticked rows only; in RowSelect the rows
+        ''' selected in the grid (a click or a move of the focus selects the row) or by SelectRow.
+        ''' </summary>
         Public Function GetSelectedRows() As Integer()
+            If Not MultiSelectEnabled() Then Return If(IsDataRow(FocusedRowHandle), {FocusedRowHandle}, New Integer() {})
             Dim g = ShownGrid()
-            If g IsNot Nothing Then
-                Dim rows = g.SelectedRows.Cast(Of DataGridViewRow).Select(Function(r) r.Index).OrderBy(Function(i) i).ToArray()
-                If rows.Length > 0 OrElse g.CurrentCell Is Nothing Then Return rows
+            If g IsNot Nothing AndAlso Not CheckBoxSelect() Then
+                Return g.SelectedRows.Cast(Of DataGridViewRow).Select(Function(r) r.Index).OrderBy(Function(i) i).ToArray()
             End If
-            Dim sel = _selected.Where(Function(h) IsDataRow(h)).ToArray()
-            If sel.Length = 0 AndAlso IsDataRow(FocusedRowHandle) Then sel = {FocusedRowHandle}
-            Return sel
+            Return _selected.Where(Function(h) IsDataRow(h)).ToArray()
         End Function
 
         Public ReadOnly Property SelectedRowsCount As Integer
@@ -299,6 +310,22 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim g = ShownGrid()
             If g IsNot Nothing Then g.Rows(rowHandle).Selected = True
         End Sub
+
+        ''' <summary>A click on a row's check box in CheckBoxRowSelect ticks or unticks the row.</summary>
+        Friend Sub ToggleRow(rowHandle As Integer)
+            If Not _selected.Remove(rowHandle) Then _selected.Add(rowHandle)
+            ' the grid's own click selected just the clicked row: the ticked rows are shown selected
+            Dim g = ShownGrid()
+            If g Is Nothing Then Return
+            For Each r As DataGridViewRow In g.Rows
+                r.Selected = _selected.Contains(r.Index)
+            Next
+            g.InvalidateRow(rowHandle)
+        End Sub
+
+        Friend Function IsRowTicked(rowHandle As Integer) As Boolean
+            Return _selected.Contains(rowHandle)
+        End Function
 
         Public Sub ClearSelection()
             _selected.Clear()
@@ -361,10 +388,15 @@ Namespace DevExpress.XtraGrid.Views.Base
                 g.Columns.Clear()
                 g.ReadOnly = False ' whether a cell may be edited is asked when its editor opens (CheckCanEdit)
                 g.MultiSelect = MultiSelectEnabled()
+                ' CheckBoxRowSelect: a column of check boxes in front ticks the rows.
+                If CheckBoxSelect() Then g.Columns.Add(New DataGridViewCheckBoxColumn With {.Name = CheckBoxSelectorName, .HeaderText = "", .Width = 30, .ReadOnly = True})
                 For Each c In VisibleColumns
                     Dim p = props?.Find(c.FieldName, True)
                     Dim t = If(p Is Nothing, GetType(String), If(Nullable.GetUnderlyingType(p.PropertyType), p.PropertyType))
-                    Dim dc As DataGridViewColumn = If(t Is GetType(Boolean), New DataGridViewCheckBoxColumn(), New DataGridViewTextBoxColumn())
+                    ' a picture editor, or image bytes, show the picture
+                    Dim bild = TypeOf c.ColumnEdit Is XtraEditors.Repository.RepositoryItemPictureEdit OrElse t Is GetType(Byte())
+                    Dim dc As DataGridViewColumn = If(t Is GetType(Boolean), New DataGridViewCheckBoxColumn(),
+                        If(bild, New DataGridViewImageColumn With {.ImageLayout = DataGridViewImageCellLayout.Zoom, .DefaultCellStyle = New DataGridViewCellStyle With {.NullValue = Nothing}}, New DataGridViewTextBoxColumn()))
                     dc.DataPropertyName = c.FieldName
                     dc.Name = If(c.Name <> "", c.Name, c.FieldName)
                     dc.HeaderText = If(c.OptionsColumn.ShowCaption, c.GetCaption(), "")
@@ -385,6 +417,11 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
 
         Friend Overridable Function MultiSelectEnabled() As Boolean
+            Return False
+        End Function
+
+        Friend Const CheckBoxSelectorName As String = "DX$CheckboxSelectorColumn"
+        Friend Overridable Function CheckBoxSelect() As Boolean
             Return False
         End Function
 

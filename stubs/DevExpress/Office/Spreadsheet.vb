@@ -19,10 +19,20 @@ Namespace DevExpress.Spreadsheet
         Implements IWorkbook, IDisposable
 
         Friend Book As XLWorkbook
+        ' Told when a cell of the workbook gets a value (the control it belongs to counts itself modified).
+        Friend Geaendert As Action
+        ' The workbooks by their ClosedXML book, so a cell written through any range finds its workbook.
+        Private Shared ReadOnly Buecher As New Runtime.CompilerServices.ConditionalWeakTable(Of IXLWorkbook, Workbook)
 
         Public Sub New()
             Book = New XLWorkbook()
             Book.AddWorksheet("Sheet1")
+            Buecher.Add(Book, Me)
+        End Sub
+
+        Friend Shared Sub ZelleGeaendert(range As IXLRange)
+            Dim wb As Workbook = Nothing
+            If Buecher.TryGetValue(range.Worksheet.Workbook, wb) Then wb.Geaendert?.Invoke()
         End Sub
 
         Public ReadOnly Property Worksheets As WorksheetCollection Implements IWorkbook.Worksheets
@@ -50,6 +60,7 @@ Namespace DevExpress.Spreadsheet
         Public Function LoadDocument(fileName As String) As Boolean Implements IWorkbook.LoadDocument
             Dim alt = Book
             Book = New XLWorkbook(fileName)
+            Buecher.Add(Book, Me)
             alt.Dispose()
             Return True
         End Function
@@ -255,6 +266,7 @@ Namespace DevExpress.Spreadsheet
             End Get
             Set(value As CellValue)
                 XlRange.Value = If(value Is Nothing, Blank.Value, value.Wert)
+                Workbook.ZelleGeaendert(XlRange)
             End Set
         End Property
 
@@ -264,6 +276,7 @@ Namespace DevExpress.Spreadsheet
             End Get
             Set(value As String)
                 XlRange.FormulaA1 = value.TrimStart("="c)
+                Workbook.ZelleGeaendert(XlRange)
             End Set
         End Property
 
@@ -297,6 +310,7 @@ Namespace DevExpress.Spreadsheet
 
         Public Sub Clear()
             XlRange.Clear()
+            Workbook.ZelleGeaendert(XlRange)
         End Sub
     End Class
 

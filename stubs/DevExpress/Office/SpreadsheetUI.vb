@@ -13,7 +13,11 @@ Namespace DevExpress.XtraSpreadsheet
         Private ReadOnly _book As New Workbook
         Private _datei As String
 
-        ''' <summary>Set by the program; loading and saving clear it.</summary>
+        Public Sub New()
+            _book.Geaendert = Sub() Modified = True
+        End Sub
+
+        ''' <summary>Set when a cell of the document gets a value; loading and saving clear it.</summary>
         Public Property Modified As Boolean
         Public Property [ReadOnly] As Boolean
 
