@@ -469,8 +469,10 @@ Namespace DevExpress.XtraEditors
         Private _editValue As Object
         Public Sub New()
             Properties.Owner = Me
+            DrawMode = DrawMode.OwnerDrawFixed
         End Sub
         Public ReadOnly Property Properties As New RepositoryItemCheckedComboBoxEdit
+
         Public Property StyleController As IStyleController
         Public Property EditValue As Object
             Get
@@ -499,6 +501,15 @@ Namespace DevExpress.XtraEditors
             item.CheckState = If(item.CheckState = CheckState.Checked, CheckState.Unchecked, CheckState.Checked)
             BeginInvoke(New Action(AddressOf RefreshEditValue))
         End Sub
+        ' Each item of the drop-down with its tick.
+        Protected Overrides Sub OnDrawItem(e As DrawItemEventArgs)
+            e.DrawBackground()
+            Dim item = If(e.Index < 0, Nothing, TryCast(Items(e.Index), CheckedListBoxItem))
+            If item Is Nothing Then Return
+            ControlPaint.DrawCheckBox(e.Graphics, e.Bounds.X + 2, e.Bounds.Y + 2, e.Bounds.Height - 4, e.Bounds.Height - 4, If(item.CheckState = CheckState.Checked, ButtonState.Checked, ButtonState.Normal))
+            TextRenderer.DrawText(e.Graphics, item.Description, e.Font, New Point(e.Bounds.X + e.Bounds.Height + 2, e.Bounds.Y), e.ForeColor)
+        End Sub
+
         Private Sub PropertiesChanged() Implements IPropertiesOwner.PropertiesChanged
             Dim list = If(Properties.DataSource Is Nothing, Nothing, ListBindingHelper.GetList(Properties.DataSource))
             If _boundList IsNot list Then

@@ -169,13 +169,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             OnDoubleClick(New DXMouseEventArgs(e.Button, e.Clicks, e.X, e.Y, e.Delta))
         End Sub
 
-        ''' <summary>Lets RowCellStyle handlers colour a cell before the inner grid paints it; the selector column shows the ticks, a picture column the image.</summary>
+        ''' <summary>Lets RowCellStyle handlers colour a cell before the inner grid paints it; a picture column shows the image.</summary>
         Friend Sub GridCellFormatting(e As DataGridViewCellFormattingEventArgs, column As GridColumn)
-            If column Is Nothing AndAlso CheckBoxSelect() AndAlso e.ColumnIndex = 0 AndAlso IsDataRow(e.RowIndex) Then
-                e.Value = IsRowTicked(e.RowIndex)
-                e.FormattingApplied = True
-                Return
-            End If
             If TypeOf ShownGrid()?.Columns(e.ColumnIndex) Is DataGridViewImageColumn Then
                 e.Value = If(TypeOf e.Value Is Byte(), Bild(CType(e.Value, Byte())), TryCast(e.Value, Image))
                 e.FormattingApplied = True

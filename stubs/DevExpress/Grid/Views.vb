@@ -309,28 +309,31 @@ Namespace DevExpress.XtraGrid.Views.Base
             _selected.Add(rowHandle)
             Dim g = ShownGrid()
             If g IsNot Nothing Then g.Rows(rowHandle).Selected = True
+            ShowTicks()
         End Sub
 
         ''' <summary>A click on a row's check box in CheckBoxRowSelect ticks or unticks the row.</summary>
         Friend Sub ToggleRow(rowHandle As Integer)
             If Not _selected.Remove(rowHandle) Then _selected.Add(rowHandle)
-            ' the grid's own click selected just the clicked row: the ticked rows are shown selected
-            Dim g = ShownGrid()
-            If g Is Nothing Then Return
-            For Each r As DataGridViewRow In g.Rows
-                r.Selected = _selected.Contains(r.Index)
-            Next
-            g.InvalidateRow(rowHandle)
+            ShowTicks()
         End Sub
 
-        Friend Function IsRowTicked(rowHandle As Integer) As Boolean
-            Return _selected.Contains(rowHandle)
-        End Function
+        ''' <summary>In CheckBoxRowSelect the selector column shows the ticked rows, and they are shown selected.</summary>
+        Private Sub ShowTicks()
+            Dim g = ShownGrid()
+            If g Is Nothing OrElse Not CheckBoxSelect() OrElse g.Columns.Count = 0 OrElse g.Columns(0).Name <> CheckBoxSelectorName Then Return
+            For Each r As DataGridViewRow In g.Rows
+                r.Cells(0).Value = _selected.Contains(r.Index)
+                r.Selected = _selected.Contains(r.Index)
+            Next
+        End Sub
 
         Public Sub ClearSelection()
             _selected.Clear()
             ShownGrid()?.ClearSelection()
+            ShowTicks()
         End Sub
+
 #End Region
 
 #Region "Columns, sorting, editing"
@@ -414,6 +417,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                 g.CurrentCell = g.Rows(_focused).Cells(0)
                 Syncing = False
             End If
+            ShowTicks()
         End Sub
 
         Friend Overridable Function MultiSelectEnabled() As Boolean
