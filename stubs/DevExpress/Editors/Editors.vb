@@ -460,8 +460,8 @@ Namespace DevExpress.XtraEditors
     End Class
 
     ' Bound to Properties.DataSource, Properties.Items holds one item a row (Value = ValueMember, Description =
-    ' DisplayMember); EditValue is the ticked items' values joined by ", ". Picking an item
-    ' in the drop-down ticks or unticks it.
+    ' DisplayMember); EditValue is the ticked items' values joined by ", ". Picking an item in the drop-down ticks
+    ' or unticks it.
     Public Class CheckedComboBoxEdit
         Inherits ComboBox
         Implements IPropertiesOwner
@@ -472,7 +472,6 @@ Namespace DevExpress.XtraEditors
             DrawMode = DrawMode.OwnerDrawFixed
         End Sub
         Public ReadOnly Property Properties As New RepositoryItemCheckedComboBoxEdit
-
         Public Property StyleController As IStyleController
         Public Property EditValue As Object
             Get
@@ -509,7 +508,6 @@ Namespace DevExpress.XtraEditors
             ControlPaint.DrawCheckBox(e.Graphics, e.Bounds.X + 2, e.Bounds.Y + 2, e.Bounds.Height - 4, e.Bounds.Height - 4, If(item.CheckState = CheckState.Checked, ButtonState.Checked, ButtonState.Normal))
             TextRenderer.DrawText(e.Graphics, item.Description, e.Font, New Point(e.Bounds.X + e.Bounds.Height + 2, e.Bounds.Y), e.ForeColor)
         End Sub
-
         Private Sub PropertiesChanged() Implements IPropertiesOwner.PropertiesChanged
             Dim list = If(Properties.DataSource Is Nothing, Nothing, ListBindingHelper.GetList(Properties.DataSource))
             If _boundList IsNot list Then

@@ -333,7 +333,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             ShownGrid()?.ClearSelection()
             ShowTicks()
         End Sub
-
 #End Region
 
 #Region "Columns, sorting, editing"
