@@ -115,7 +115,7 @@ Public Class DevExpressVerhaltenTests
                        Dim zeilen = 0
                        Dialoge.Enqueue(Sub(f)
                                            Dim d = CType(f, frmAssJahresübernahme)
-                                           d.ComboBoxEditMandantenName.ItemIndex = 0
+                                           d.ComboBoxEditMandantenName.EditValue = "Testmandant (1)"
                                            d.ComboBoxEditMandantenNameJahr.ItemIndex = 0
                                            d.ComboBoxEditHandbuch.EditValue = "BILMOG_JAP"
                                            zeilen = d.GridView1.RowCount
