@@ -201,7 +201,6 @@ Public Class ArbeitspapierTests
                        Assert.NotNull(formular)
                        Dim blatt = formular.SpreadsheetControl1.Document.Worksheets(0)
                        blatt.Cells("A2").Value = "Wesentlichkeit 1000"
-                       formular.SpreadsheetControl1.Modified = True
                        formular.Close()
                        Dim neu = NeueArbeitshilfe(vorher)
                        Assert.NotEqual(0, neu)
@@ -254,7 +253,6 @@ Public Class ArbeitspapierTests
                        ' the size of its resources, not the 300 x 300 of a form without one
                        Assert.Equal(New Drawing.Size(1024, 768), formular.ClientSize)
                        formular.SpreadsheetControl1.Document.Worksheets(0).Cells("A3").Value = "Saldo 42"
-                       formular.SpreadsheetControl1.Modified = True
                        formular.Close()
                        Assert.Equal("Saldo 42", ExcelZelle(Daten(id), "A3"))
                    End Sub)

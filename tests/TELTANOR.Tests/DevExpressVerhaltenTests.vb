@@ -1,5 +1,5 @@
 ' Jobs that rest on how the DevExpress controls behave: a role's members in the checked combo, expanding
-' the workspace tree, a changed cell in frmExcel, rows ticked in the year take-over.
+' the workspace tree, rows ticked in the year take-over.
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports DevExpress.XtraEditors.Controls
@@ -80,29 +80,6 @@ Public Class DevExpressVerhaltenTests
                        Assert.All(oberste, Sub(n) Assert.False(n.Expanded))
                        Start.BarButtonItem49.PerformClick()
                        Assert.All(oberste, Sub(n) Assert.True(n.Expanded))
-                   End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub Geaenderte_Zelle_in_frmExcel_wird_beim_Schliessen_gespeichert()
-        Ausfuehren(Sub()
-                       Programm.AngemeldetAls(True)
-                       Start.BarButtonItemBILMOG_JAP.PerformClick()
-                       Dim leer As Byte()
-                       Using wb As New ClosedXML.Excel.XLWorkbook, ms As New IO.MemoryStream
-                           wb.AddWorksheet("AP").Cell("A1").Value = "Saldo"
-                           wb.SaveAs(ms)
-                           leer = ms.ToArray()
-                       End Using
-                       Dim id = Mandantenpapier(leer, "xlsx", "Saldenliste")
-                       ' what the workspace's double-click on the paper's row does
-                       Start.openDocument(New Arbeitspapier(CStr(id), frmStart.angemeldeterBenutzer))
-                       Dim formular = Application.OpenForms.OfType(Of frmExcel).Last()
-                       formular.SpreadsheetControl1.ActiveWorksheet.Cells("B1").Value = 4711
-                       formular.Close()
-                       Using ms As New IO.MemoryStream(CType(db.Wert("select Daten from Arbeitshilfen where ID=@p0", id), Byte())), wb As New ClosedXML.Excel.XLWorkbook(ms)
-                           Assert.Equal("4711", wb.Worksheet(1).Cell("B1").GetString())
-                       End Using
                    End Sub)
     End Sub
 

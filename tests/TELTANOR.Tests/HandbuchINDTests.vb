@@ -39,7 +39,6 @@ Public Class HandbuchINDTests
     ''' <summary>The shown workbook's A1 changed and the form closed, as a user edits and closes it.</summary>
     Private Shared Sub AendernUndSchliessen(formular As frmExcel, text As String)
         formular.SpreadsheetControl1.Document.Worksheets(0).Cells("A1").Value = text
-        formular.SpreadsheetControl1.Modified = True
         formular.Close()
     End Sub
 

@@ -294,17 +294,23 @@ Namespace DevExpress.XtraTreeList
             Tree.ExpandAll()
         End Sub
 
+        ' Both change many nodes at once inside one update: Mono's TreeView scrolls its window for each node otherwise,
+        ' and that scroll can wait for ever for an X event while the tree is not shown.
         Public Sub CollapseAll()
+            Tree.BeginUpdate()
             For Each n In _allNodes
                 n.Expanded = False
             Next
+            Tree.EndUpdate()
         End Sub
 
         ''' <summary>Expands the nodes from the root level down to the level (0: the root nodes); deeper nodes stay as they are.</summary>
         Public Sub ExpandToLevel(level As Integer)
+            Tree.BeginUpdate()
             For Each n In _allNodes.Where(Function(x) x.Level <= level)
                 n.Expanded = True
             Next
+            Tree.EndUpdate()
         End Sub
 
         Public Function CalcHitInfo(pt As Point) As TreeListHitInfo
