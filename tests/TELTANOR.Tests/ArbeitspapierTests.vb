@@ -43,20 +43,14 @@ Public Class ArbeitspapierTests
         Warten(300)
     End Sub
 
-    Private Function Sql(Of T)(text As String, ParamArray werte() As Object) As T
-        Dim r = db.Wert(text, werte)
-        If TypeOf r Is IConvertible AndAlso GetType(T) IsNot GetType(Object) Then r = Convert.ChangeType(r, GetType(T))
-        Return If(r Is Nothing OrElse r Is DBNull.Value, Nothing, CType(r, T))
-    End Function
-
     Private Function LetzteArbeitshilfe() As Integer
-        Return Sql(Of Integer)("SELECT ISNULL(MAX(ID), 0) FROM Arbeitshilfen")
+        Return db.Wert(Of Integer)("SELECT ISNULL(MAX(ID), 0) FROM Arbeitshilfen")
     End Function
 
     ''' <summary>Waits (pumping messages) until a paper newer than nachID is stored for the client.</summary>
     Private Function NeueArbeitshilfe(nachID As Integer) As Integer
         For i = 1 To 100
-            Dim id = Sql(Of Integer)("SELECT ISNULL(MAX(ID), 0) FROM Arbeitshilfen WHERE ID > @p0 AND ID_Mandant = @p1", nachID, MandantID)
+            Dim id = db.Wert(Of Integer)("SELECT ISNULL(MAX(ID), 0) FROM Arbeitshilfen WHERE ID > @p0 AND ID_Mandant = @p1", nachID, MandantID)
             If id > 0 Then Return id
             Warten(100)
         Next
@@ -64,7 +58,7 @@ Public Class ArbeitspapierTests
     End Function
 
     Private Function Daten(id As Integer) As Byte()
-        Return Sql(Of Byte())("SELECT Daten FROM Arbeitshilfen WHERE ID = @p0", id)
+        Return db.Wert(Of Byte())("SELECT Daten FROM Arbeitshilfen WHERE ID = @p0", id)
     End Function
 
     ''' <summary>A Word paper whose header holds the bookmarks Kopfdaten_setzen_Word fills.</summary>
@@ -125,7 +119,7 @@ Public Class ArbeitspapierTests
 
     ''' <summary>A paper of the client with the columns the program fills when it takes a handbook paper over (Daten Nothing: a report).</summary>
     Private Function Mandantenpapier(inhalt As Byte(), endung As String, index As String, name As String) As Integer
-        Return Sql(Of Integer)("INSERT INTO Arbeitshilfen (Daten, Dateiname, Modul, Art, Document_Index, Endung, GueltigAb, GueltigBis, Eingespielt, VersionUp, VersionLo, AbschlussJahr, ID_User, ID_Mandant, letzteAenderung, Logo, gesperrt, inPapierkorb, letzteAenderungVon, ausHandbuch, letzteAenderung_AH, GroupCaptionName, SortIndex, Erstelltvon, ErstelltAm, prozent) " &
+        Return db.Wert(Of Integer)("INSERT INTO Arbeitshilfen (Daten, Dateiname, Modul, Art, Document_Index, Endung, GueltigAb, GueltigBis, Eingespielt, VersionUp, VersionLo, AbschlussJahr, ID_User, ID_Mandant, letzteAenderung, Logo, gesperrt, inPapierkorb, letzteAenderungVon, ausHandbuch, letzteAenderung_AH, GroupCaptionName, SortIndex, Erstelltvon, ErstelltAm, prozent) " &
                                "VALUES (@p0, @p1, 'BILMOG_JAP', 'AH', @p2, @p3, '2024-01-01', '2099-12-31', GETDATE(), 1, 0, '2024', 1, @p4, GETDATE(), 0, 0, 0, 'admin', '2024', GETDATE(), 'Test', '9999', 'admin', GETDATE(), 0); SELECT SCOPE_IDENTITY()",
                                If(inhalt, CObj(DBNull.Value)), name, index, endung, MandantID)
     End Function
@@ -171,7 +165,7 @@ Public Class ArbeitspapierTests
 
     <Fact>
     Public Sub Handbuchpapier_Word_oeffnet_aus_dem_Baum_und_landet_mit_Kopfdaten_in_den_Arbeitshilfen()
-        Sql(Of Object)("UPDATE BILMOG_JAP_Handbuch SET Daten = @p0 WHERE Document_Index = '1_1'", WordMitKopf("Vorlage"))
+        db.Wert(Of Object)("UPDATE BILMOG_JAP_Handbuch SET Daten = @p0 WHERE Document_Index = '1_1'", WordMitKopf("Vorlage"))
         Ausfuehren(Sub()
                        ArbeitsplatzOeffnen()
                        Dim vorher = LetzteArbeitshilfe()
@@ -192,7 +186,7 @@ Public Class ArbeitspapierTests
 
     <Fact>
     Public Sub Handbuchpapier_Excel_oeffnet_in_frmExcel_und_landet_mit_Kopfdaten_in_den_Arbeitshilfen()
-        Sql(Of Object)("UPDATE BILMOG_JAP_Handbuch SET Daten = @p0 WHERE Document_Index = '2_1'", ExcelMitKopf())
+        db.Wert(Of Object)("UPDATE BILMOG_JAP_Handbuch SET Daten = @p0 WHERE Document_Index = '2_1'", ExcelMitKopf())
         Ausfuehren(Sub()
                        ArbeitsplatzOeffnen()
                        Dim vorher = LetzteArbeitshilfe()
@@ -219,7 +213,7 @@ Public Class ArbeitspapierTests
                        Assert.NotNull(formular)
                        Assert.Equal("2.2 Prüfungsbericht Vorlage", formular.Text)
                        formular.Close()
-                       Assert.Equal(0, Sql(Of Integer)("SELECT COUNT(*) FROM Arbeitshilfen WHERE ID > @p0", vorher))
+                       Assert.Equal(0, db.Wert(Of Integer)("SELECT COUNT(*) FROM Arbeitshilfen WHERE ID > @p0", vorher))
                    End Sub)
     End Sub
 
@@ -262,7 +256,7 @@ Public Class ArbeitspapierTests
     Public Sub Mandantenpapier_PDF_wird_in_frmPDF_beim_Schliessen_zurueckgespeichert_wenn_die_Datei_sich_aenderte()
         Ausfuehren(Sub()
                        ArbeitsplatzOeffnen()
-                       Dim pdf = Sql(Of Byte())("SELECT Daten FROM BILMOG_JAP_Handbuch WHERE Document_Index = '2_2'")
+                       Dim pdf = db.Wert(Of Byte())("SELECT Daten FROM BILMOG_JAP_Handbuch WHERE Document_Index = '2_2'")
                        Dim id = Mandantenpapier(pdf, "pdf", "3_3", "Bericht PDF")
                        Maus("GridMouseDoubleClick", Zeile(id))
                        Dim formular = Offen(Of frmPDF)()
@@ -411,7 +405,7 @@ Public Class ArbeitspapierTests
     Public Sub Auswahl_drucken_ueber_den_Druckdialog()
         Ausfuehren(Sub()
                        ArbeitsplatzOeffnen()
-                       Dim pdf = Sql(Of Byte())("SELECT Daten FROM BILMOG_JAP_Handbuch WHERE Document_Index = '2_2'")
+                       Dim pdf = db.Wert(Of Byte())("SELECT Daten FROM BILMOG_JAP_Handbuch WHERE Document_Index = '2_2'")
                        Dim ids = {Mandantenpapier(WordMitKopf("Druck"), "docx", "7_3", "Auswahldruck Word"), Mandantenpapier(ExcelMitKopf(), "xlsx", "7_4", "Auswahldruck Excel"), Mandantenpapier(pdf, "pdf", "7_5", "Auswahldruck PDF")}
                        Dim zeilen = ids.Select(Function(id) Zeile(id)).ToArray()
                        Dim view = Arbeitsplatz.GridView1

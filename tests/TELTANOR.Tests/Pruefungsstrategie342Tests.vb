@@ -14,27 +14,6 @@ Public Class Pruefungsstrategie342Tests
         Me.db = db
     End Sub
 
-    Private Function Sql(Of T)(text As String, ParamArray werte() As Object) As T
-        Dim r = db.Wert(text, werte)
-        Return If(r Is Nothing OrElse r Is DBNull.Value, Nothing, CType(Convert.ChangeType(r, GetType(T)), T))
-    End Function
-
-    ''' <summary>Double-clicks the tree node shown with the given name, with the mouse over it (as ArbeitspapierTests).</summary>
-    Private Shared Sub KnotenDoppelklick(name As String)
-        Dim tv = Feld(Of ucArbeitsplatz)("AnzeigeArbeitsplatz").TreeList1.Controls.OfType(Of TreeView).First()
-        tv.ExpandAll()
-        Dim knoten = Alle(tv.Nodes).First(Function(n) n.Nodes.Count = 0 AndAlso n.Text.EndsWith(name))
-        tv.SelectedNode = knoten
-        knoten.EnsureVisible()
-        Cursor.Position = tv.PointToScreen(New Drawing.Point(knoten.Bounds.X + 5, knoten.Bounds.Y + knoten.Bounds.Height \ 2))
-        Warten(100)
-        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tv, {EventArgs.Empty})
-    End Sub
-
-    Private Shared Function Alle(knoten As TreeNodeCollection) As IEnumerable(Of TreeNode)
-        Return knoten.Cast(Of TreeNode).SelectMany(Function(n) {n}.Concat(Alle(n.Nodes)))
-    End Function
-
     <Fact>
     Public Sub Pruefungsstrategie_342_laedt_speichert_wertet_aus_und_schliesst()
         Dim zeilen = 0
@@ -59,17 +38,17 @@ Public Class Pruefungsstrategie342Tests
                                            tabelle.BarButtonItem2.PerformClick()
                                            tabelle.BarButtonItemclose.PerformClick()
                                        End Sub)
-                       KnotenDoppelklick("Prüfungsstrategie")
+                       ArbeitspapierTests.KnotenDoppelklick("Prüfungsstrategie")
                    End Sub)
         Assert.True(zeilen >= 3, "rows loaded: " & zeilen)
         ' Speichern wrote the row with the strategy under the client's new 3.4.2 paper ...
-        Dim ap = Sql(Of Integer)("SELECT MAX(ID) FROM Arbeitshilfen WHERE ID_Mandant = @p0 AND Document_Index = '3_4_2'", mandant)
+        Dim ap = db.Wert(Of Integer)("SELECT MAX(ID) FROM Arbeitshilfen WHERE ID_Mandant = @p0 AND Document_Index = '3_4_2'", mandant)
         Assert.NotEqual(0, ap)
-        Assert.True(Sql(Of Boolean)("SELECT b.STD_S1 FROM JAP_Pruefungsstrategie_Tabelle_AH b JOIN JAP_Pruefungsstrategie a ON a.ID = b.Id_Bilanz WHERE a.Name = N'Sachanlagen' AND b.Id_AH = @p0", ap))
+        Assert.True(db.Wert(Of Boolean)("SELECT b.STD_S1 FROM JAP_Pruefungsstrategie_Tabelle_AH b JOIN JAP_Pruefungsstrategie a ON a.ID = b.Id_Bilanz WHERE a.Name = N'Sachanlagen' AND b.Id_AH = @p0", ap))
         ' ... and Auswerten wrote the S1 paper of that position and marked the row as evaluated with it.
-        Dim papier = Sql(Of Integer)("SELECT MAX(ID) FROM Arbeitshilfen WHERE ID_Mandant = @p0 AND Document_Index = '5_1__SA_S1' AND inPapierkorb = 0", mandant)
+        Dim papier = db.Wert(Of Integer)("SELECT MAX(ID) FROM Arbeitshilfen WHERE ID_Mandant = @p0 AND Document_Index = '5_1__SA_S1' AND inPapierkorb = 0", mandant)
         Assert.NotEqual(0, papier)
-        Assert.Equal(papier, Sql(Of Integer)("SELECT b.Ausgewertet FROM JAP_Pruefungsstrategie_Tabelle_AH b JOIN JAP_Pruefungsstrategie a ON a.ID = b.Id_Bilanz WHERE a.Name = N'Sachanlagen' AND b.Id_AH = @p0", ap))
+        Assert.Equal(papier, db.Wert(Of Integer)("SELECT b.Ausgewertet FROM JAP_Pruefungsstrategie_Tabelle_AH b JOIN JAP_Pruefungsstrategie a ON a.ID = b.Id_Bilanz WHERE a.Name = N'Sachanlagen' AND b.Id_AH = @p0", ap))
         Assert.DoesNotContain(Meldungen, Function(m) m.StartsWith("unerwarteter Dialog") OrElse m.StartsWith("Dialog blieb offen") OrElse m.Contains("Fehler") OrElse m = "ERROR")
     End Sub
 

@@ -34,6 +34,13 @@ Public Class SqlServerStandIn
         End Using
     End Function
 
+    ''' <summary>The first value of the query as T (Nothing for no row or NULL).</summary>
+    Public Function Wert(Of T)(sql As String, ParamArray p() As Object) As T
+        Dim r = Wert(sql, p)
+        If TypeOf r Is IConvertible AndAlso GetType(T) IsNot GetType(Object) Then r = Convert.ChangeType(r, GetType(T))
+        Return If(r Is Nothing OrElse r Is DBNull.Value, Nothing, CType(r, T))
+    End Function
+
     Private Shared Function StandInStarten(datei As String, ByRef port As Integer, Optional ohne As String = Nothing) As Process
         Do
             port = FreierPort()

@@ -13,14 +13,9 @@ Public Class StrategiePapiereTests
         Me.db = db
     End Sub
 
-    Private Function Sql(Of T)(text As String, ParamArray werte() As Object) As T
-        Dim r = db.Wert(text, werte)
-        Return If(r Is Nothing OrElse r Is DBNull.Value, Nothing, CType(Convert.ChangeType(r, GetType(T)), T))
-    End Function
-
     ''' <summary>The client's newest paper with this index, not in the recycle bin.</summary>
     Private Function Papier(index As String) As Integer
-        Return Sql(Of Integer)("SELECT ISNULL(MAX(ID), 0) FROM Arbeitshilfen WHERE ID_Mandant = @p0 AND Document_Index = @p1 AND inPapierkorb = 0", frmStart.angemeldeterBenutzer.lastMandantID, index)
+        Return db.Wert(Of Integer)("SELECT ISNULL(MAX(ID), 0) FROM Arbeitshilfen WHERE ID_Mandant = @p0 AND Document_Index = @p1 AND inPapierkorb = 0", frmStart.angemeldeterBenutzer.lastMandantID, index)
     End Function
 
     ''' <summary>Double-clicks the paper's row in the workspace grid; its form answers with the handler given.</summary>
@@ -87,9 +82,9 @@ Public Class StrategiePapiereTests
                                      End Sub)
                    End Sub)
         Assert.Equal("AV", titel2821)
-        Assert.Equal("Anlagen ohne Nachweis", Sql(Of String)("SELECT Relativ_R_falscher_Darstellungen FROM JAP_2_8_2_x_Inhalt_AH WHERE ID_AH = @p0", p2821))
+        Assert.Equal("Anlagen ohne Nachweis", db.Wert(Of String)("SELECT Relativ_R_falscher_Darstellungen FROM JAP_2_8_2_x_Inhalt_AH WHERE ID_AH = @p0", p2821))
         Assert.NotEqual(0, p2831)
-        Assert.Equal(1, Sql(Of Integer)("SELECT COUNT(*) FROM JAP_2_8_3_x_Inhalt_AH WHERE ID_AH = @p0 AND Beschreibung = N'Bewertung der Anlagen'", p2831))
+        Assert.Equal(1, db.Wert(Of Integer)("SELECT COUNT(*) FROM JAP_2_8_3_x_Inhalt_AH WHERE ID_AH = @p0 AND Beschreibung = N'Bewertung der Anlagen'", p2831))
         Assert.NotEqual(0, p285)
         Assert.True(zeilen285 >= 1, "2.8.5 rows: " & zeilen285)
         Assert.DoesNotContain(Meldungen, Function(m) m.StartsWith("unerwarteter Dialog") OrElse m.StartsWith("Dialog blieb offen") OrElse m.Contains("Fehler") OrElse m = "ERROR")
@@ -134,7 +129,7 @@ Public Class StrategiePapiereTests
                    End Sub)
         Assert.Equal(True, gespeichert)
         Assert.Equal(True, wieder)
-        Dim s3 = Sql(Of Byte())("SELECT Daten FROM Arbeitshilfen WHERE ID = (SELECT MAX(ID) FROM Arbeitshilfen WHERE Document_Index = '5_2__VO_S3')")
+        Dim s3 = db.Wert(Of Byte())("SELECT Daten FROM Arbeitshilfen WHERE ID = (SELECT MAX(ID) FROM Arbeitshilfen WHERE Document_Index = '5_2__VO_S3')")
         Using ms As New IO.MemoryStream(s3), wd = DocumentFormat.OpenXml.Packaging.WordprocessingDocument.Open(ms, False)
             Assert.Contains("Strategie 2/3X", wd.MainDocumentPart.Document.Body.InnerText)
         End Using
