@@ -109,6 +109,7 @@ Public Class Ablage
 
                         myFN = New FileStream(QSSUSERpathTemp & "\" & zufall & "_" & Dateiname, FileMode.OpenOrCreate, FileAccess.Write)
                         myBW = New BinaryWriter(myFN)
+                        Try
 
                         startIndex = 0
                         retval = reader.GetBytes(1, startIndex, buffer, 0, maxsize)
@@ -122,8 +123,10 @@ Public Class Ablage
 
                         myBW.Write(buffer, 0, CInt(retval))
                         myBW.Flush()
-                        myBW.Close()
-                        myFN.Close()
+                        Finally
+                            myBW.Close()
+                            myFN.Close()
+                        End Try
 
                     Loop
 
