@@ -587,7 +587,7 @@ Public Class Arbeitspapier
                     XpositionSuche = oExcel.Application.Selection.width
                     oExcel.Application.ScreenUpdating = False
                     For i = 1 To oExcel.ActiveSheet.Pictures.count
-                        If oExcel.ActiveSheet.Pictures.count = 0 Then
+                        If i > oExcel.ActiveSheet.Pictures.count Then
                             Exit For
                         End If
                         If oExcel.ActiveSheet.Pictures.Item(i).Name = "Logo" Then
@@ -605,11 +605,13 @@ Public Class Arbeitspapier
                         oExcel.ActiveSheet.Pictures.Insert(QSSUSERpathLogo & "\" & _LogoID.ToString & ".jpg").Select()
                         oExcel.Application.Selection.Name = "Logo"
                         Dim oSheet As Microsoft.Office.Interop.Excel.Worksheet = oExcel.ActiveSheet
-                        ' Every shape on the sheet, not only the new logo, gets Left set to half
-                        ' the difference between the TELTANORLogo width and its own width. With 200 and
-                        ' 80 points, Left = (200 - 80) / 2 = 60.
+                        ' Only the shape named Logo gets Left set to half the difference between
+                        ' the TELTANORLogo width and its own width. With 200 and 80 points,
+                        ' Left = (200 - 80) / 2 = 60.
                         For j As Integer = 1 To oSheet.Shapes.Count
-                            oSheet.Shapes.Item(j).Left = (XpositionSuche - oSheet.Shapes.Item(j).Width) / 2
+                            If oSheet.Shapes.Item(j).Name = "Logo" Then
+                                oSheet.Shapes.Item(j).Left = (XpositionSuche - oSheet.Shapes.Item(j).Width) / 2
+                            End If
                         Next
 
                     End If
@@ -775,8 +777,8 @@ Public Class Arbeitspapier
 
     End Sub
     ''' <summary>
-    ''' Writes every column of the row from the fields. For a non-report the file at _DateiPfad must
-    ''' exist. Otherwise the method returns without saving and without a message.
+    ''' Writes the row from the fields but keeps Logo and the creator. For a non-report the file at
+    ''' _DateiPfad must exist. Otherwise the method returns without saving and without a message.
     ''' </summary>
     Private Sub UpdateDocinDB_Arbeitshilfen()
         Dim DocumentData As Byte()
@@ -784,7 +786,7 @@ Public Class Arbeitspapier
 
 
         If _istReport = False Then
-            If File.Exists(_DateiPfad) = False Or _DateiPfad.Length < 1 Then
+            If File.Exists(_DateiPfad) = False OrElse _DateiPfad.Length < 1 Then
                 Exit Sub
             Else
 
@@ -794,8 +796,8 @@ Public Class Arbeitspapier
         End If
 
 
-        ' The UPDATE also sets Erstelltvon and ErstelltAm to the current user and time and clears
-        ' the lock columns. It nulls aktiv, Zusatz and CheckSumme and writes prozent as 33.
+        ' The UPDATE keeps the stored Logo, Erstelltvon and ErstelltAm and clears the lock
+        ' columns. It nulls aktiv, Zusatz and CheckSumme and writes prozent as 33.
         _letzteAenderungVon = _angemeldeterBenutzer.Kuerzel
         _LetzteAenderungAM = Now
         Dim conn As String = "TELTANOR"
@@ -830,9 +832,9 @@ Public Class Arbeitspapier
       [DurchgesehenVon]=@DurchgesehenVon,
       [QSAm]=@QSAm,
       [QSVon]=@QSVon,
-      [Logo]=@Logo,
-      [Erstelltvon]=@Erstelltvon,
-      [ErstelltAm]=@ErstelltAm,
+      [Logo]=[Logo],
+      [Erstelltvon]=[Erstelltvon],
+      [ErstelltAm]=[ErstelltAm],
       [gesperrt]=@gesperrt,
       [gesperrtVon]=@gesperrtVon,
       [gesperrtAm]=@gesperrtAm,
@@ -1230,17 +1232,20 @@ Public Class Arbeitspapier
         End If
 
         Dim tempAP As New Arbeitspapier(ID_AH, _angemeldeterBenutzer)
-        tempAP.schreibeDatei()
+        Try
+            tempAP.schreibeDatei()
 
-        wApp.Documents.Open(tempAP.DateiPfad)
-        ' Underscores become dots and a trailing dot is added: 2_8_4_3 is passed as 2.8.4.3.
-        ChangeIndexAP(My_New_Index.Replace("_", ".") & ".", wApp.ActiveDocument)
+            wApp.Documents.Open(tempAP.DateiPfad)
+            ' Underscores become dots and a trailing dot is added: 2_8_4_3 is passed as 2.8.4.3.
+            ChangeIndexAP(My_New_Index.Replace("_", ".") & ".", wApp.ActiveDocument)
 
-        wApp.ActiveDocument.Save()
-        ' Word is quit before the database save and the delete, so the temp file is no longer held
-        ' open. False only skips the save prompt, because the document was already saved on the
-        ' line before.
-        wApp.Quit(False)
+            wApp.ActiveDocument.Save()
+        Finally
+            ' Word is quit before the database save and the delete, so the temp file is no longer held
+            ' open. False only skips the save prompt; on success the document was already saved
+            ' above.
+            wApp.Quit(False)
+        End Try
         tempAP.SaveDocinDB_Arbeitshilfen()
         tempAP.löscheDatei()
     End Sub
@@ -1397,13 +1402,14 @@ Public Class Arbeitspapier
                             i += 1
                         Loop Until i > 30
                     Catch ex As Exception
+                        isfound = -1
                         MsgBox("Fehler beim Generieren von 2.8.4.x (Code AH3645y).")
                         My.Application.Log.WriteEntry("Fehler beim generieren von 2.8.4.x  (Code AH3645y, " & ex.Message & ")", TraceEventType.Error)
                     End Try
 
                 End Using
-                ' If the very first count throws, isfound is still 0 and newRight is still 0, so a
-                ' paper with index 2_8_4_0 is created.
+                ' Only a free slot leaves isfound at 0. A failed count sets isfound to -1, so no
+                ' paper is created.
                 If isfound = 0 Then
                     generateAH2841(RisikoBeschreibung, String.Format("2_8_4_{0}", newRight), ID)
                 Else
@@ -1979,8 +1985,12 @@ Public Class Arbeitspapier
                 Exit Sub
             Else
 
-                DocumentData = GetFile(File_Path)
-                DocumentExtension = Path.GetExtension(File_Path)
+                Try
+                    DocumentData = GetFile(File_Path)
+                    DocumentExtension = Path.GetExtension(File_Path)
+                Finally
+                    File.Delete(File_Path)
+                End Try
             End If
         End If
 
@@ -2620,9 +2630,9 @@ VALUES
         SaveDocinDB_Arbeitshilfen()
     End Sub
     ''' <summary>
-    ''' Saves the 3.4.2 strategy grid. An existing paper is updated; a new one with ID 0 goes
-    ''' through SaveDocinDB_Arbeitshilfen, which also clears review and QS. Each selected row is
-    ''' then replaced by a delete and an insert.
+    ''' Saves the 3.4.2 strategy grid. An existing paper is updated; a new one with ID 0 first gets
+    ''' its row from Save342inDB_Arbeitshilfen and is then saved through SaveDocinDB_Arbeitshilfen,
+    ''' which also clears review and QS. Each selected row is then replaced by a delete and an insert.
     ''' </summary>
     Public Sub Arbeitshilfe_speichern_342_2022(Zeilen As List(Of Integer), view As BandedGridView)
 
@@ -2630,6 +2640,7 @@ VALUES
         If _ID > 0 Then
             UpdateDocinDB_Arbeitshilfen()
         Else
+            _ID = Save342inDB_Arbeitshilfen()
             SaveDocinDB_Arbeitshilfen()
         End If
 
@@ -2786,7 +2797,7 @@ VALUES
         Dim userid = String.Empty
         Dim sql As String
 
-        sql = "select count([ID]) from [JAP_Pruefungsstrategie_Tabelle_AH] where ID_BILANZ =@ID_BILANZ and ID_Mandant = @ID_Mandant"
+        sql = "select count([ID]) from [JAP_Pruefungsstrategie_Tabelle_AH] where ID_BILANZ =@ID_BILANZ and ID_Mandant = @ID_Mandant and id_AH =@id_AH"
 
         Dim sql1 As String = "Update [JAP_Pruefungsstrategie_Tabelle_AH] set [Nachweis_NachKontrolle] = @Nachweis_NachKontrolle
                                               ,[Bewertung_NachKontrolle] = @Bewertung_NachKontrolle
@@ -2801,6 +2812,7 @@ VALUES
             SQLCommand.Parameters.Clear()
             SQLCommand.Parameters.AddWithValue("@Id_Bilanz", ID_Bilanz)
             SQLCommand.Parameters.AddWithValue("@Id_Mandant", _ID_Mandant)
+            SQLCommand.Parameters.AddWithValue("@Id_AH", ID_AH)
             Try
                 If CInt(SQLCommand.ExecuteScalar) > 0 Then
                     updateOK = True
@@ -3187,7 +3199,9 @@ VALUES
 
         ' Runs after the connection is closed. It loads the new paper by its ID and saves its
         ' document once more.
-        setzeIndex2841(myIndex, newRight)
+        If newRight > 0 Then
+            setzeIndex2841(myIndex, newRight)
+        End If
 
 
     End Sub
@@ -3496,12 +3510,12 @@ VALUES
     End Sub
 
     ''' <summary>
-    ''' CopyTo starts at the stream's current position, and _Daten is not rewound here. A second
-    ''' write from the same instance copies only what remains. This overload also closes the
-    ''' caller's stream.
+    ''' _Daten is rewound first, so every write from the same instance copies the whole content.
+    ''' This overload also closes the caller's stream.
     ''' </summary>
     Public Sub schreibeDatei(fs As FileStream)
         'Streamy an das Dateisystem
+        _Daten.Position = 0
         _Daten.CopyTo(fs)
         fs.Close()
     End Sub
@@ -3511,6 +3525,7 @@ VALUES
             System.IO.File.Delete(RemoveInvalidChars(PfadName))
         End If
         Dim fs As New FileStream(RemoveInvalidChars(PfadName), FileMode.OpenOrCreate, FileAccess.Write)
+        _Daten.Position = 0
         _Daten.CopyTo(fs)
         fs.Close()
     End Sub
@@ -3552,9 +3567,13 @@ VALUES
             System.IO.File.Delete(_DateiPfad)
         End If
         Dim fs As New FileStream(_DateiPfad, FileMode.OpenOrCreate, FileAccess.Write)
-        _Daten.CopyTo(fs)
+        Try
+            _Daten.Position = 0
+            _Daten.CopyTo(fs)
 
-        fs.Close()
+        Finally
+            fs.Close()
+        End Try
     End Sub
     Public Shared Sub setFreigabeEntfernen(AHID As Integer, AngemeldeterUserKuerzel As String)
 
@@ -3569,12 +3588,12 @@ VALUES
 
                 SQLCommand.Parameters.Clear()
                 SQLCommand.Parameters.AddWithValue("@ID", AHID)
-                SQLCommand.Parameters.AddWithValue("@1", AngemeldeterUserKuerzel)
-                SQLCommand.Parameters.AddWithValue("@2", Date.Now)
+                SQLCommand.Parameters.AddWithValue("@1", "")
+                SQLCommand.Parameters.AddWithValue("@2", DBNull.Value)
                 SQLCommand.Parameters.AddWithValue("@3", AngemeldeterUserKuerzel)
                 SQLCommand.Parameters.AddWithValue("@4", Date.Now)
                 SQLCommand.Parameters.AddWithValue("@5", Date.Now)
-                SQLCommand.Parameters.AddWithValue("@6", 100)
+                SQLCommand.Parameters.AddWithValue("@6", 33)
                 Try
                     SQLCommand.ExecuteNonQuery()
 
