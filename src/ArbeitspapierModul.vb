@@ -464,12 +464,13 @@ Public Class ArbeitspapierModul
                             End If
                         Next
                     Catch ex As Exception
+                        myCount = -1
                         MsgBox("Fehler beim Generieren von 2.8.4.x (Code AH3645y).")
                         My.Application.Log.WriteEntry("Fehler beim generieren von 2.8.4.x  (Code AH3645y, " & ex.Message & ")", TraceEventType.Error)
                     End Try
                 End Using
-                ' Only a free slot leaves myCount at 0. If the first count already throws, both
-                ' counters are still 0, and the paper is created with suffix 0.
+                ' Only a free slot leaves myCount at 0. A failed count sets myCount to -1, so no
+                ' paper is created.
                 If myCount = 0 Then
                     generateAH2841(RisikoBeschreibung, String.Format("2_8_4_{0}", maxCount), ID)
                 End If
@@ -647,7 +648,7 @@ Public Class ArbeitspapierModul
                     mycmd.Parameters.Clear()
                     mycmd.Parameters.AddWithValue("@ID_AUSGEWERTET", myCount)
                     mycmd.Parameters.AddWithValue("@ID", ID)
-                    mycmd.Parameters.AddWithValue("@ID_AH", _ID)
+                    mycmd.Parameters.AddWithValue("@ID_AH", _intArbeitshilfeID)
                     mycmd.ExecuteNonQuery()
 
                 Catch ex As Exception
@@ -657,9 +658,9 @@ Public Class ArbeitspapierModul
             End Using
             myconn.Close()
         End Using
-        ' Runs after the connection is released, whatever happened in the Try. If the insert
+        ' Runs after the connection is released, and only when an ID was obtained. If the insert
         ' failed, myCount is still 0 at this point.
-        setzeIndex2841(myIndex, myCount)
+        If myCount > 0 Then setzeIndex2841(myIndex, myCount)
 
     End Sub
     ''' <summary>
@@ -685,16 +686,19 @@ Public Class ArbeitspapierModul
         ' This local variable has the same name as the class field and hides it. The field used by
         ' WordStart is not set here.
         Dim _myArbeitspapier As New Arbeitspapier(ID_AH, frmStart.angemeldeterBenutzer)
-        _myArbeitspapier.schreibeDatei()
+        Try
+            _myArbeitspapier.schreibeDatei()
 
-        myWordApp.Documents.Open(_myArbeitspapier.DateiPfad)
-        ' The stored index "2_8_4_3" is written into the document as "2.8.4.3.", with dots and a
-        ' trailing dot.
-        Arbeitspapier.ChangeIndexAP(My_New_Index.Replace("_", ".") & ".", myWordApp.ActiveDocument)
-        myWordApp.ActiveDocument.Save()
-        ' Quit(False) discards unsaved changes, which is why Save runs first. Quitting also ends
-        ' the Word instance created above.
-        myWordApp.Quit(False)
+            myWordApp.Documents.Open(_myArbeitspapier.DateiPfad)
+            ' The stored index "2_8_4_3" is written into the document as "2.8.4.3.", with dots and a
+            ' trailing dot.
+            Arbeitspapier.ChangeIndexAP(My_New_Index.Replace("_", ".") & ".", myWordApp.ActiveDocument)
+            myWordApp.ActiveDocument.Save()
+        Finally
+            ' Quit(False) discards unsaved changes, which is why Save runs first. Quitting also ends
+            ' the Word instance created above.
+            myWordApp.Quit(False)
+        End Try
 
         ' Runs only after Word has quit, so the file is no longer held open when it is read back
         ' into the database.
@@ -870,11 +874,10 @@ Public Class ArbeitspapierModul
         End If
         Dim name As String = _Dateiname & "." & _Endung
         _DateiPfad = QSSUSERpathTemp & "\" & name
-        If System.IO.File.Exists(_DateiPfad) = True Then
-            System.IO.File.Delete(_DateiPfad)
-        End If
         Dim myFileStream As New System.IO.FileStream(_DateiPfad, IO.FileMode.Open, IO.FileAccess.Read)
+        _Daten = New IO.MemoryStream()
         myFileStream.CopyTo(_Daten)
+        _Daten.Position = 0
         myFileStream.Close()
     End Sub
     ''' <summary>Writes the document as Dateiname.Endung into the folder Ordner.</summary>
@@ -907,8 +910,8 @@ Public Class ArbeitspapierModul
         ' The delete above comes first because OpenOrCreate does not truncate. Without it, a
         ' longer old file would keep its tail after the new content.
         Dim myFileStream As New System.IO.FileStream(_DateiPfad, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
-        ' CopyTo starts at the stream's current position. If _Daten has already been read to the
-        ' end, the file is written empty.
+        ' The stream is rewound first, so the whole document is written.
+        If _Daten.CanSeek Then _Daten.Position = 0
         _Daten.CopyTo(myFileStream)
         myFileStream.Close()
     End Sub
@@ -985,7 +988,7 @@ Public Class ArbeitspapierModul
                 If view.GetRowCellValue(rownum, "STD_Bewertung").ToString.Length Then STD_Bewertung = view.GetRowCellValue(rownum, "STD_Bewertung").ToString
                 If view.GetRowCellValue(rownum, "STD_Ausweis").ToString.Length Then STD_Ausweis = view.GetRowCellValue(rownum, "STD_Ausweis").ToString
                 If view.GetRowCellValue(rownum, "STD_IKS").ToString.Length Then STD_IKS = view.GetRowCellValue(rownum, "STD_IKS").ToString
-                If view.GetRowCellValue(rownum, "Anpassung_Nachweis").ToString.Length Then Anpassung_Nachweis = CInt(view.GetRowCellValue(rownum, "Anpassung_Nachweis").ToString)
+                If view.GetRowCellValue(rownum, "Anpassung_Nachweis").ToString.Length Then Anpassung_Nachweis = view.GetRowCellValue(rownum, "Anpassung_Nachweis").ToString
                 If view.GetRowCellValue(rownum, "Anpassung_Bewertung").ToString.Length Then Anpassung_Bewertung = view.GetRowCellValue(rownum, "Anpassung_Bewertung").ToString
                 If view.GetRowCellValue(rownum, "Anpassung_Ausweis").ToString.Length Then Anpassung_Ausweis = view.GetRowCellValue(rownum, "Anpassung_Ausweis").ToString
                 If view.GetRowCellValue(rownum, "Anpassung_IKS").ToString.Length Then Anpassung_IKS = view.GetRowCellValue(rownum, "Anpassung_IKS").ToString
@@ -1121,7 +1124,7 @@ Public Class ArbeitspapierModul
             mycmd.Connection = myoconn
             mycmd.CommandType = CommandType.Text
             mycmd.CommandText = formatedsqlcount
-            mycmd.Parameters.AddWithValue("@Document_Index", "2_8_2_" & _Document_IndexDB)
+            mycmd.Parameters.AddWithValue("@Document_Index", _Document_IndexDB)
             mycmd.Parameters.AddWithValue("@ID_Mandant", angemeldeterBenutzer.lastMandantID)
             mycmd.Parameters.AddWithValue("@Abschlussjahr", angemeldeterBenutzer.lastMandant.Abschlussstichtag)
             Try
@@ -1449,7 +1452,7 @@ Public Class ArbeitspapierModul
     ''' to apply.
     ''' </summary>
     Private Sub generateAH285(myoconn As SqlClient.SqlConnection, Dateiname As String, angemeldeterBenutzer As Benutzer)
-        Dim formatedsqlcount As String = "select count(ID) from Arbeitshilfen where Document_index ='2_8_5' and ID_Mandant=@ID_Mandant and Abschlussstichtag=@Abschlussstichtag"
+        Dim formatedsqlcount As String = "select count(ID) from Arbeitshilfen where Document_index ='2_8_5' and ID_Mandant=@ID_Mandant and AbschlussJahr=@Abschlussstichtag"
         Dim myCount As Integer
         Dim formatedString As String = ""
         Using mycmd As New SqlClient.SqlCommand
@@ -1626,7 +1629,7 @@ Public Class ArbeitspapierModul
             If int_9 = True Then generateAH2811(myoconn, "9", view.Columns.ColumnByFieldName("9").Caption.Replace(vbCrLf, "").Replace("-", ""), _geöffnetVonBenutzer)
             If int_10 = True Then generateAH2811(myoconn, "10", view.Columns.ColumnByFieldName("10").Caption.Replace(vbCrLf, "").Replace("-", ""), _geöffnetVonBenutzer)
             If int_11 = True Then generateAH2811(myoconn, "11", view.Columns.ColumnByFieldName("11").Caption.Replace(vbCrLf, "").Replace("-", ""), _geöffnetVonBenutzer)
-            If int_1 + int_2 + int_3 + int_4 + int_5 + int_6 + int_7 + int_8 + int_9 + int_10 + int_11 > 0 Then _
+            If int_1 Or int_2 Or int_3 Or int_4 Or int_5 Or int_6 Or int_7 Or int_8 Or int_9 Or int_10 Or int_11 Then _
                 generateAH285(myoconn, view.Columns.ColumnByFieldName("11").Caption.Replace(vbCrLf, "").Replace("-", ""), _geöffnetVonBenutzer)
             myoconn.Close()
         End Using
@@ -1735,8 +1738,8 @@ Public Class ArbeitspapierModul
         End Using
     End Sub
     ''' <summary>
-    ''' Inserts one risk row per call. The numbered columns are bracketed because names that start
-    ''' with a digit must be quoted in T-SQL.
+    ''' Replaces the risk row for Id_Risiken and Id_AH: deletes it, then inserts it again. The
+    ''' numbered columns are bracketed because names that start with a digit must be quoted in T-SQL.
     ''' </summary>
     Private Sub saveRisiken2811(ID_Mandant As Integer, Id_Risiken As Integer, Id_AH As Integer, Beschreibung As String, PrueffeldFehlerrisiken As Boolean, int_1 As Boolean, int_2 As Boolean, int_3 As Boolean, int_4 As Boolean, int_5 As Boolean, int_6 As Boolean, int_7 As Boolean, int_8 As Boolean, int_9 As Boolean, int_10 As Boolean, int_11 As Boolean, ID_AH_Ausgewertet As Integer)
         Dim mySQL_2811 As String = " insert into [JAP_Pruefungsstrategie_Risiken_Tabelle_AH] (
@@ -1779,6 +1782,18 @@ Public Class ArbeitspapierModul
         ' Each call opens its own connection, independent of the one opened in the calling loop.
         Using myoconn As New SqlClient.SqlConnection(My.Settings.TELTANOR_ConnectionString)
             myoconn.Open()
+            Using mycmd As New SqlClient.SqlCommand
+                mycmd.Connection = myoconn
+                mycmd.CommandType = CommandType.Text
+                mycmd.CommandText = "delete from [JAP_Pruefungsstrategie_Risiken_Tabelle_AH] where [Id_Risiken]=@Id_Risiken and [Id_AH]=@Id_AH"
+                mycmd.Parameters.AddWithValue("@Id_Risiken", Id_Risiken)
+                mycmd.Parameters.AddWithValue("@Id_AH", Id_AH)
+                Try
+                    mycmd.ExecuteNonQuery()
+                Catch ex As Exception
+                    MsgBox("Fehler beim Löschen (Code AH3645).")
+                End Try
+            End Using
             Using mycmd As New SqlClient.SqlCommand
                 mycmd.Connection = myoconn
                 mycmd.CommandType = CommandType.Text
@@ -1829,6 +1844,7 @@ Public Class ArbeitspapierModul
             If Not System.IO.File.Exists(TempPath) Or _DateiPfad.Length < 1 Then Exit Sub
             mo_Daten = GetFile(TempPath)
             myEndung = IO.Path.GetExtension(TempPath)
+            System.IO.File.Delete(TempPath)
         End If
 
         ' The in-memory change fields are set before the database write, so they change even if
@@ -1861,9 +1877,9 @@ Public Class ArbeitspapierModul
       [DurchgesehenVon]=@DurchgesehenVon,
       [QSAm]=@QSAm,
       [QSVon]=@QSVon,
-      [Logo]=@Logo,
-      [Erstelltvon]=@Erstelltvon,
-      [ErstelltAm]=@ErstelltAm,
+      [Logo]=[Logo],
+      [Erstelltvon]=[Erstelltvon],
+      [ErstelltAm]=[ErstelltAm],
       [gesperrt]=@gesperrt,
       [gesperrtVon]=@gesperrtVon,
       [gesperrtAm]=@gesperrtAm,
@@ -1913,8 +1929,8 @@ Public Class ArbeitspapierModul
                     mycmd.Parameters.AddWithValue("@QSAm", _QSAM)
                 End If
                 mycmd.Parameters.AddWithValue("@QSVon", _QSVon)
-                ' Each update stores Logo 0 and rewrites the creator and creation time with the
-                ' current user and now.
+                ' The update keeps the stored Logo, creator and creation time. These three
+                ' parameters are not referenced by the statement.
                 mycmd.Parameters.AddWithValue("@Logo", 0)
                 mycmd.Parameters.AddWithValue("@Erstelltvon", _geöffnetVon)
                 mycmd.Parameters.AddWithValue("@Erstelltam", Date.Now)
@@ -2159,7 +2175,7 @@ Public Class ArbeitspapierModul
         Dim myGroup3 As String
         Dim mySQLConnectionString As String = My.Settings.TELTANOR_ConnectionString
         Dim mylist As New List(Of GCData)
-        Dim mySQLQuery As String = "SELECT ID, [Document_Index], Modul, ID_Mandant,aushandbuch,Dateiname From Arbeitshilfen WHERE ID_Mandant=@ID AND GroupCaptionName is Null or GroupCaptionName=''"
+        Dim mySQLQuery As String = "SELECT ID, [Document_Index], Modul, ID_Mandant,aushandbuch,Dateiname From Arbeitshilfen WHERE ID_Mandant=@ID AND (GroupCaptionName is Null or GroupCaptionName='')"
         Try
             Using mySQLConnection As New SqlClient.SqlConnection(mySQLConnectionString)
                 mySQLConnection.Open()
@@ -2233,7 +2249,7 @@ Public Class ArbeitspapierModul
                         Catch ex As Exception
                             Console.WriteLine(ex.Message)
                         End Try
-                        If myMaincount > 0 Then
+                        If CInt(myGroup3) > 0 Then
                             myGroup2 = "select top 1 [ROOT_Name] from BAUM where [Nummer] = '" & myGC.sDocument_Index.Replace("_", ".").Replace("'", "''") & ".' and MODUS = 'BILMOG_" & myGC.sModul.Replace("'", "''") & "' order By Jahr desc"
                             myCom = New SqlClient.SqlCommand(myGroup2, myconn2)
                             Try
