@@ -386,7 +386,8 @@ Public Class ArbeitspapierModulHandbuchIND
                     Try
                         .ExecuteNonQuery()
                     Catch ex As Exception
-
+                        MsgBox("Fehler beim Speichern von IND AP (" & ex.Message & ")")
+                        My.Application.Log.WriteEntry("Fehler beim Speichern von IND AP (" & ex.Message & ")", TraceEventType.Error)
                     End Try
                 End With
             End Using
@@ -556,6 +557,8 @@ Public Class ArbeitspapierModulHandbuchIND
                 Catch ex As Exception
                     MsgBox("Fehler beim Speichern von IND AP (Code AH285).")
                     My.Application.Log.WriteEntry("Fehler beim Speichern von IND AP (Code AH285, " & ex.Message & ")", TraceEventType.Error)
+                    IO.File.Delete(sfilename)    'temporäre Datei löschen
+                    Exit Sub
                 End Try
 
             End Using
@@ -669,8 +672,8 @@ Public Class ArbeitspapierModulHandbuchIND
 
         Dim dateiOutput As FileStream = New FileStream(DateiPfad, FileMode.OpenOrCreate, FileAccess.Write)
 
-        ' The copy starts at the stream's current position, so each export copies the document
-        ' content once.
+        ' The stream is rewound first, so each export copies the whole document content.
+        If _Daten.CanSeek Then _Daten.Position = 0
         _Daten.CopyTo(dateiOutput)
 
         dateiOutput.Close()
@@ -904,11 +907,11 @@ Public Class ArbeitspapierModulHandbuchIND
         DateiPfad = QSSUSERpathTemp & "\" & neuerDateiName
         Me._DateiPfad = DateiPfad
 
-        If IO.File.Exists(DateiPfad) Then IO.File.Delete(DateiPfad)
-
         Dim dateiOutput As FileStream = New FileStream(DateiPfad, FileMode.Open, FileAccess.Read)
 
+        _Daten = New MemoryStream()
         dateiOutput.CopyTo(_Daten)
+        _Daten.Position = 0
 
         dateiOutput.Close()
 
@@ -935,6 +938,7 @@ Public Class ArbeitspapierModulHandbuchIND
 
         Dim dateiOutput As FileStream = New FileStream(DateiPfad, FileMode.OpenOrCreate, FileAccess.Write)
 
+        If _Daten.CanSeek Then _Daten.Position = 0
         _Daten.CopyTo(dateiOutput)
 
         dateiOutput.Close()
