@@ -372,12 +372,13 @@ Public Class ArbeitspapierModulIND
                     cmdTELTANOR.Parameters.AddWithValue("@Eingespieltvon", _geöffnetVonBenutzer.Kuerzel)
                     cmdTELTANOR.Parameters.AddWithValue("@Eingespielt", Now)
                     cmdTELTANOR.Parameters.AddWithValue("@Geaendertvon", _geöffnetVonBenutzer.Kuerzel)
-                    ' Errors from the update are caught without a message, and execution still
+                    ' Errors from the update are shown and logged, and execution still
                     ' goes on to delete the copy.
                     Try
                         cmdTELTANOR.ExecuteNonQuery()
                     Catch ex As Exception
-
+                        MsgBox("Fehler beim Speichern von IND AP.")
+                        My.Application.Log.WriteEntry("Fehler beim Speichern von IND AP (" & ex.Message & ")", TraceEventType.Error)
                     End Try
 
                 End Using
@@ -518,6 +519,8 @@ Public Class ArbeitspapierModulIND
                     Catch ex As Exception
                         MsgBox("Fehler beim Speichern von IND AP (Code AH285).")
                         My.Application.Log.WriteEntry("Fehler beim Speichern von IND AP (Code AH285, " & ex.Message & ")", TraceEventType.Error)
+                        File.Delete(pathAHNEU)
+                        Exit Sub
                     End Try
 
                 End Using
@@ -530,7 +533,7 @@ Public Class ArbeitspapierModulIND
 
                 ' The next tree index is one above the highest in this year and module. For
                 ' example, a highest ID_Index of 41 gives 42.
-                strSQLstringBaum = "select max(ID_Index)+1 from Baum where Jahr = @Jahr and Modus=@Modul"
+                strSQLstringBaum = "select isnull(max(ID_Index),0)+1 from Baum where Jahr = @Jahr and Modus=@Modul"
                 Using cmdTELTANOR As New SqlCommand()
                     cmdTELTANOR.Connection = cnnTELTANOR
                     cmdTELTANOR.CommandType = CommandType.Text
@@ -629,6 +632,7 @@ Public Class ArbeitspapierModulIND
         If File.Exists(_DateiPfad) Then File.Delete(_DateiPfad)
 
         Dim fs As New FileStream(_DateiPfad, FileMode.OpenOrCreate, FileAccess.Write)
+        _Daten.Position = 0
         _Daten.CopyTo(fs)
         fs.Close()
     End Sub
@@ -873,10 +877,10 @@ Public Class ArbeitspapierModulIND
         _tempDateiname = _Dateiname & "." & _Endung
         _DateiPfad = QSSUSERpathTemp & "\" & _tempDateiname
 
-        If File.Exists(_DateiPfad) Then File.Delete(_DateiPfad)
-
         Dim fs As New FileStream(_DateiPfad, FileMode.Open, FileAccess.Read)
+        _Daten = New MemoryStream()
         fs.CopyTo(_Daten)
+        _Daten.Position = 0
         fs.Close()
 
     End Sub
@@ -894,6 +898,7 @@ Public Class ArbeitspapierModulIND
         If File.Exists(_DateiPfad) Then File.Delete(_DateiPfad)
 
         Dim fs As New FileStream(_DateiPfad, FileMode.OpenOrCreate, FileAccess.Write)
+        _Daten.Position = 0
         _Daten.CopyTo(fs)
         fs.Close()
     End Sub
