@@ -467,7 +467,7 @@ Public Class Arbeitspapier_QSSaltSystem
                     oldwidht = oExcel.Application.Selection.width
                     oExcel.Application.ScreenUpdating = False
                     For x = 1 To oExcel.ActiveSheet.Pictures.count
-                        If oExcel.ActiveSheet.Pictures.count = 0 Then Exit For
+                        If x > oExcel.ActiveSheet.Pictures.count Then Exit For
                         If oExcel.ActiveSheet.Pictures.Item(x).Name = "Logo" Then
                             oExcel.ActiveSheet.Pictures.Item(x).Delete()
                             ' Deleting shifts the remaining pictures down by one. Setting x to 0
@@ -485,10 +485,11 @@ Public Class Arbeitspapier_QSSaltSystem
                         Dim myshapeworksheet As Microsoft.Office.Interop.Excel.Worksheet = oExcel.ActiveSheet
                         Dim mycount As Integer = myshapeworksheet.Shapes.Count
                         For i = 1 To mycount
-                            ' Every shape on the sheet gets this Left value, not only the new
-                            ' logo. With a range width of 200 and a shape width of 120, Left
-                            ' becomes 40.
-                            myshapeworksheet.Shapes.Item(i).Left = (oldwidht - myshapeworksheet.Shapes.Item(i).Width) / 2
+                            ' Only the shape named Logo gets this Left value. With a range
+                            ' width of 200 and a shape width of 120, Left becomes 40.
+                            If myshapeworksheet.Shapes.Item(i).Name = "Logo" Then
+                                myshapeworksheet.Shapes.Item(i).Left = (oldwidht - myshapeworksheet.Shapes.Item(i).Width) / 2
+                            End If
                         Next
 
                     End If
@@ -500,7 +501,7 @@ Public Class Arbeitspapier_QSSaltSystem
             Try
 
                 '#Setzen von Mandant
-                myc = oExcel.ActiveSheet.range.find("TELTANORMandant")
+                myc = oExcel.ActiveSheet.range("TELTANORMandant").find("TELTANORMandant")
                 oExcel.Application.Goto("TELTANORMandant")
                 If Not oExcel.Application.Selection Is Nothing Then
                     oExcel.ActiveSheet.range("TELTANORMandant").value = frommeinMandant
@@ -579,9 +580,9 @@ Public Class Arbeitspapier_QSSaltSystem
     ''' Writes the in-memory Durchgesehen and QS values back to the row. A sign-off set by
     ''' setDurchgesehen or setQS after this object was loaded is replaced by the loaded values, and
     ''' an empty name stores a NULL date. The statement also resets gesperrt to 0 and gesperrtAm to
-    ''' NULL, which releases the lock set by UpdateLastCheck. It overwrites Erstelltvon, ErstelltAm,
-    ''' ID_User, ID_Mandant and AbschlussJahr with the logged-in user's data. FreigabeAM and
-    ''' FreigabeVon are not in the statement and keep their values.
+    ''' NULL, which releases the lock set by UpdateLastCheck. It keeps the stored Logo, Erstelltvon
+    ''' and ErstelltAm, and overwrites ID_User, ID_Mandant and AbschlussJahr with the logged-in
+    ''' user's data. FreigabeAM and FreigabeVon are not in the statement and keep their values.
     ''' </summary>
     Private Sub UpdateDocinDB_Arbeitshilfen()
         Dim document As Byte()
@@ -590,7 +591,7 @@ Public Class Arbeitspapier_QSSaltSystem
 
             ' When the file at _DateiPfad does not exist, the method returns before any database
             ' access, so the metadata columns are not written either.
-            If Not IO.File.Exists(_DateiPfad) Or _DateiPfad.Length < 1 Then Exit Sub
+            If Not IO.File.Exists(_DateiPfad) OrElse _DateiPfad.Length < 1 Then Exit Sub
             document = GetFile(_DateiPfad)
             DocumentType = IO.Path.GetExtension(_DateiPfad)
         End If
@@ -621,9 +622,9 @@ Public Class Arbeitspapier_QSSaltSystem
       [DurchgesehenVon]=@DurchgesehenVon,
       [QSAm]=@QSAm,
       [QSVon]=@QSVon,
-      [Logo]=@Logo,
-      [Erstelltvon]=@Erstelltvon,
-      [ErstelltAm]=@ErstelltAm,
+      [Logo]=[Logo],
+      [Erstelltvon]=[Erstelltvon],
+      [ErstelltAm]=[ErstelltAm],
       [gesperrt]=@gesperrt,
       [gesperrtVon]=@gesperrtVon,
       [gesperrtAm]=@gesperrtAm,
@@ -1465,6 +1466,7 @@ Public Class Arbeitspapier_QSSaltSystem
             If Not IO.File.Exists(myDocPath) Or _DateiPfad.Length < 1 Then Exit Sub
 
             document = GetFile(myDocPath)
+            IO.File.Delete(myDocPath)
             DocumentType = IO.Path.GetExtension(myDocPath)
         End If
         ' Saving through this path clears the Durchgesehen and QS sign-offs, both in this object
@@ -1680,7 +1682,7 @@ Public Class Arbeitspapier_QSSaltSystem
                                       FROM [dbo].[Arbeitshilfen] WHERE [ID]=@ID"
 
         ' Any exception from here on is caught once, as a message box plus a log entry. The object
-        ' stays partly loaded, and the constructor does not see the failure.
+        ' stays partly loaded with _ID reset to 0, and the constructor does not see the failure.
         Try
             Using sqlconn As New SqlConnection(ladePFadstr)
                 sqlconn.Open()
@@ -1814,15 +1816,17 @@ Public Class Arbeitspapier_QSSaltSystem
             End Using
 
         Catch ex As Exception
+            _ID = 0
             MsgBox("Fehler beim Lesen des AP (CAP514)")
             My.Application.Log.WriteEntry("Fehler beim Lesen des AP (CAP514, " & ex.Message & ")", TraceEventType.Error)
         End Try
     End Sub
     ''' <summary>
-    ''' Copies _Daten from its current position and closes the caller's stream. _Daten is not
-    ''' rewound, so a second write from the same object starts where the previous one stopped.
+    ''' Copies _Daten from the start and closes the caller's stream. _Daten is rewound first, so
+    ''' every write from the same object gets the whole content.
     ''' </summary>
     Public Sub schreibeDatei(fs As FileStream)
+        _Daten.Position = 0
         _Daten.CopyTo(fs)
         fs.Close()
     End Sub
@@ -1833,6 +1837,7 @@ Public Class Arbeitspapier_QSSaltSystem
             System.IO.File.Delete(RemoveInvalidChars(PfadName))
         End If
         Dim fs As FileStream = New FileStream(RemoveInvalidChars(PfadName), FileMode.OpenOrCreate, FileAccess.Write)
+        _Daten.Position = 0
         _Daten.CopyTo(fs)
         fs.Close()
     End Sub
@@ -1845,6 +1850,7 @@ Public Class Arbeitspapier_QSSaltSystem
             System.IO.File.Delete(_DateiPfad)
         End If
         Dim fs As FileStream = New FileStream(_DateiPfad, FileMode.OpenOrCreate, FileAccess.Write)
+        _Daten.Position = 0
         _Daten.CopyTo(fs)
         fs.Close()
     End Sub
@@ -1856,12 +1862,12 @@ Public Class Arbeitspapier_QSSaltSystem
             Using sqlcomm As New SqlCommand(strupdate, sqlconn)
                 sqlcomm.Parameters.Clear()
                 sqlcomm.Parameters.AddWithValue("@ID", AHID)
-                sqlcomm.Parameters.AddWithValue("@1", AngemeldeterUserKuerzel)
-                sqlcomm.Parameters.AddWithValue("@2", DateTime.Now)
+                sqlcomm.Parameters.AddWithValue("@1", "")
+                sqlcomm.Parameters.AddWithValue("@2", DBNull.Value)
                 sqlcomm.Parameters.AddWithValue("@3", AngemeldeterUserKuerzel)
                 sqlcomm.Parameters.AddWithValue("@4", DateTime.Now)
                 sqlcomm.Parameters.AddWithValue("@5", DateTime.Now)
-                sqlcomm.Parameters.AddWithValue("@6", 100)
+                sqlcomm.Parameters.AddWithValue("@6", 33)
                 Try
                     sqlcomm.ExecuteNonQuery()
                 Catch ex As Exception
