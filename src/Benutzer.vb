@@ -502,14 +502,12 @@ Public Class Benutzer
         strConnect = My.Settings.TELTANOR_ConnectionString
 
 
-        Using dbcon As New SqlConnection(strConnect)
+        Dim dbcon As New SqlConnection(strConnect)
             Using dbcmd As New SqlCommand("Select name, profil_id from UserProfile order by name", dbcon)
 
                 dbcon.Open()
-                mydr = dbcmd.ExecuteReader
-                dbcon.Close()
+                mydr = dbcmd.ExecuteReader(CommandBehavior.CloseConnection)
             End Using
-        End Using
 
 
     End Sub
