@@ -33,6 +33,19 @@ Public Class Form1
 		Dim DesignTool As New DevExpress.XtraReports.UI.ReportDesignTool(_Report)
 		' The designer opens as a dialog, so the constructor does not return until it is closed.
 		DesignTool.ShowRibbonDesignerDialog()
+
+		' Release the designer, the report, its logo images and its data source once the dialog is closed.
+		Dim reportDataSource As IDisposable = TryCast(_Report.DataSource, IDisposable)
+		Dim topMargin As Band = _Report.Bands(BandKind.TopMargin)
+		If topMargin IsNot Nothing Then
+			For Each ctrl As XRControl In topMargin.Controls
+				Dim pic As XRPictureBox = TryCast(ctrl, XRPictureBox)
+				If pic IsNot Nothing AndAlso pic.Image IsNot Nothing Then pic.Image.Dispose()
+			Next
+		End If
+		DesignTool.Dispose()
+		_Report.Dispose()
+		If reportDataSource IsNot Nothing Then reportDataSource.Dispose()
 	End Sub
 
 	Private Sub Kopfdatenfüllen(ByRef report As XtraReport, myah As Arbeitspapier)
@@ -81,8 +94,8 @@ Public Class Form1
 	Private Function CreateReport() As XtraReport
 		' Create a report.
 		Dim report As XtraReport = New XtraReport()
-		report.DataSource = BindToData()
 		report.LoadLayoutFromXml(Application.StartupPath & "\Reports\" & "Report2821.repx")
+		report.DataSource = BindToData()
 		Return report
 	End Function
 

@@ -416,6 +416,7 @@ Namespace DevExpress.XtraReports.UI
 
     ''' <summary>The report designer; the stand-in shows the rendered report instead.</summary>
     Public Class ReportDesignTool
+        Implements IDisposable
         Private ReadOnly _report As XtraReport
 
         Public Sub New(report As XtraReport)
@@ -428,6 +429,9 @@ Namespace DevExpress.XtraReports.UI
 
         Public Sub ShowDesignerDialog()
             _report.ShowPreviewDialog()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
     End Class
 
