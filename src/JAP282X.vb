@@ -394,10 +394,10 @@ Public Class JAP282X
 
 
         Catch ex As Exception
-            ' The exception is not rethrown. The constructor still returns an object, holding
-            ' whatever was read before the failure, and the caller cannot tell it apart from a
-            ' full load.
+            ' The exception is rethrown after the message, so the constructor does not return an
+            ' object holding only whatever was read before the failure.
             MsgBox("Fehler beim Auslesen.")
+            Throw
         End Try
 
     End Sub

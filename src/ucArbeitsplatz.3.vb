@@ -149,7 +149,14 @@ Partial Public Class ucArbeitsplatz
         Dim ap As New Arbeitspapier(id.ToString, frmStart.angemeldeterBenutzer)
         If ap.istReport Then
             If Strings.Left(ap.Document_Index, ap.Document_Index.Length - 1) = "2.8.2." Then
-                Dim report As New XtraReportJAP282x(ap)
+                Dim report As XtraReportJAP282x
+                Try
+                    report = New XtraReportJAP282x(ap)
+                Catch ex As Exception
+                    ' JAP282X has already shown its message; no partly filled report is exported.
+                    frmStart.SplashScreenManager1.CloseWaitForm()
+                    Exit Sub
+                End Try
                 report.CreateDocument()
                 ' Every report export reuses this one temp file and overwrites it.
                 ap.DateiPfad = modFunction.QSSUSERpathTemp & "\test2.pdf"
