@@ -228,8 +228,8 @@ Class JAP283X
     End Property
 
     ''' <summary>
-    ''' Queries the database before returning. A failed load shows a message box instead of
-    ''' throwing, so fields keep their defaults or whatever was read before the failure.
+    ''' Queries the database before returning. A failed load shows a message box and then
+    ''' rethrows the exception, so no partly filled instance reaches the caller.
     ''' </summary>
     Public Sub New(Arbeitshilfe_ID As Integer, Jahr As Integer, Prüffeld_ID As Integer)
         _Jahr = Jahr
@@ -333,9 +333,10 @@ Class JAP283X
 
 
         Catch ex As Exception
-            ' Every failure ends here, including connection errors, so callers never receive an
-            ' exception.
+            ' Every failure ends here, including connection errors; after the message the
+            ' exception is passed on to the caller.
             MsgBox("Fehler beim Auslesen.")
+            Throw
         End Try
     End Sub
 
