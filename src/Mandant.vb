@@ -96,7 +96,7 @@ Public Class Mandant
                                           ,[Kommentar]
                                       FROM [TELTANOR].[dbo].[Mandant] where ID = @ID"
         ' Any failure, whether connecting, reading or a type mismatch, ends up in the Catch. The
-        ' object is then left partly filled, and the constructor still returns normally.
+        ' name is then cleared, so the caller treats the load as no client.
         Try
             Using con As New SqlClient.SqlConnection(cs)
                 con.Open()
@@ -141,6 +141,7 @@ Public Class Mandant
                 con.Close()
             End Using
         Catch ce As Exception
+            _Name = Nothing
             MsgBox("Fehler beim Auslesen des Mandanten")
 
         End Try
