@@ -7,6 +7,8 @@ Imports System.Drawing
 Public Class MyFormPainter
     Inherits FormPainter
 
+    Private Shared ReadOnly TitleFont As New Font("Arial", 11.0F, FontStyle.Bold)
+
     Public Sub New(ByVal owner As System.Windows.Forms.Control, ByVal provider As DevExpress.Skins.ISkinProvider)
         MyBase.New(owner, provider)
     End Sub
@@ -18,7 +20,7 @@ Public Class MyFormPainter
         ' Skips drawing when there is no title or no room for it.
         If String.IsNullOrEmpty(MyBase.Text) OrElse MyBase.TextBounds.IsEmpty Then Return
         Dim appearance As New DevExpress.Utils.AppearanceObject(Me.GetDefaultAppearance())
-        appearance.Font = New Font("Arial", 11.0F, FontStyle.Bold)
+        appearance.Font = TitleFont
         appearance.ForeColor = Color.White
         appearance.TextOptions.Trimming = Trimming.EllipsisCharacter
 
