@@ -1569,7 +1569,7 @@ myCN.DataSource.Replace("MYQSS2", "MYQSS").Replace("'", "''") &
                 Dim sqlSetServer As String = "Update Server set Pass = @Pass, aktiv = 1"
                 Using cn As New SqlConnection(strConnectionString)
 
-                    _strConnectionStringServerAlt = strConnectionString
+                    _strConnectionStringServerAlt = strConnectionString.Replace(aktuellerServer, _QSSaltServer).Replace("24", _Passwort.ToString)
 
                     cn.Open()
 
