@@ -125,6 +125,7 @@ Values
 
             Catch ex As Exception
 
+                meinFehler = True
                 MsgBox("Fehler beim Auslesen des TELTANOR-Alt-Server")
 
             End Try
@@ -243,6 +244,8 @@ Values
                         SQLCommand.ExecuteNonQuery()
                     Catch ex As Exception
                         MsgBox(ex.Message)
+                        meinFehler = True
+                        Throw
                     End Try
 
 
@@ -301,6 +304,7 @@ Values
 
             Catch ex As Exception
 
+                meinFehler = True
                 MsgBox("Fehler beim Auslesen des TELTANOR-Alt-Server")
 
             End Try
@@ -444,7 +448,7 @@ Public Class ClassSendEmail
         Dim MyHTML As Boolean = True
 
 
-        Dim message As New System.Net.Mail.MailMessage()
+        Using message As New System.Net.Mail.MailMessage()
         message.IsBodyHtml = MyHTML
         ' MailAddress accepts exactly one address here and throws on a malformed one.
         message.To.Add(New System.Net.Mail.MailAddress([To]))
@@ -452,22 +456,23 @@ Public Class ClassSendEmail
         message.Subject = Subject
         message.Body = Body.ToString
 
-        Dim client As System.Net.Mail.SmtpClient = New System.Net.Mail.SmtpClient(SmtpServer, SmtpPort)
+        Using client As System.Net.Mail.SmtpClient = New System.Net.Mail.SmtpClient(SmtpServer, SmtpPort)
+        client.EnableSsl = EnableSsl
 
         'Neu wegen ssl
         '############################################
         If Authentification_Anonymous = True Then
-            ' This uses the credentials of the Windows account running the process. EnableSsl is
-            ' not applied in this branch.
+            ' This uses the credentials of the Windows account running the process.
             client.UseDefaultCredentials = True
         Else
             client.UseDefaultCredentials = False
             client.Credentials = New System.Net.NetworkCredential(strUser, strPassword)
-            client.EnableSsl = EnableSsl
         End If
         '############################################
 
         client.Send(message)
+        End Using
+        End Using
 
 
     End Sub
