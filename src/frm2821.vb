@@ -98,9 +98,6 @@ Public Class frm2821
 
 			_Arbeitspapier.Arbeitshilfe_speichern_282x(List_Fragestellung_durchgehen, Begründung_Liste, cellhandle, view, qual_Risiken, RBoKN, RBoKB, RBoKA, RBmKN, RBmKB, RBmKA, KontrollRisiko, Nichtausreichend, Nichtausreichend_Begruendung, KannIn342, weitereRisiken, Hat_Auswirkung_auf_IT_Pruefung, i)
 
-			' The workplace view is reloaded so that it shows the saved state.
-			_uCAP.anzeigeLaden()
-
 			' All values needed for saving and for the follow-up paper were read into locals
 			' above, before the controls are cleared.
 			UcBegründung1.clear()
@@ -111,6 +108,9 @@ Public Class frm2821
 			If _283xerstellen And Not KannIn342 Then
 				_Arbeitspapier.Arbeitshilfe_erstelle_283x(i, Prüffeld_Name, frmStart.angemeldeterBenutzer)
 			End If
+
+			' The workplace view is reloaded so that it shows the saved state.
+			_uCAP.anzeigeLaden()
 		End If
 
 		UcauswirkungJA1.löscheDeaktivierte()
