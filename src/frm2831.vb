@@ -229,6 +229,7 @@ Public Class frm2831
         Dim frm As New frmRisikoHinzufügen(_Arbeitspapier.ID, _Arbeitspapier.ID_Mandant, _Arbeitspapier.AbschlussJahr)
 
         frm.ShowDialog()
+        frm.Dispose()
         refresh_list()
     End Sub
 
@@ -348,6 +349,7 @@ Public Class frm2831
         Dim frm As New frmRisikoHinzufügen(_Arbeitspapier.ID, _Arbeitspapier.ID_Mandant, _Arbeitspapier.AbschlussJahr)
 
         frm.ShowDialog()
+        frm.Dispose()
         refresh_list()
     End Sub
 End Class
