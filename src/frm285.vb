@@ -1,8 +1,8 @@
 Imports DevExpress.Utils
 
 ''' <summary>
-''' Worksheet for one client and fiscal year. Only rows whose handles are collected in listHandle
-''' are passed on for saving.
+''' Worksheet for one client and fiscal year. Only rows whose data source indices are collected in
+''' listHandle are passed on for saving.
 ''' </summary>
 Public Class frm285
     Private _Arbeitspapier As Arbeitspapier
@@ -61,16 +61,21 @@ Public Class frm285
         ' Commits the open cell editor first, so the value being typed is included in the save.
         Me.GridView1.CloseEditor()
         Me.GridView1.CloseEditForm()
-        _Arbeitspapier.Arbeitshiilfe_speichere_2_8_5_Massnahme(listHandle, Me.GridView1)
+        Dim currentHandles As New List(Of Int32)
+        For Each dataIndex As Int32 In listHandle
+            currentHandles.Add(Me.GridView1.GetRowHandle(dataIndex))
+        Next
+        _Arbeitspapier.Arbeitshiilfe_speichere_2_8_5_Massnahme(currentHandles, Me.GridView1)
         ' Cleared after saving, so the next save only covers rows edited since then.
         listHandle.Clear()
 
     End Sub
 
     Private Sub GridView1_CellValueChanging(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridView1.CellValueChanging
-        ' Each row handle is recorded once, however many cells of that row change.
-        If listHandle.Contains(e.RowHandle) = False Then
-            listHandle.Add(e.RowHandle)
+        ' Each data source row is recorded once, however many cells of that row change.
+        Dim dataIndex As Int32 = Me.GridView1.GetDataSourceRowIndex(e.RowHandle)
+        If listHandle.Contains(dataIndex) = False Then
+            listHandle.Add(dataIndex)
         End If
     End Sub
 

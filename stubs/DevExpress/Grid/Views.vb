@@ -123,6 +123,26 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return If(IsDataRow(rowHandle), List()(rowHandle), Nothing)
         End Function
 
+        ''' <summary>The row's index in its table, where the rows are a (sorted) view of a table; else the handle.</summary>
+        Public Function GetDataSourceRowIndex(rowHandle As Integer) As Integer
+            Dim dv = TableView()
+            If dv Is Nothing OrElse Not IsDataRow(rowHandle) Then Return rowHandle
+            Return dv.Table.Rows.IndexOf(dv(rowHandle).Row)
+        End Function
+
+        Public Function GetRowHandle(dataSourceIndex As Integer) As Integer
+            If TableView() Is Nothing Then Return dataSourceIndex
+            For h = 0 To RowCount - 1
+                If GetDataSourceRowIndex(h) = dataSourceIndex Then Return h
+            Next
+            Return GridControl.InvalidRowHandle
+        End Function
+
+        Private Function TableView() As DataView
+            Dim l = List()
+            Return TryCast(If(TryCast(l, BindingSource)?.List, l), DataView)
+        End Function
+
         Public Function GetRowCellValue(rowHandle As Integer, fieldName As String) As Object
             Dim row = GetRow(rowHandle)
             Dim p = FieldProperty(fieldName)
