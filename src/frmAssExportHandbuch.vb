@@ -213,14 +213,15 @@ Public Class frmAssExportHandbuch
         '----------------------------------------------------------
         ' Prüfung ob der Speicherpfad existiert
         '----------------------------------------------------------
-        If System.IO.Directory.Exists(TextEditFolderPath.Text) Then
+        If System.IO.Directory.Exists(TextEditFolderPath.Text) AndAlso ComboBoxEditHandbuch.SelectedIndex >= 0 Then
             ' The export runs on the UI thread. DoEvents lets the wait cursor show before the work
             ' blocks.
             Me.Cursor = Cursors.WaitCursor
             Application.DoEvents()
             ' The first part of the handbook text names the export root folder under the chosen
-            ' path. If the path does not exist, nothing happens and no message is shown.
-            Ordner_erstellen(0, TextEditFolderPath.Text + "\" + ComboBoxEditHandbuch.EditValue.split(" - ")(0), 0)
+            ' path. If the path does not exist or no handbook is selected, nothing happens and no
+            ' message is shown.
+            Ordner_erstellen(0, TextEditFolderPath.Text + "\" + CStr(ComboBoxEditHandbuch.EditValue).Split(New String() {" - "}, StringSplitOptions.None)(0), 0)
 
             MsgBox("Export erfolgreich durchgeführt.")
             Me.Cursor = Cursors.Default
