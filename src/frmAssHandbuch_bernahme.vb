@@ -45,7 +45,7 @@ Public Class frmAssHandbuchübernahme
                 CheckAPINDHandbuchTableAdapter.FillByMABV(TELTANORDataSet.CheckAPINDHandbuch, Jahr, JahrndHandbuch)
 
         End Select
-        GridControl1.DataSource = CheckAPINDHandbuchTableAdapter
+        GridControl1.DataSource = TELTANORDataSet.CheckAPINDHandbuch
     End Sub
     Private Sub frmAssJahresübernahme_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim myFont As FontFamily = New FontFamily("Verdana")
@@ -208,8 +208,8 @@ Public Class frmAssHandbuchübernahme
 
     Private Sub frmAssJahresübernahme_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
 
-        ' The panel is forced back to 22 px on every resize. With 27 px buttons, Top becomes -2.
-        PanelControl1.Height = 22
+        ' The panel is forced back to 22 px on every resize, but never below the button height.
+        PanelControl1.Height = Math.Max(22, BtnAbbrechen.Height)
 
         BtnAbbrechen.Left = PanelControl1.Width - BtnAbbrechen.Width - 10
         BtnUebernahme.Left = BtnAbbrechen.Left - BtnUebernahme.Width - 20
@@ -241,15 +241,17 @@ Public Class frmAssHandbuchübernahme
 
         Dim jahrJahreswechsel As String = frmStart.angemeldeterBenutzer.lastModulJahrHandbuch
         Dim HandbuchJahreswechsel As String = frmStart.angemeldeterBenutzer.lastModulHandbuch
+        If IsNothing(ComboBoxEditModul.EditValue) Then Exit Sub
         Dim Handbuch As String = ComboBoxEditModul.EditValue.ToString
         Dim Jahr As Integer = ComboBoxEditJahr.EditValue
         Dim qmodulNormal As TELTANORModul = _meineFreigeschaleteModule.Find(Function(p) p.Beschreibung = Handbuch)
+        If qmodulNormal Is Nothing Then Exit Sub
         Dim qmodul As String = qmodulNormal.Kuerzel.ToUpper
         For Each rowhandle In selectedRowHandles
             Dim ist As String = Convert.ToString(GridView1.GetRowCellValue(rowhandle, colIST))
             Dim soll As String = Convert.ToString(GridView1.GetRowCellValue(rowhandle, colSOLL))
-            ' Convert.ToInt16 throws an OverflowException for IDs above 32767.
-            Dim id As String = Convert.ToInt16(GridView1.GetRowCellValue(rowhandle, colID))
+            ' The ID is read as a 32-bit integer.
+            Dim id As String = Convert.ToInt32(GridView1.GetRowCellValue(rowhandle, colID))
             Dim neuesHB As String = ""
 
             ' An outdated copy gets a fixed hint text in Kommentar instead of the source comment.
@@ -350,14 +352,16 @@ Public Class frmAssHandbuchübernahme
 
         Dim anzSQLAusgeführt As Integer = 0
 
-        ' There is no transaction around these statements. If one fails, the rows already inserted
-        ' stay in both tables.
+        ' All statements run in one transaction. If one fails, the rows already inserted are
+        ' rolled back in both tables.
         Using con = New SqlConnection(My.Settings.TELTANOR_ConnectionString)
             con.Open()
+            Dim tran As SqlTransaction = con.BeginTransaction()
 
             'FIRST Table IND_Handbuch zufüllen
             Using cmd As New SqlCommand
                 cmd.Connection = con
+                cmd.Transaction = tran
                 cmd.CommandType = CommandType.Text
                 For Each strInsert In listeINSERT_Statements
                     ' The counter is raised before use, so the current statement's source ID is at
@@ -382,6 +386,7 @@ Public Class frmAssHandbuchübernahme
                         ' https://www.codeproject.com/Questions/333774/How-to-retrieve-the-ID-of-the-new-inserted-record
                         listeIDsNewHB.Add(CInt(cmd.ExecuteScalar()))
                     Catch ex As Exception
+                        tran.Rollback()
                         MsgBox("Fehler bei der Jahresübernahme (Code JU356).")
                         My.Application.Log.WriteEntry("Fehler bei der Jahresübernahme (Code JU356, " & ex.Message & ")", TraceEventType.Error)
                         Me.Close()
@@ -392,17 +397,19 @@ Public Class frmAssHandbuchübernahme
 
             'NOW TABELLE BAUM Kapitel
             Dim anzBaumEinträge As Integer = 0
-            ' The maximum is read for the target year and the user's current handbook. The copied
-            ' Baum rows keep the Modus of their source rows.
+            ' The maximum is read for the target year and the Modus that the copied Baum rows keep
+            ' from their source rows.
             Dim sqlHoleMaxIDIndex As String = "select max(ID_Index) from Baum where Jahr = @Jahr and Modus=@Modul"
             Dim maxIDindex As Integer
             Using cmd As New SqlCommand
                 cmd.Connection = con
+                cmd.Transaction = tran
                 cmd.CommandType = CommandType.Text
                 cmd.CommandText = sqlHoleMaxIDIndex
                 cmd.Parameters.AddWithValue("@Jahr", jahrJahreswechsel)
-                cmd.Parameters.AddWithValue("@Modul", HandbuchJahreswechsel)
-                maxIDindex = Convert.ToInt32(cmd.ExecuteScalar)
+                cmd.Parameters.AddWithValue("@Modul", qmodul)
+                Dim maxWert As Object = cmd.ExecuteScalar
+                maxIDindex = If(IsDBNull(maxWert), 0, Convert.ToInt32(maxWert))
             End Using
             ' =========================== INSERT BAUM START ============================
             Dim sQLInsertBAUM As String = "INSERT INTO BAUM (
@@ -447,6 +454,7 @@ Public Class frmAssHandbuchübernahme
                     cmd.CommandText = sQLInsertBAUM
                     Try
                         cmd.Connection = con
+                        cmd.Transaction = tran
                         cmd.Parameters.Clear()
                         ' The counter starts at 1, so with a current maximum of 120 the third
                         ' document gets ID_Index 123. All source-year Baum rows that point to the
@@ -462,6 +470,7 @@ Public Class frmAssHandbuchübernahme
                         cmd.CommandType = CommandType.Text
                         cmd.ExecuteNonQuery()
                     Catch ex As Exception
+                        tran.Rollback()
                         MsgBox("Fehler bei der Jahresübernahme (Code JU356).")
                         My.Application.Log.WriteEntry("Fehler bei der Jahresübernahme (Code JU356, " & ex.Message & ")", TraceEventType.Error)
                         Me.Close()
@@ -470,6 +479,7 @@ Public Class frmAssHandbuchübernahme
                 End Using
             Next
 
+            tran.Commit()
             con.Close()
             MsgBox("Handbuchübernahme abgeschlossen.")
             'AHAnzeigeSchließen
