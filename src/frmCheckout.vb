@@ -167,6 +167,8 @@ Public Class frmCheckout
     Public Sub action()
         Dim quellConnectString = frmStart.TELTANORServer.ConnectionStringServer
         Dim zielConnectString = frmStart.TELTANORServer.ConnectionStringClient
+        Dim fehlerAnzahl As Integer = 0
+        Dim ersterFehler As String = Nothing
 
         ' Setup Connection to DB with Ziel-Tabelle
         Using connQuelle As New SqlConnection(quellConnectString)
@@ -248,7 +250,7 @@ Public Class frmCheckout
                                 ' of throwing, so the parameter then sends NULL.
                                 cmd_2.Parameters.AddWithValue("@AktualisiertAm", reader.GetSqlDateTime(11))
 
-                                ' A failed INSERT is only written to the console, and the loop
+                                ' A failed INSERT is written to the console and counted, and the loop
                                 ' continues with the next row.
                                 Try
                                     cmd_2.ExecuteNonQuery()
@@ -256,6 +258,8 @@ Public Class frmCheckout
 
                                 Catch ex As Exception
                                     Console.WriteLine(ex.Message)
+                                    fehlerAnzahl += 1
+                                    If ersterFehler Is Nothing Then ersterFehler = ex.Message
                                 End Try
                             End Using
                         End While
@@ -263,6 +267,9 @@ Public Class frmCheckout
                 End Using
                 connZiel.Close()
                 connQuelle.Close()
+                If fehlerAnzahl > 0 Then
+                    MessageBox.Show(fehlerAnzahl & " Datensätze konnten nicht kopiert werden." & Environment.NewLine & ersterFehler, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
             End Using
         End Using
 
