@@ -31,6 +31,11 @@ Public Class frmDateiImportieren
       Me.Text = "ORDNER BEARBEITEN"
     End If
     Me.AllowDrop = True
+    For Each c As Control In Me.Controls
+      c.AllowDrop = True
+      AddHandler c.DragEnter, AddressOf frmDateiImportieren_DragEnter
+      AddHandler c.DragDrop, AddressOf frmDateiImportieren_DragDrop
+    Next
     End Sub
 
     Private Sub frmDateiImportieren_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
@@ -88,13 +93,13 @@ Public Class frmDateiImportieren
                 objCmd.Connection = objConnection
                 objCmd.CommandType = CommandType.Text
                 objCmd.CommandText = sSQL
-                ' The file is read here, before the update runs, so a failed read leaves the row
-                ' unchanged.
-                objCmd.Parameters.AddWithValue("@myFile", GetFile(TextEditDateiname.Text))
-                objCmd.Parameters.AddWithValue("@Aktuelle_Version", Aktuelle_Version)
-                objCmd.Parameters.AddWithValue("@ID", _DokID)
-
                 Try
+                    ' The file is read here, before the update runs, so a failed read leaves the row
+                    ' unchanged.
+                    objCmd.Parameters.AddWithValue("@myFile", GetFile(TextEditDateiname.Text))
+                    objCmd.Parameters.AddWithValue("@Aktuelle_Version", Aktuelle_Version)
+                    objCmd.Parameters.AddWithValue("@ID", _DokID)
+
                     objCmd.ExecuteNonQuery()
                     ' The dialog closes only after a successful update and stays open on failure.
                     Me.Close()
