@@ -217,7 +217,7 @@ Public Class frmEinstellungen
     ''' </summary>
     Private Sub BtnAnmelden_Click(sender As Object, e As EventArgs) Handles BtnAnmelden.Click
         Settings.Default.mitWordPlugIns = CheckEditAddIn.Checked
-        My.Settings.LokalerServerAktiviert = CheckEditLokalerServerAktiviert.Checked
+        My.Settings.LokalerServerAktiviert = CheckEditLokalerServerAktiviert.Checked AndAlso frmStart.TELTANORServer.besteht_lokaleServerVerbindung
         setServerLocationAlt(TextEditSever_QSSalt.Text)
         setServerAktiv(CheckEdit5.Checked)
         My.Settings.Save()
@@ -237,6 +237,7 @@ Public Class frmEinstellungen
                 My.Settings.Save()
             Else
                 CheckEditLokalerServerAktiviert.Text = "Lokaler Server aktiviert"
+                If frmStart.TELTANORServer.ausgecheckteMandantenVorhanden = True Then CheckEditLokalerServerAktiviert.Text += " - Ausgechekte Mandanten vorhanden."
                 My.Settings.LokalerServerAktiviert = True
                 My.Settings.Save()
             End If
@@ -250,20 +251,26 @@ Public Class frmEinstellungen
     Private Sub CheckEdit5_CheckedChanged(sender As Object, e As EventArgs) Handles CheckEdit5.CheckedChanged
         If CheckEdit5.CheckState = CheckState.Checked Then
             SplashScreenManager1.ShowWaitForm()
-            SplashScreenManager1.SetWaitFormDescription("Suche Alt TELTANOR-Server ...")
-            If frmStart.TELTANORServer.besteht_AltenServerVerbindung(TextEditSever_QSSalt.Text) = False Then
-                CheckEdit5.Text = "Import TELTANOR alt System aktiviert" &
-                    " - Alter TELTANOR Server kann nicht gefunden werden."
-                ' Unchecking re-enters this handler through the Else branch, which also writes
-                ' aktiv = False.
-                CheckEdit5.CheckState = CheckState.Unchecked
-                setServerAktiv(False)
-            Else
-                CheckEdit5.Text = "Import TELTANOR alt System aktiviert"
-                setServerAktiv(True)
-                setServerLocationAlt(TextEditSever_QSSalt.Text)
-            End If
-            SplashScreenManager1.CloseWaitForm()
+            Try
+                SplashScreenManager1.SetWaitFormDescription("Suche Alt TELTANOR-Server ...")
+                If frmStart.TELTANORServer.besteht_AltenServerVerbindung(TextEditSever_QSSalt.Text) = False Then
+                    ' Unchecking re-enters this handler through the Else branch, which also writes
+                    ' aktiv = False.
+                    CheckEdit5.CheckState = CheckState.Unchecked
+                    CheckEdit5.Text = "Import TELTANOR alt System aktiviert" &
+                        " - Alter TELTANOR Server kann nicht gefunden werden."
+                    setServerAktiv(False)
+                Else
+                    CheckEdit5.Text = "Import TELTANOR alt System aktiviert"
+                    setServerAktiv(True)
+                    setServerLocationAlt(TextEditSever_QSSalt.Text)
+                End If
+            Catch ex As Exception
+                My.Application.Log.WriteException(ex, TraceEventType.Critical, "Fehler beim Pruefen des TELTANOR-Alt-Server: " & ex.Message)
+                MsgBox("Fehler beim Pruefen des TELTANOR-Alt-Server")
+            Finally
+                SplashScreenManager1.CloseWaitForm()
+            End Try
         Else
             CheckEdit5.Text = "Import TELTANOR alt System aktiviert"
             setServerAktiv(False)
