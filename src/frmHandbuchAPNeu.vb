@@ -175,10 +175,10 @@ Public Class frmHandbuchAPNeu
                 MyComm.CommandText = Ident
                 MyComm.Parameters.AddWithValue("@Dateiname", Dateiname)
                 MyComm.Parameters.AddWithValue("@Endung", endung)
+                File = GetFile(Me.TextEditPath.Text)
                 ID = MyComm.ExecuteScalar
                 ' The file content is written by a separate update, after the insert has returned
                 ' the new row's ID.
-                File = GetFile(Me.TextEditPath.Text)
                 MyComm.CommandText = String.Format("Update [{0}_Handbuch] set Daten = @Daten where ID =@ID", _ModulName)
                 MyComm.Parameters.Add("@Daten", SqlDbType.Image, File.Length).Value = File
                 MyComm.Parameters.AddWithValue("@ID", ID)
@@ -311,8 +311,7 @@ Public Class frmHandbuchAPNeu
                 MyComm.Parameters.AddWithValue("@Vorgaenger", 0)
                 MyComm.Parameters.AddWithValue("@GroupCaptionName", rootName)
 
-                ' If this insert fails, the error is only shown and logged, DocumentId stays 0 and
-                ' the Baum row below is still inserted with Dokumente = 0.
+                ' If this insert fails, the error is shown and logged and no Baum row is inserted.
                 Try
                     DocumentId = MyComm.ExecuteScalar
 
@@ -320,6 +319,7 @@ Public Class frmHandbuchAPNeu
                     MsgBox("Fehler beim Speichern von 2.8.5 (Code AH285).")
                     My.Application.Log.WriteEntry("Fehler beim Speichern von 2.8.5 (Code AH285, " & MyException.Message & ")",
                             TraceEventType.Error)
+                    Return
                 End Try
             End Using
 
@@ -410,16 +410,18 @@ Public Class frmHandbuchAPNeu
     ''' </summary>
     Public Function GetFile(filePath As String) As Byte()
         'Read file into FileStream
-        Dim fs As New FileStream(filePath, FileMode.Open, FileAccess.Read)
-        'Read the FileStream into a Binary Reader
-        Dim binaryReader As New BinaryReader(fs)
-        'Read the binary reader into a byte array
-        Dim bytes As Byte() = binaryReader.ReadBytes(Convert.ToInt32(fs.Length))
-        'Close the FileStream and BinaryReader
-        binaryReader.Close()
-        fs.Close()
-        ' Return the Binary array
-        Return bytes
+        Using fs As New FileStream(filePath, FileMode.Open, FileAccess.Read)
+            'Read the FileStream into a Binary Reader
+            Using binaryReader As New BinaryReader(fs)
+                'Read the binary reader into a byte array
+                Dim bytes As Byte() = binaryReader.ReadBytes(Convert.ToInt32(fs.Length))
+                'Close the FileStream and BinaryReader
+                binaryReader.Close()
+                fs.Close()
+                ' Return the Binary array
+                Return bytes
+            End Using
+        End Using
     End Function
 
     Private Sub SimpleButton3_Click_1(sender As Object, e As EventArgs) Handles SimpleButton3.Click
