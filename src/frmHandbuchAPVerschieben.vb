@@ -108,6 +108,7 @@ Public Class frmHandbuchAPVerschieben
             .ConnectionString = My.Settings.TELTANOR_ConnectionString
         }
             DBConn.Open()
+            Dim tx As SqlTransaction = DBConn.BeginTransaction()
 
 
             Using cmd As SqlCommand = New SqlCommand With {
@@ -117,6 +118,7 @@ Public Class frmHandbuchAPVerschieben
                     }
                 cmd.Parameters.AddWithValue("@Jahr", _ModulJahr)
                 cmd.Parameters.AddWithValue("@Name", Ziel_Zusammen)
+                cmd.Transaction = tx
                 cmd.Parameters.AddWithValue("@Suchindex", Ziel_Arbeitshilfe)
                 cmd.Parameters.AddWithValue("@Modus", _ModulDBName)
                 Dim myReader = cmd.ExecuteReader()
@@ -133,9 +135,9 @@ Public Class frmHandbuchAPVerschieben
                 End If
                 myReader.Close()
 
-                ' The Art and GroupCaptionName update is committed before the tree row is deleted
-                ' and reinserted. Each later step runs on its own, and an Exit Sub keeps the steps
-                ' already done.
+                ' The Art and GroupCaptionName update runs before the tree row is deleted
+                ' and reinserted. All steps share one transaction, and a failed step rolls back
+                ' the steps already done.
                 cmd.CommandText = SQLcmd
                 cmd.Parameters.Clear()
                 cmd.Parameters.AddWithValue("@ID", _ID)
@@ -148,6 +150,7 @@ Public Class frmHandbuchAPVerschieben
                 Catch ex As Exception
                     MsgBox("Fehler beim Update von IND AP (Code IAP145).")
                     My.Application.Log.WriteEntry("Fehler beim Update von IND AP (Code IAP145, " + ex.Message + ")", TraceEventType.Error)
+                    tx.Rollback()
                     Exit Sub
                 End Try
             End Using
@@ -162,6 +165,7 @@ Public Class frmHandbuchAPVerschieben
                     }
                 cmd.Parameters.AddWithValue("@Jahr", _ModulJahr)
                 cmd.Parameters.AddWithValue("@Modul", _ModulDBName)
+                cmd.Transaction = tx
 
                 NeueNummer = Convert.ToInt32(cmd.ExecuteScalar)
             End Using
@@ -179,12 +183,14 @@ Public Class frmHandbuchAPVerschieben
                 cmd.Parameters.AddWithValue("@Jahr", _ModulJahr)
                 cmd.Parameters.AddWithValue("@Modus", _ModulDBName)
                 cmd.Parameters.AddWithValue("@dokumente", _ID)
+                cmd.Transaction = tx
 
                 Try
                     cmd.ExecuteNonQuery()
                 Catch ex As Exception
                     MsgBox("Fehler beim Löschenn (Code AH285).")
                     My.Application.Log.WriteEntry("Fehler beim Löschen (Code AH285, " + ex.Message + ")", TraceEventType.Error)
+                    tx.Rollback()
                     Exit Sub
                 End Try
             End Using
@@ -241,21 +247,28 @@ Public Class frmHandbuchAPVerschieben
                 cmd.Parameters.AddWithValue("@AktualisiertAm", System.DateTime.Now)
                 cmd.Parameters.AddWithValue("@istSTD", CInt(False))
                 cmd.Parameters.AddWithValue("@istSichtbar", 1)
+                cmd.Transaction = tx
 
                 Try
                     cmd.ExecuteNonQuery()
                 Catch ex As Exception
                     MsgBox("Fehler beim Speichern (Code AH285).")
                     My.Application.Log.WriteEntry("Fehler beim Speichern (Code AH285, " + ex.Message + ")", TraceEventType.Error)
+                    tx.Rollback()
                     Exit Sub
                 End Try
 
             End Using
+            tx.Commit()
             DBConn.Close()
         End Using
 
     End Sub
     Private Sub BtnUebernahme_Click(sender As Object, e As EventArgs) Handles BtnUebernahme.Click
+        If TreeListLookUpEdit1.EditValue Is Nothing Then
+            MsgBox("Bitte einen Zielordner auswählen.")
+            Exit Sub
+        End If
         speichereINDArbeitshilfe()
         ' The dialog closes even when a save step failed, because those steps report the error and
         ' return normally.
