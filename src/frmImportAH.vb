@@ -101,14 +101,16 @@ Public Class frmImportAH
     ''' </summary>
     Public Function GetFile(ByVal filePath As String) As Byte()
 
-        Dim stream As New FileStream(filePath, FileMode.Open, FileAccess.Read)
-        Dim reader As New BinaryReader(stream)
-        Dim photo As Byte() = reader.ReadBytes(Convert.ToInt32(stream.Length))
+        Using stream As New FileStream(filePath, FileMode.Open, FileAccess.Read)
+            Using reader As New BinaryReader(stream)
+                Dim photo As Byte() = reader.ReadBytes(Convert.ToInt32(stream.Length))
 
-        reader.Close()
-        stream.Close()
+                reader.Close()
+                stream.Close()
 
-        Return photo
+                Return photo
+            End Using
+        End Using
     End Function
 
     Private Sub SimpleButton3_Click_1(sender As Object, e As EventArgs) Handles SimpleButton3.Click
@@ -162,6 +164,7 @@ Public Class frmImportAH
         ' Only these five extensions pass, compared in upper case, so ".PDF" and ".pdf" are
         ' treated alike.
         If Not (endung = "DOCX" Or endung = "DOC" Or (endung = "XLS" Or endung = "XLSX") Or endung = "PDF") Then
+            File.Delete(sourcePath)
             MsgBox("Dateiformat wird nicht unterstützt.")
             Exit Sub
         End If
@@ -309,8 +312,8 @@ Public Class frmImportAH
                     .Parameters.AddWithValue("@SortIndex", modFunction.FormatReihenfolge(_Document_IndexDB, TextEditFileName.Text))
 
 
-                    ' The refresh flag is set and the copy deleted only after the insert succeeds;
-                    ' on failure the copy stays on disk and only the code AH3205 is shown.
+                    ' The refresh flag is set only after the insert succeeds; the copy is deleted
+                    ' in either case, and on failure the code AH3205 is shown.
                     Try
                         .ExecuteNonQuery()
                         frmStart.AHAnzeigeRefresh = True
@@ -318,6 +321,7 @@ Public Class frmImportAH
                         MsgBox("Datei erfolgreich importiert!")
                     Catch ex As Exception
                         MsgBox("Fehler beim Speichern (Code AH3205).")
+                        File.Delete(sourcePath)
                     End Try
 
                 End With
