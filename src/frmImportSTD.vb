@@ -56,6 +56,7 @@ Public Class frmImportSTD
       ,[Logo]
       ,[Vorgaenger] from BILMOG_JAP_Handbuch where ID = @1; SELECT SCOPE_IDENTITY()"
 
+        Dim b As Byte() = GetFile(TextEditPath.Text)
         Using con2 As New SqlClient.SqlConnection(My.Settings.TELTANOR_ConnectionString)
 
             con2.Open()
@@ -67,6 +68,7 @@ Public Class frmImportSTD
                     newID = CInt(cmd.ExecuteScalar)
                 Catch ex As Exception
                     MsgBox("ERROR")
+                    Exit Sub
                 End Try
 
             End Using
@@ -75,8 +77,6 @@ Public Class frmImportSTD
             sql = "Update BILMOG_JAP_Handbuch Set Daten = @2, Vorgaenger = @3 where ID = @1"
 
             Using cmd As New SqlClient.SqlCommand(sql, con2)
-                Dim b As Byte()
-                b = GetFile(TextEditPath.Text)
                 cmd.Parameters.Clear()
                 cmd.Parameters.Add("@1", SqlDbType.Int).Value = CInt(newID.ToString)
                 ' The size is set to the array length so the whole file is sent as one value.
@@ -86,6 +86,7 @@ Public Class frmImportSTD
                     cmd.ExecuteNonQuery()
                 Catch ex As Exception
                     MsgBox("ERROR")
+                    Exit Sub
                 End Try
             End Using
             ' Only the assignment for the entered year moves to the new record. Other years keep
