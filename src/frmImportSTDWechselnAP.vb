@@ -39,7 +39,7 @@ Public Class frmImportSTDWechselnAP
                 Dim MyFilePfad As String() = TextEditPath.Text.Split("\"c)
                 Dim MLastEntry As String = MyFilePfad(MyFilePfad.Count - 1)
                 ' Keeps the extension without its dot, e.g. "C:\Docs\plan.pdf" gives "pdf".
-                Dim MEndung As String = System.IO.Path.GetExtension(MLastEntry).Remove(0, 1)
+                Dim MEndung As String = System.IO.Path.GetExtension(MLastEntry).TrimStart("."c)
 
                 cmd.Parameters.Clear()
                 cmd.Parameters.Add("@1", SqlDbType.Int).Value = CInt(iD.ToString)
