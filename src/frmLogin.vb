@@ -139,7 +139,7 @@ Public Class frmLogin
 
     Private Sub TextEditPasswort_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextEditPasswort.KeyPress
         If e.KeyChar = Convert.ToChar(13) Then
-            anmeldung()
+            BtnAnlegen_Click(BtnAnmelden, EventArgs.Empty)
         End If
     End Sub
 
