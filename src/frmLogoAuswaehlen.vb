@@ -57,7 +57,7 @@ Public Class frmLogoAuswaehlen
     Private Sub ComboBoxEditLogoName_EditValueChanged(sender As Object, e As EventArgs) Handles ComboBoxEditLogoName.EditValueChanged
 
         Dim strConnString As String = My.Settings.TELTANOR_ConnectionString
-        Dim strSQL = "Select ID from Logo where Logoname = @1"
+        Dim strSQL = "Select ID from Logo where Logoname = @1 and deleted = 0"
         Using con As New SqlConnection(strConnString)
             con.Open()
             Using cmd As New SqlCommand(strSQL, con)
@@ -72,6 +72,10 @@ Public Class frmLogoAuswaehlen
         ' The preview file is named after the ID, not the name. ID 7 gives "7.jpg" in
         ' QSSUSERpathLogo.
         Dim ImagePath As String = QSSUSERpathLogo & "\" & _LogoID.ToString & ".jpg"
+
+        Dim oldImage As Image = PictureBox1.Image
+        PictureBox1.Image = Nothing
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
         If File.Exists(ImagePath) Then
             Using objReader As New StreamReader(ImagePath)
@@ -105,5 +109,11 @@ Public Class frmLogoAuswaehlen
             con.Close()
         End Using
         Me.Close()
+    End Sub
+
+    Private Sub frmLogoAuswaehlen_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        Dim oldImage As Image = PictureBox1.Image
+        PictureBox1.Image = Nothing
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 End Class
