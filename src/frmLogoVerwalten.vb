@@ -40,7 +40,7 @@ Public Class frmLogoVerwalten
                 '---display the image selected by the user...---
                 Dim Bildinfo As Image = Image.FromStream(fs)
 
-                PictureBox1.Image = Bildinfo
+                PictureBox1.Image = New Bitmap(Bildinfo)
                 ' PhysicalDimension of a bitmap is in pixels, so dividing by pixels per centimetre
                 ' gives centimetres: 1181 px at 300 dpi (118.11 px/cm) is 10.0 cm.
                 Dim HoeheBreite As SizeF = Bildinfo.PhysicalDimension
@@ -69,6 +69,9 @@ Public Class frmLogoVerwalten
         If TextEditLogoName.Text.Length < 1 Then
             MsgBox("Bitte geben Sie einen Logo-Namen ein.", MsgBoxStyle.Information)
             Exit Sub
+        ElseIf _DateiPfad.Length < 1 Then
+            MsgBox("Keine Gültige JPG Datei ausgewählt.", MsgBoxStyle.Information)
+            Exit Sub
         ElseIf TextEditHoehe.Text > 2.5 Or TextEditBreite.Text > 10 Then
             MsgBox("Falsche Logo-Grösse. Bitte verwenden Sie nur JPEG Dateien mit höchstens 2,5 cm Höhe und 10 cm Breite", MsgBoxStyle.Information)
             Exit Sub
@@ -81,6 +84,7 @@ Public Class frmLogoVerwalten
         Dim LogoBytes() As Byte = modFunction.GetFile(_DateiPfad)
         Using conn As New SqlClient.SqlConnection(Settings.Default.TELTANOR_ConnectionString)
             conn.Open()
+            Dim tran As SqlClient.SqlTransaction = conn.BeginTransaction()
 
             ' Create Command
             Using cmd As New SqlClient.SqlCommand
@@ -88,6 +92,7 @@ Public Class frmLogoVerwalten
                 ' default, before the new row is inserted.
                 Dim sql As String = "UPDATE [Logo] set [STD] = 0"
                 cmd.Connection = conn
+                cmd.Transaction = tran
                 cmd.CommandType = System.Data.CommandType.Text
                 cmd.CommandText = sql
                 If CheckEditSTD.Checked Then
@@ -113,8 +118,11 @@ Public Class frmLogoVerwalten
 
                 Try
                     cmd.ExecuteScalar()
+                    tran.Commit()
                 Catch ex As Exception
+                    tran.Rollback()
                     MsgBox("Fehler beim Speichern des Logos.")
+                    Exit Sub
                 End Try
             End Using
             conn.Close()
