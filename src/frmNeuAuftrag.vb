@@ -224,6 +224,7 @@ Public Class frmNeuAuftrag
                     AuftragAnzahl = comm.ExecuteScalar
                 Catch ex As Exception
                     MsgBox("Fehler beim Auslesen der Aufträge")
+                    Exit Sub
                 End Try
             End Using
             conn.Close()
@@ -241,6 +242,8 @@ Public Class frmNeuAuftrag
             ' The INSERT copies every listed column from the row with ID @1 and replaces only
             ' Abschlussstichtag with the chosen date. If no row has that ID, nothing is inserted.
             Using comm As New SqlCommand(CommandString, conn)
+                Dim tran As SqlTransaction = conn.BeginTransaction()
+                comm.Transaction = tran
                 Try
                     comm.Parameters.Clear()
                     comm.Parameters.Add("@1", SqlDbType.Int).Value = _Mandant_ID
@@ -265,15 +268,20 @@ Public Class frmNeuAuftrag
                     ' Every user linked to the old record gets a row for the new one. If the old
                     ' record has no users in UserMdt, the new record gets none.
                     comm.ExecuteScalar()
+                    tran.Commit()
 
                 Catch ex As Exception
+                    Try
+                        tran.Rollback()
+                    Catch
+                    End Try
                     MsgBox("Fehler beim Anlegen des Auftrags")
+                    Exit Sub
                 End Try
             End Using
             conn.Close()
         End Using
-        ' The dialog closes after the insert path as well, including when an error message was
-        ' shown.
+        ' The dialog closes after a successful insert; after an error message it stays open.
         Me.Close()
     End Sub
 
