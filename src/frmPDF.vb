@@ -123,8 +123,10 @@ Public Class frmPDF
             dateLastModifiedStart = fiFileInfoStart.LastWriteTime
         Catch ex As Exception
             ' The HRESULT is kept locally only. The form still shows, and dateLastModifiedStart
-            ' keeps its default Date value.
+            ' keeps its default Date value; if no document was opened, closing skips the save.
             lngRet = Runtime.InteropServices.Marshal.GetHRForException(ex)
+            If String.IsNullOrEmpty(strPfadDateiThread) Then BendenOhneSpeichern = True
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -173,6 +175,7 @@ Public Class frmPDF
                 End If
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
