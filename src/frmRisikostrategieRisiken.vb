@@ -307,9 +307,11 @@ Public Class frmRisikostrategieRisiken
         customCell = e.Cell
 
         If boldFormat > 0 And e.Column.Name = colName1.Name Then
-            e.Appearance.DrawString(e.Cache, e.DisplayText, e.Bounds,
-                                    New Font(e.Appearance.Font, FontStyle.Bold),
-                                    e.Appearance.TextOptions.GetStringFormat)
+            Using boldFont As New Font(e.Appearance.Font, FontStyle.Bold)
+                e.Appearance.DrawString(e.Cache, e.DisplayText, e.Bounds,
+                                        boldFont,
+                                        e.Appearance.TextOptions.GetStringFormat)
+            End Using
             e.Handled = True
         End If
 
@@ -398,7 +400,7 @@ Public Class frmRisikostrategieRisiken
     End Sub
 
     Private Sub BandedGridView2_CellValueChanging(sender As Object, e As CellValueChangedEventArgs) _
-        Handles BandedGridView2.CellValueChanging
+        Handles BandedGridView2.CellValueChanging, BandedGridView2.CellValueChanged
         ' This collects the handles of edited rows for saving. Each handle appears only once,
         ' however often its cells change.
         If Not listHandle.Contains(e.RowHandle) Then
@@ -569,8 +571,8 @@ Public Class frmRisikostrategieRisiken
         gridPrintingLink.CreateDocument()
         gridPrintingLink.ShowPreview()
 
-        ' A value of -1 sets the column panel back to its automatic height.
-        view.ColumnPanelRowHeight = -1
+        ' The column panel goes back to the 150-pixel screen height.
+        view.ColumnPanelRowHeight = 150
         view.EndUpdate()
     End Sub
 
