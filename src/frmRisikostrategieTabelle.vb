@@ -87,7 +87,9 @@ Public Class frmRisikostrategieTabelle
         ' grid from drawing the same text again in the regular font.
         If Format > 0 And e.Column.Name = colName.Name Then
 
-            e.Appearance.DrawString(e.Cache, e.DisplayText, e.Bounds, New Font(e.Appearance.Font, FontStyle.Bold), e.Appearance.TextOptions.GetStringFormat())
+            Using boldFont As New Font(e.Appearance.Font, FontStyle.Bold)
+                e.Appearance.DrawString(e.Cache, e.DisplayText, e.Bounds, boldFont, e.Appearance.TextOptions.GetStringFormat())
+            End Using
             e.Handled = True
 
         End If
