@@ -51,7 +51,9 @@ Partial Public Class frmRisikostrategieTabelle2024
             ' Drawing the text here and setting Handled stops the grid's default drawing, so the
             ' name is not drawn a second time in the normal font. Only the name column of rows
             ' whose Format value is above zero is bolded.
-            e.Appearance.DrawString(e.Cache, e.DisplayText, e.Bounds, New Font(e.Appearance.Font, FontStyle.Bold), e.Appearance.TextOptions.GetStringFormat())
+            Using boldFont As New Font(e.Appearance.Font, FontStyle.Bold)
+                e.Appearance.DrawString(e.Cache, e.DisplayText, e.Bounds, boldFont, e.Appearance.TextOptions.GetStringFormat())
+            End Using
             e.Handled = True
         End If
         Dim i As Double
