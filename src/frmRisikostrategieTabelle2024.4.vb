@@ -71,7 +71,7 @@ Partial Public Class frmRisikostrategieTabelle2024
             While .Find.Found
                 ' Only matches inside a table count; matches in body text are passed over.
                 If .Information(Word.WdInformation.wdWithInTable) = True Then
-                    myWord.Range.InsertSymbol(9745, "Source Sans Pro", True)
+                    .InsertSymbol(9745, "Source Sans Pro", True)
 
                 End If
 
@@ -80,6 +80,7 @@ Partial Public Class frmRisikostrategieTabelle2024
                 .Find.Execute()
             End While
         End With
+        myWord.Application.ScreenUpdating = True
     End Sub
 
 
