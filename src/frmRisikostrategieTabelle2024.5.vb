@@ -78,6 +78,7 @@ Partial Public Class frmRisikostrategieTabelle2024
 
         ' All edits below walk the table cell by cell with fixed offsets, so they only land in the
         ' right cells while the table keeps its current column layout.
+        If curtable Is Nothing Then Exit Sub
         With myWord.Tables(curtable).Range
 
             With .Find
