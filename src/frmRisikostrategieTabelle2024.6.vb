@@ -80,7 +80,10 @@ Partial Public Class frmRisikostrategieTabelle2024
 
             While findRange.Find.Found
                 myWord.Tables(I).Cell(findRange.Cells(1).RowIndex, findRange.Cells(1).ColumnIndex).Select()
+                Dim tabellenAnzahl As Integer = myWord.Tables.Count
                 myWord.ActiveWindow.Selection.Rows().Delete()
+                'Tabelle wurde mit der letzten Zeile entfernt
+                If myWord.Tables.Count < tabellenAnzahl Then Exit Do
                 ' Restarts with a fresh search over the whole table after each deletion, until no
                 ' "X" remains and Exit Do ends the loop.
                 Continue Do
