@@ -241,8 +241,7 @@ Partial Public Class frmRisikostrategieTabelle2024
                             command.Parameters.Add("@2", SqlDbType.NVarChar).Value = ID_STD
                             command.Parameters.Add("@3", SqlDbType.NVarChar).Value = AHIndex
                             Try
-                                Dim Reader As SqlDataReader
-                                Reader = command.ExecuteReader
+                                Using Reader As SqlDataReader = command.ExecuteReader
                                 If Reader.HasRows Then
                                     ' With several matching rows, the last one read wins.
                                     ' GetString needs character columns; a null or another type
@@ -253,7 +252,7 @@ Partial Public Class frmRisikostrategieTabelle2024
                                         dokuname = Reader.GetString(2)
                                     End While
                                 End If
-                                Reader.Close()
+                                End Using
                             Catch ex As Exception
                                 MsgBox("ERROR")
                             End Try
@@ -310,10 +309,10 @@ Partial Public Class frmRisikostrategieTabelle2024
                             ' If the file is missing after writing, the row is neither opened nor
                             ' marked as evaluated, and it qualifies again on the next run.
                             If IO.File.Exists(arbeitspapier.DateiPfad) Then
+                                If angemeldeterBenutzer.MandantenModusAngemeldet And arbeitspapier.Art = "RE" Then
+                                    istNurZugriff = True
+                                End If
                                 If arbeitspapier.meineDateiArt = ArbeitspapierModul.DateiArt.Word Then
-                                    If angemeldeterBenutzer.MandantenModusAngemeldet And arbeitspapier.Art = "RE" Then
-                                        istNurZugriff = True
-                                    End If
 
                                     Dim arbeitspapier_doc As MsWord.Document
 
