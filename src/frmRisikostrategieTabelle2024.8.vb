@@ -70,6 +70,7 @@ Partial Public Class frmRisikostrategieTabelle2024
       Dim _rowhandle As Integer
       ' Only rows whose handles are in listHandle are processed, and each one is refreshed before
       ' its values are read.
+      Try
       For Each _rowhandle In listHandle
         BandedGridView1.RefreshRow(_rowhandle)
         Dim _jahr As Integer = CType(BandedGridView1.GetRowCellValue(_rowhandle, BandedGridView1.Columns(colJahr.FieldName)).ToString(), Integer)
@@ -199,6 +200,7 @@ Partial Public Class frmRisikostrategieTabelle2024
         ' strategy columns decides which suffix is searched. For example, S0 empty and S1 True
         ' gives the col1 value plus "_S1".
         If A_Ausgewertet = 0 Or vergleich = True Then
+          Suchindex = ""
           If A_STD_S0_Bool = True Then
             Suchindex = BandedGridView1.GetRowCellValue(_rowhandle, BandedGridView1.Columns(col0.FieldName)).ToString() & "_S0"
           ElseIf A_STD_S1_Bool = True Then
@@ -224,7 +226,7 @@ Partial Public Class frmRisikostrategieTabelle2024
                 .Parameters.Add("@2", SqlDbType.NVarChar).Value = Suchindex
                 .Parameters.Add("@3", SqlDbType.NVarChar).Value = Art
                 Try
-                  Dim reader As SqlDataReader = .ExecuteReader()
+                  Using reader As SqlDataReader = .ExecuteReader()
                   If reader.HasRows Then
                     While reader.Read()
                       ' The Dokumente value is read as text and converted. A non-numeric value
@@ -235,6 +237,7 @@ Partial Public Class frmRisikostrategieTabelle2024
                     End While
                   End If
                   reader.Close()
+                  End Using
                 Catch ex As Exception
                   My.Application.Log.WriteException(ex,
                                         TraceEventType.Critical,
@@ -283,9 +286,9 @@ Partial Public Class frmRisikostrategieTabelle2024
               ' The updates below are skipped when schreibeDateiAufFestplatte produced no file at
               ' DateiPfad.
               If System.IO.File.Exists(_aparbeitspapierModul.DateiPfad) Then
+                'Wenn Benutzer in Bearbeitung oder für Konsolidierung freigegeben?
+                If angemeldeterBenutzer.MandantenModusAngemeldet And _aparbeitspapierModul.Art = "RE" Then geoeffnet = True
                 If _aparbeitspapierModul.meineDateiArt = ArbeitspapierModul.DateiArt.Word Then
-                  'Wenn Benutzer in Bearbeitung oder für Konsolidierung freigegeben?
-                  If angemeldeterBenutzer.MandantenModusAngemeldet And _aparbeitspapierModul.Art = "RE" Then geoeffnet = True
                   If Not _aparbeitspapierModul Is Nothing Then
                     With _aparbeitspapierModul
                       Dim Dokument As Word.Document
@@ -454,6 +457,11 @@ Partial Public Class frmRisikostrategieTabelle2024
           End If
         End If
       Next
+      Catch
+        app.Quit(Word.WdSaveOptions.wdDoNotSaveChanges)
+        SplashScreenManager1.CloseWaitForm()
+        Throw
+      End Try
       'Word beenden
       app.Quit()
       ' The connection is closed and Word has quit before speichern runs. speichern runs only when
