@@ -174,12 +174,12 @@ Public Class frmSetzeDatum
         End If
 
         ' Review and QS may only be saved when a release name is present.
-        If Trim(ComboBoxEditQSvon.Text) <> "" And ComboBoxEditFreigegebenvon.Text = "" Then
+        If Trim(ComboBoxEditQSvon.Text) <> "" And Trim(ComboBoxEditFreigegebenvon.Text) = "" Then
             MsgBox("QS ohne Freigabe nicht möglich!", vbCritical)
             Exit Sub
         End If
 
-        If Trim(ComboBoxEditDurchgesehenvon.Text) <> "" And ComboBoxEditFreigegebenvon.Text = "" Then
+        If Trim(ComboBoxEditDurchgesehenvon.Text) <> "" And Trim(ComboBoxEditFreigegebenvon.Text) = "" Then
             MsgBox("Durchsicht ohne Freigabe nicht möglich!", vbCritical)
             Exit Sub
         End If
