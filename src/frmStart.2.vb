@@ -298,6 +298,7 @@ Partial Public Class frmStart
                 MsgBox("Word kann nicht gestartet werden!", MsgBoxStyle.Critical)
             End Try
         End If
+        If objWindowsWord Is Nothing Then Exit Sub
         ' Unlike the handbook overload, this one has no class-id fallback when CreateObject fails.
         With objWindowsWord
 
@@ -322,6 +323,7 @@ Partial Public Class frmStart
                 MsgBox("Word kann nicht gestartet werden!", MsgBoxStyle.Critical)
             End Try
         End If
+        If objWindowsWord Is Nothing Then Exit Sub
         With objWindowsWord
 
             .Documents.Open(myAP.DateiPfad)
