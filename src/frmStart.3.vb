@@ -20,7 +20,7 @@ Partial Public Class frmStart
         System.Globalization.CultureInfo.DefaultThreadCurrentUICulture = kultur
         ' The log file lives under the per-user application data folder, so each Windows user gets
         ' a separate log.
-        My.Application.Log.DefaultFileLogWriter.BaseFileName = System.IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, "TELTANORLog_" & DateTime.Now.ToString("yyyy_MM_ss "))
+        My.Application.Log.DefaultFileLogWriter.BaseFileName = System.IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, "TELTANORLog_" & DateTime.Now.ToString("yyyy_MM_dd "))
         ' AutoFlush writes each entry to disk immediately, so the log is complete even if the
         ' process ends abruptly.
         My.Application.Log.DefaultFileLogWriter.AutoFlush = True
@@ -608,16 +608,21 @@ Partial Public Class frmStart
 
 
     Private Sub BarButtonItemVerwaltungOHB_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemVerwaltungOHB.ItemClick
-        clear_module_Handbuch()
-        clear_anzeige()
-        check_delete()
-        ' The grid layout of the currently loaded module is saved before the tree is switched.
-        ' refresh_ModulTree must run before anzeigeLaden so the load uses the new module.
-        AnzeigeArbeitsplatzHandbuch.save_Grid_Status()
-        BarButtonItemVerwaltungOHB.Down = True
-        AnzeigeArbeitsplatzHandbuch.refresh_ModulTree("OHB")
-        AnzeigeArbeitsplatzHandbuch.anzeigeLaden()
-        AnzeigeArbeitsplatzHandbuch.Visible = True
+        If angemeldeterBenutzer.hatBerechtigung(Benutzer.enumBerechtigungsOptionen.brkHandbuecherVerwalten) Then
+            clear_module_Handbuch()
+            clear_anzeige()
+            check_delete()
+            ' The grid layout of the currently loaded module is saved before the tree is switched.
+            ' refresh_ModulTree must run before anzeigeLaden so the load uses the new module.
+            AnzeigeArbeitsplatzHandbuch.save_Grid_Status()
+            BarButtonItemVerwaltungOHB.Down = True
+            AnzeigeArbeitsplatzHandbuch.refresh_ModulTree("OHB")
+            AnzeigeArbeitsplatzHandbuch.anzeigeLaden()
+            AnzeigeArbeitsplatzHandbuch.Visible = True
+        Else
+            MsgBox("Sie haben nicht die Berechtigung die Handbücher zu verwalten.", MsgBoxStyle.Information)
+            BarButtonItemVerwaltungOHB.Down = False
+        End If
     End Sub
 
     Private Sub BarButtonItemVerwaltungJAP_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemVerwaltungJAP.ItemClick
