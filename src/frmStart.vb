@@ -195,5 +195,5 @@ Partial Public Class frmStart
     ''' The Alias binds to the ANSI entry point. wMsg takes a message identifier, such as the
     ''' WM_SETFOCUS and WM_KILLFOCUS constants declared above.
     ''' </summary>
-    Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As Long, ByVal wMsg As Long, ByVal wParam As Long, ByVal lParam As Object) As Long
+    Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hwnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
 End Class
