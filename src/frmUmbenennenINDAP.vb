@@ -62,6 +62,7 @@ Public Class frmUmbenennenINDAP
                 Catch ex As Exception
                     MsgBox("Fehler beim Umbenbennen der Datei (Code 42).")
                     My.Application.Log.WriteEntry("Fehler beim Umbenennen der Datei  (Code 42, " & ex.Message & ")", TraceEventType.Error)
+                    Exit Sub
                 End Try
 
             End Using
@@ -74,8 +75,8 @@ Public Class frmUmbenennenINDAP
                     .Parameters.Add("@Modul", SqlDbType.NVarChar).Value = _meinModul
                 End With
 
-                ' Each update has its own Try, so a failure in the first is reported and logged
-                ' and this tree update still runs.
+                ' Each update has its own Try; a failure in the first is reported and logged
+                ' and ends the rename before this tree update runs.
                 Try
                     cmd.ExecuteNonQuery()
                 Catch ex As Exception
@@ -88,7 +89,7 @@ Public Class frmUmbenennenINDAP
             conn.Close()
         End Using
 
-        ' The dialog closes after both updates, whether or not either one failed.
+        ' The dialog closes after both updates, even if the tree update failed.
         Me.Close()
 
     End Sub
