@@ -251,6 +251,11 @@ Public Class frmWordSave
 
             If modusSpeichernUnterNewIndex = True Then
 
+                If TreeListLookUpEdit1.EditValue Is Nothing OrElse TreeListLookUpEdit1.EditValue.ToString = "Bitte Index auswählen" Then
+                    MessageBox.Show("Bitte einen Ordner auswählen.")
+                    Exit Sub
+                End If
+
                 ' Document_Index takes the tree node's Nummer (the lookup's ValueMember), so the
                 ' paper moves to the folder the user picked.
                 _aktuellesArbeitspapierAusModul.Document_Index = TreeListLookUpEdit1.EditValue.ToString
