@@ -39,6 +39,7 @@ Module modCR
                 rpt.SetDataSource(ds.Tables(0))
             End Using
         Catch ex As Exception
+            Throw
         End Try
         Return rpt
     End Function
@@ -379,7 +380,7 @@ Module modCR
                                     "f.[Prueffeld] as  Prueffeld, f.[Postenwesentlichkeit] AS Bilanz_Postenwesentlichkeit, " & _
                                     " [f].[Gesamtrisiko] AS [Bilanz_Gesamtrisiko], f.[Format] as Format from BilMoG_JAP_Bilanz f, " & _
                                     "BilMoG_JAP_Bilanz_Auswertung d where f.Reihenfolge2 = d.id_Bilanz and d.ID_AH = " & rptDocumentID & " and f.Jahr = " & rptDocumentAusHandbuch & ") " & _
-                                "order by Reihenfolge2"
+                                "order by Reihenfolge"
                             End If
 
                         End If
