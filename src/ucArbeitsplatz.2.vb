@@ -83,7 +83,7 @@ Partial Public Class ucArbeitsplatz
         ElseIf aPapier.meineDateiArt = Arbeitspapier.DateiArt.PDF Then
             ' Only the PDF path asks for a printer here. Cancelling the dialog prints nothing.
             If PrintDialog1.ShowDialog = DialogResult.OK Then
-                Dim pdfProzessor As New DevExpress.Pdf.PdfDocumentProcessor
+                Using pdfProzessor As New DevExpress.Pdf.PdfDocumentProcessor
                 pdfProzessor.LoadDocument(aPapier.DateiPfad)
                 Dim pdfdruck As New DevExpress.Pdf.PdfPrinterSettings
                 ' Only the printer name, the copy count and the page range are taken from the
@@ -93,6 +93,7 @@ Partial Public Class ucArbeitsplatz
                 pdfdruck.Settings.FromPage = PrintDialog1.PrinterSettings.FromPage
                 pdfdruck.Settings.ToPage = PrintDialog1.PrinterSettings.ToPage
                 pdfProzessor.Print(pdfdruck)
+                End Using
             End If
 
 
@@ -121,12 +122,14 @@ Partial Public Class ucArbeitsplatz
         ' The stored file name is offered as the default target name.
         XtraSaveFileDialog1.FileName = newab.Dateiname
         If XtraSaveFileDialog1.ShowDialog = DialogResult.OK Then
-            Dim localFile As New FileStream(newab.Dateipfad, FileMode.OpenOrCreate, FileAccess.Read)
+            Using localFile As New FileStream(newab.Dateipfad, FileMode.OpenOrCreate, FileAccess.Read)
             ' OpenFile opens the chosen file for writing and replaces any existing content.
-            Dim target As FileStream = CType(XtraSaveFileDialog1.OpenFile, FileStream)
+            Using target As FileStream = CType(XtraSaveFileDialog1.OpenFile, FileStream)
             localFile.CopyTo(target)
             target.Close()
             localFile.Close()
+            End Using
+            End Using
         End If
 
     End Sub
@@ -136,6 +139,7 @@ Partial Public Class ucArbeitsplatz
         ' and the clicked node.
         Dim newFrm As New frmImportAH(_ModulName, ComboBoxEditJahr.Text, _KlickedNode)
         newFrm.ShowDialog()
+        newFrm.Dispose()
         ' The tree state is saved before anzeigeLaden and restored afterwards, so reloading the
         ' display keeps it. This runs whatever the import dialog returned.
         save_Tree_Status()
