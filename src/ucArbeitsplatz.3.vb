@@ -50,6 +50,7 @@ Partial Public Class ucArbeitsplatz
             Dim wordApp As New Word.Application
             frmStart.SplashScreenManager1.ShowWaitForm()
             frmStart.SplashScreenManager1.SetWaitFormDescription("Druckprozess wird ausgeführt ...")
+            Try
             For Each rowHandle As Integer In GridView1.GetSelectedRows()
                 id = Convert.ToInt32(GridView1.GetRowCellValue(rowHandle, "ID"))
                 ' Rows whose ID cell is empty convert to 0 and are skipped.
@@ -78,7 +79,7 @@ Partial Public Class ucArbeitsplatz
                         excelForm.DruckeAP(PrintDialog1.PrinterSettings)
                         excelForm.Close()
                     ElseIf ap.meineDateiArt = Arbeitspapier.DateiArt.PDF Then
-                        Dim pdfProcessor As New PdfDocumentProcessor()
+                        Using pdfProcessor As New PdfDocumentProcessor()
                         pdfProcessor.LoadDocument(ap.DateiPfad)
                         Dim pdfSettings As New PdfPrinterSettings()
                         pdfSettings.Settings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
@@ -88,12 +89,15 @@ Partial Public Class ucArbeitsplatz
                         pdfSettings.Settings.FromPage = PrintDialog1.PrinterSettings.FromPage
                         pdfSettings.Settings.ToPage = PrintDialog1.PrinterSettings.ToPage
                         pdfProcessor.Print(pdfSettings)
+                        End Using
                     End If
                 End If
             Next
+            Finally
             ' False closes Word without saving any open document.
             wordApp.Quit(False)
             frmStart.SplashScreenManager1.CloseWaitForm()
+            End Try
         End If
     End Sub
 
@@ -123,7 +127,7 @@ Partial Public Class ucArbeitsplatz
                             excelForm.Kopfdatensetzen_save()
                             excelForm.Close()
                         End If
-                        Dim quelle As New FileStream(ap.DateiPfad, FileMode.OpenOrCreate, FileAccess.Read)
+                        Using quelle As New FileStream(ap.DateiPfad, FileMode.OpenOrCreate, FileAccess.Read)
                         ' The target name is "<Index> <Dateiname>.<ext>", for example "1.2
                         ' Bericht.docx". FileMode.Create overwrites, so papers with the same index
                         ' and name leave only the last one.
@@ -131,6 +135,7 @@ Partial Public Class ucArbeitsplatz
                         quelle.CopyTo(ziel)
                         ziel.Close()
                         quelle.Close()
+                        End Using
                     End If
                 End If
             Next
@@ -169,11 +174,12 @@ Partial Public Class ucArbeitsplatz
                 XtraSaveFileDialog1.Filter = String.Format("{0} Datei (*.{0})|*.{0}", ap.Endung.ToLower)
                 XtraSaveFileDialog1.FileName = ap.Dateiname & "." & ap.Endung.ToLower
                 If XtraSaveFileDialog1.ShowDialog() = DialogResult.OK Then
-                    Dim quelle As New FileStream(ap.DateiPfad, FileMode.OpenOrCreate, FileAccess.Read)
+                    Using quelle As New FileStream(ap.DateiPfad, FileMode.OpenOrCreate, FileAccess.Read)
                     Dim ziel As FileStream = CType(XtraSaveFileDialog1.OpenFile(), FileStream)
                     quelle.CopyTo(ziel)
                     ziel.Close()
                     quelle.Close()
+                    End Using
                 End If
             Else
                 frmStart.SplashScreenManager1.CloseWaitForm()
@@ -194,11 +200,12 @@ Partial Public Class ucArbeitsplatz
             XtraSaveFileDialog1.Filter = String.Format("{0} Datei (*.{0})|*.{0}", ap.Endung.ToLower)
             XtraSaveFileDialog1.FileName = ap.Dateiname & "." & ap.Endung.ToLower
             If XtraSaveFileDialog1.ShowDialog() = DialogResult.OK Then
-                Dim quelle As New FileStream(ap.DateiPfad, FileMode.OpenOrCreate, FileAccess.Read)
+                Using quelle As New FileStream(ap.DateiPfad, FileMode.OpenOrCreate, FileAccess.Read)
                 Dim ziel As FileStream = CType(XtraSaveFileDialog1.OpenFile(), FileStream)
                 quelle.CopyTo(ziel)
                 ziel.Close()
                 quelle.Close()
+                End Using
             End If
         End If
     End Sub
@@ -217,8 +224,11 @@ Partial Public Class ucArbeitsplatz
             ' restore from it.
             If File.Exists(modFunction.QSSUSERpathList & "\1.xml") Then
                 GridView1.BeginUpdate()
-                GridView1.RestoreLayoutFromXml(modFunction.QSSUSERpathList & "\1.xml")
-                GridView1.EndUpdate()
+                Try
+                    GridView1.RestoreLayoutFromXml(modFunction.QSSUSERpathList & "\1.xml")
+                Finally
+                    GridView1.EndUpdate()
+                End Try
             Else
                 colDateiname.Width = 1200
                 colprozent.Width = 100
@@ -237,7 +247,7 @@ Partial Public Class ucArbeitsplatz
                 GridView1.SaveLayoutToXml(modFunction.QSSUSERpathList & "\1.xml")
             End If
         Catch ex As Exception
-
+            Console.WriteLine(ex.Message)
         End Try
         If _helper IsNot Nothing Then _helper.LoadViewInfo()
         ' These run after the saved layout is restored, so they override saved widths for the
@@ -280,8 +290,11 @@ Partial Public Class ucArbeitsplatz
         If Not File.Exists(modFunction.QSSUSERpathList & "\1.xml") Then Exit Sub
         Try
             GridView1.BeginUpdate()
-            GridView1.RestoreLayoutFromXml(modFunction.QSSUSERpathList & "\1.xml")
-            GridView1.EndUpdate()
+            Try
+                GridView1.RestoreLayoutFromXml(modFunction.QSSUSERpathList & "\1.xml")
+            Finally
+                GridView1.EndUpdate()
+            End Try
         Catch ex As Exception
             Console.WriteLine(ex.Message)
         End Try
