@@ -56,13 +56,10 @@ Partial Public Class ucArbeitsplatz
                     Dim mitarbeiter As New ArbeitspapierModul(_Modus, _ID_AH, tmpBenutzer, ComboBoxEditJahr.Text, _Name, _Sortindex, _istSTD)
                     mitarbeiter.schreibeDateiAufFestplatte()
                     If System.IO.File.Exists(mitarbeiter.DateiPfad) Then
+                        If tmpBenutzer.MandantenModusAngemeldet = True And mitarbeiter.Art = "RE" Then                            'Hier wird geprüft ob der Auditor im Mandanten eingeloggt ist. Hat er nicht die Risiken selbst anzulegen
+                            meinBenutzerIstAuditorAngemeldet = True
+                        End If
                         If mitarbeiter.meineDateiArt = ArbeitspapierModul.DateiArt.Word Then
-                            ' Only in the Word branch can this flag become True. The Excel and PDF
-                            ' forms below are always built with False, because the flag keeps its
-                            ' initial value on those paths.
-                            If tmpBenutzer.MandantenModusAngemeldet = True And mitarbeiter.Art = "RE" Then                            'Hier wird geprüft ob der Auditor im Mandanten eingeloggt ist. Hat er nicht die Risiken selbst anzulegen
-                                meinBenutzerIstAuditorAngemeldet = True
-                            End If
                             If mitarbeiter IsNot Nothing Then frmStart.openDocument(mitarbeiter)
                         ElseIf mitarbeiter.meineDateiArt = ArbeitspapierModul.DateiArt.Excel Then
                             Dim formular As New frmExcel(mitarbeiter, meinBenutzerIstAuditorAngemeldet)
@@ -81,10 +78,12 @@ Partial Public Class ucArbeitsplatz
                             formular.Visible = False
                             formular.ladealles()
                             formular.ShowDialog()
+                            formular.Dispose()
                             Me.AHAnzeigeRefresh = True
                         ElseIf mitarbeiter.Document_Index = "2.8.1.1" Then            'Neues PDF mit Ransomware Risiken
                             Dim formular As New frmRisikostrategieRisiken(mitarbeiter, ComboBoxEditJahr.Text, Me)                            'bei neuen AHs ist in AP2VOrlage der IP leer oder wenn doppelt eingeloggt wurde, wird der letzte IP verwendet
                             formular.ShowDialog()
+                            formular.Dispose()
                         End If
                     End If
 
@@ -474,13 +473,13 @@ Partial Public Class ucArbeitsplatz
 
 
         Dim currentpath As String = IO.Directory.GetCurrentDirectory
-        If filePath Is Nothing Then Exit Sub
+        If filePath Is Nothing OrElse mouseNode Is Nothing Then Exit Sub
         ' Only the first dropped file is imported. The file name is taken after the last
         ' backslash.
         Dim fullDokumentenname As String() = filePath(0).Split("\")
         Dim oAHName = fullDokumentenname(fullDokumentenname.Count - 1).Split(".")
 
-        ' args.TargetNode is used without a null check, so the drop must land on a node.
+        ' Drops that do not land on a node are ignored above.
         Dim _ID_AH As Integer = mouseNode.GetValue(colDokumente1)
         Dim _Modus As String = mouseNode.GetValue(colModus1).ToString
         Dim _Name As String = mouseNode.GetValue(colROOT_Name1).ToString
@@ -500,6 +499,7 @@ Partial Public Class ucArbeitsplatz
         Dim _jahr As String = _KlickedNode.GetValue(colJahr1).ToString
         Dim myForm As New frmImportSTD(AHID, Modus, _jahr)
         myForm.ShowDialog()
+        myForm.Dispose()
 
     End Sub
 
@@ -522,7 +522,9 @@ Partial Public Class ucArbeitsplatz
         ' = 0 are drawn bold, which marks the top-level nodes. The row must expose an ID_Parent
         ' field.
         If e.Column.Caption = colName1.FieldName And CInt(row("ID_Parent")) = 0 Then
-            e.Appearance.DrawString(e.Cache, e.CellText, e.Bounds, New System.Drawing.Font(e.Appearance.Font, FontStyle.Bold), e.Appearance.TextOptions.GetStringFormat())
+            Using boldFont As New System.Drawing.Font(e.Appearance.Font, FontStyle.Bold)
+                e.Appearance.DrawString(e.Cache, e.CellText, e.Bounds, boldFont, e.Appearance.TextOptions.GetStringFormat())
+            End Using
             e.Handled = True
         End If
     End Sub
