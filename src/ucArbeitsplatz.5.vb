@@ -169,6 +169,11 @@ Partial Public Class ucArbeitsplatz
                             cmd.ExecuteScalar()
                         End Using
 
+                        Using cmd As New SqlCommand("Update [JAP_Pruefungsstrategie_Risiken_Tabelle_AH] set [ID_AH_Ausgewertet] = 0  where [ID_AH_Ausgewertet] = @ID", connection)
+                            cmd.Parameters.AddWithValue("@ID", dateiID)
+                            cmd.ExecuteScalar()
+                        End Using
+
 
                     Next
 
@@ -321,6 +326,7 @@ Partial Public Class ucArbeitsplatz
             connection.Open()
 
             Dim fileNames() As String = CType(e.Data.GetData(DataFormats.FileDrop), String())
+            If fileNames Is Nothing Then Return
             ' One insert per file. A failing insert shows a message and the loop continues with
             ' the next file, so files stored earlier remain.
             For Each dateipfad As String In fileNames
@@ -427,6 +433,7 @@ Partial Public Class ucArbeitsplatz
         ' read.
         If Not extension = "DOCX" And Not extension = "DOC" And Not extension = "XLS" And Not extension = "XLSX" And Not extension = "PDF" Then
             MsgBox("Dateiformat wird nicht unterstützt.")
+            System.IO.File.Delete(Dateiname)
             Exit Sub
         End If
 
@@ -576,14 +583,15 @@ Partial Public Class ucArbeitsplatz
                 Try
                     cmd.ExecuteNonQuery()
 
-                    ' The refresh flag and the deletion of the temporary copy happen only after
-                    ' the insert succeeds.
+                    ' The refresh flag is set only after the insert succeeds; the temporary copy
+                    ' is deleted in either case.
                     AHAnzeigeRefresh = True
                     System.IO.File.Delete(Dateiname)
                     MsgBox("Datei erfolgreich importiert!")
 
                 Catch ex As Exception
                     MsgBox("Fehler beim Speichern (Code AH3205).")
+                    System.IO.File.Delete(Dateiname)
 
                 End Try
 
@@ -608,6 +616,7 @@ Partial Public Class ucArbeitsplatz
 
             Dim frm = New frmDateiImportieren(myNode, DokID, mitSchreibschutz, Dateipfadname)
             frm.ShowDialog()
+            frm.Dispose()
 
         End If
 
