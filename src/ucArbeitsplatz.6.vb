@@ -26,7 +26,7 @@ Partial Public Class ucArbeitsplatz
         Dim aktID_Index As Integer = CInt(aktNode.GetValue(colID_Index))
 
         ' Nothing is deleted unless the user answers Yes.
-        If MessageBox.Show("Löschen:", "Wollen Sie wirklich den Knotenounkt löschen?", MessageBoxButtons.YesNo) _
+        If MessageBox.Show("Wollen Sie wirklich den Knotenounkt löschen?", "Löschen:", MessageBoxButtons.YesNo) _
         = Windows.Forms.DialogResult.Yes Then
             Using Verbindung As SqlConnection = New SqlClient.SqlConnection(My.Settings.TELTANOR_ConnectionString)
                 Verbindung.Open()
@@ -38,10 +38,11 @@ Partial Public Class ucArbeitsplatz
                 Using cmd As SqlClient.SqlCommand = New SqlClient.SqlCommand(String.Format("delete from Baum where ID_Parent = {0}", aktID_Index.ToString), Verbindung)
                     cmd.ExecuteScalar()
                 End Using
-                Using cmd As SqlClient.SqlCommand = New SqlClient.SqlCommand(" Select * From Baum Where ID_Parent Not In (Select ID_Index from Baum) And Jahr = @Jahr And Modus = @Modus and ID_PARENT <> 0", Verbindung)
+                Using cmd As SqlClient.SqlCommand = New SqlClient.SqlCommand(" Delete From Baum Where ID_Parent Not In (Select ID_Index from Baum Where Jahr = @Jahr And Modus = @Modus) And Jahr = @Jahr And Modus = @Modus and ID_PARENT <> 0", Verbindung)
                     cmd.Parameters.AddWithValue("@Jahr", aktNodeJahr)
                     cmd.Parameters.AddWithValue("@Modus", aktNodeModus)
-                    cmd.ExecuteScalar()
+                    Do While cmd.ExecuteNonQuery() > 0
+                    Loop
                 End Using
                 ' The tree node is removed only after the database deletes have run, and the
                 ' stored ID is cleared so later menu actions don't target the removed node.
@@ -51,15 +52,14 @@ Partial Public Class ucArbeitsplatz
         End If
     End Sub
     ''' <summary>
-    ''' The attachment ID comes from the _relationIndex row, but the file name comes from the
-    ''' _relationDetailIndex row.
+    ''' The attachment ID and the file name both come from the _relationIndex row.
     ''' </summary>
     Private Sub deleteAblage(dView As DevExpress.XtraGrid.Views.Grid.GridView)
         Dim a_ID = Convert.ToInt32(dView.GetRowCellValue(_relationIndex, "ID"))
 
         Try
 
-            Dim aktNodeDateiname = dView.GetRowCellValue(_relationDetailIndex, colDateiname.FieldName).ToString
+            Dim aktNodeDateiname = dView.GetRowCellValue(_relationIndex, colDateiname.FieldName).ToString
             If MessageBox.Show("Wollen Sie wirklich die Datei: " & aktNodeDateiname & " wirklich löschen?", _
             "Anlage löschen", MessageBoxButtons.YesNo) _
             = Windows.Forms.DialogResult.Yes Then
@@ -76,7 +76,7 @@ Partial Public Class ucArbeitsplatz
                 End Using
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Anlage löschen", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub openAblage(dView As DevExpress.XtraGrid.Views.Grid.GridView)
@@ -101,10 +101,12 @@ Partial Public Class ucArbeitsplatz
         Dim gridView = TryCast(sender, GridView)
         If gridView IsNot Nothing Then
             Dim info = gridView.CalcHitInfo(ea.Location)
-            ' _detailID changes only when the click hits a row; a click elsewhere keeps the
-            ' previous value.
+            ' _detailID changes only when the click hits a row; a click elsewhere opens
+            ' nothing.
             If info.InRow OrElse info.InRowCell Then
                 _detailID = Convert.ToInt32(gridView.GetRowCellValue(_relationIndex, "ID"))
+            Else
+                Return
             End If
         End If
         Dim dID = _detailID
@@ -256,9 +258,10 @@ Partial Public Class ucArbeitsplatz
 
         Dim tempData As Object = GridView1.GetRowCellValue(_klickedHandle, colKommentar)
         Dim aktID = Convert.ToInt32(GridView1.GetRowCellValue(_klickedHandle, colID))
-        Dim cform As New frmKommentarEdit(CType(tempData, String), aktID)
+        Dim cform As New frmKommentarEdit(Convert.ToString(tempData), aktID)
 
         cform.ShowDialog()
+        cform.Dispose()
         ' The display reloads after the dialog closes, however it was closed.
         anzeigeLaden()
     End Sub
@@ -267,6 +270,7 @@ Partial Public Class ucArbeitsplatz
         Dim aktID = Convert.ToInt32(GridView1.GetRowCellValue(_klickedHandle, "ID"))
         Dim cform As New frmUmbenennen(CType(tempData, String), aktID)
         cform.ShowDialog()
+        cform.Dispose()
         anzeigeLaden()
     End Sub
     Public Sub APSetzeDatum()
@@ -274,14 +278,16 @@ Partial Public Class ucArbeitsplatz
         Dim aktID = Convert.ToInt32(GridView1.GetRowCellValue(_klickedHandle, "ID"))
         Dim cform As New frmSetzeDatum(aktID)
         cform.ShowDialog()
+        cform.Dispose()
         anzeigeLaden()
     End Sub
     Public Sub APKonbtrolleAktualität()
         Dim modul As Object = GridView1.GetRowCellValue(_klickedHandle, colModul)
         ' The year box must hold a whole number; CInt throws otherwise.
         Dim jahr As Integer = CInt(ComboBoxEditJahr.Text)
-        Dim cform As New frmCheckAPAktuell(frmStart.angemeldeterBenutzer, CStr(modul), jahr)
+        Dim cform As New frmCheckAPAktuell(frmStart.angemeldeterBenutzer, Convert.ToString(modul), jahr)
         cform.ShowDialog()
+        cform.Dispose()
     End Sub
 
 
