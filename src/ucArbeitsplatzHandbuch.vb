@@ -130,8 +130,11 @@ Public Class ucArbeitsplatzHandbuch
             If IO.File.Exists(QSSUSERpathList & "\" & "AH3.xml") Then
 
                 GridView1.BeginUpdate()
-                GridView1.RestoreLayoutFromXml(QSSUSERpathList & "\" & "AH3.xml")
-                GridView1.EndUpdate()
+                Try
+                    GridView1.RestoreLayoutFromXml(QSSUSERpathList & "\" & "AH3.xml")
+                Finally
+                    GridView1.EndUpdate()
+                End Try
 
             Else
                 colDocument_Index.Width = 200
