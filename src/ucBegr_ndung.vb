@@ -126,22 +126,35 @@ Public Class ucBegründung
                     readcommand.Parameters.AddWithValue("@IDAH", IDAH)
                     Dim myreader As SqlDataReader = readcommand.ExecuteReader()
 
-                    ' With no matching row, the fields keep their earlier texts, and those become
-                    ' the baseline. With several rows, the last one wins.
+                    ' With no matching row, the fields stay empty, and that becomes the baseline.
+                    ' With several rows, the last one wins.
+                    MemoEdit1.Text = ""
+                    MemoEdit2.Text = ""
+                    MemoEdit3.Text = ""
+                    MemoEdit4.Text = ""
+                    MemoEdit5.Text = ""
+                    MemoEdit6.Text = ""
+                    MemoEdit7.Text = ""
+                    MemoEdit8.Text = ""
+                    CheckEditJa.CheckState = CheckState.Unchecked
+                    CheckEditNein.CheckState = CheckState.Unchecked
                     If myreader.HasRows() Then
                         While (myreader.Read())
 
-                            ' A NULL column throws here and goes to the catch. Fields set before
-                            ' it keep their new values.
-                            MemoEdit1.Text = myreader.GetString(0)
-                            MemoEdit2.Text = myreader.GetString(1)
-                            MemoEdit3.Text = myreader.GetString(2)
-                            MemoEdit4.Text = myreader.GetString(3)
-                            MemoEdit5.Text = myreader.GetString(4)
-                            MemoEdit6.Text = myreader.GetString(5)
-                            MemoEdit7.Text = myreader.GetString(6)
-                            MemoEdit8.Text = myreader.GetString(7)
-                            If myreader.GetBoolean(8) Then
+                            ' A NULL text column is shown as empty; a NULL flag leaves both boxes
+                            ' unchecked.
+                            MemoEdit1.Text = If(myreader.IsDBNull(0), "", myreader.GetString(0))
+                            MemoEdit2.Text = If(myreader.IsDBNull(1), "", myreader.GetString(1))
+                            MemoEdit3.Text = If(myreader.IsDBNull(2), "", myreader.GetString(2))
+                            MemoEdit4.Text = If(myreader.IsDBNull(3), "", myreader.GetString(3))
+                            MemoEdit5.Text = If(myreader.IsDBNull(4), "", myreader.GetString(4))
+                            MemoEdit6.Text = If(myreader.IsDBNull(5), "", myreader.GetString(5))
+                            MemoEdit7.Text = If(myreader.IsDBNull(6), "", myreader.GetString(6))
+                            MemoEdit8.Text = If(myreader.IsDBNull(7), "", myreader.GetString(7))
+                            If myreader.IsDBNull(8) Then
+                                CheckEditJa.CheckState = CheckState.Unchecked
+                                CheckEditNein.CheckState = CheckState.Unchecked
+                            ElseIf myreader.GetBoolean(8) Then
                                 CheckEditJa.CheckState = CheckState.Checked
                             Else
                                 CheckEditNein.CheckState = CheckState.Checked
