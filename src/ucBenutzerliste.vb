@@ -6,6 +6,7 @@ Public Class ucBenutzerliste
     Public Sub BenutzerNeu()
         Dim Benutzer As New frmBenutzer
         Benutzer.ShowDialog()
+        Benutzer.Dispose()
         anzeigeLaden()
     End Sub
 
@@ -14,6 +15,7 @@ Public Class ucBenutzerliste
         Dim IDBenutzerListe As Integer = _klickedHandleBenutzerListe
         Dim Benutzer As New frmBenutzer(IDBenutzerListe, GridView1)
         Benutzer.ShowDialog()
+        Benutzer.Dispose()
         reloadList()
     End Sub
 
@@ -50,16 +52,20 @@ Public Class ucBenutzerliste
 
                             connection.Open()
 
+                            Dim transaction As SqlTransaction = connection.BeginTransaction()
+                            Dim mitgliederGeloescht As Boolean = True
+
                             Using command As SqlCommand = New SqlCommand()
 
                                 command.Connection = connection
+                                command.Transaction = transaction
                                 command.CommandType = CommandType.Text
                                 command.CommandText = commandTextDelete1
 
                                 command.Parameters.Clear()
                                 command.Parameters.AddWithValue("@1", idUser)
-                                ' A failure here is only reported and logged; the user delete
-                                ' below still runs.
+                                ' A failure here is reported and logged; the user delete
+                                ' below is then skipped and the transaction rolled back.
                                 Try
 
                                     command.ExecuteScalar()
@@ -67,6 +73,7 @@ Public Class ucBenutzerliste
                                 Catch ex As Exception
 
                                     MsgBox("Fehler beim Löschen der Profilmitgliedschaft. ")
+                                    mitgliederGeloescht = False
 
                                     My.Application.Log.WriteEntry("Fehler beim Löschen der Rollenmitglieder. " & ex.Message + ")", TraceEventType.Error)
 
@@ -78,17 +85,24 @@ Public Class ucBenutzerliste
                                 command.Parameters.AddWithValue("@1", idUser)
 
 
-                                Try
+                                If mitgliederGeloescht Then
+                                    Try
 
-                                    command.ExecuteScalar()
+                                        command.ExecuteScalar()
+                                        transaction.Commit()
 
-                                Catch ex As Exception
+                                    Catch ex As Exception
 
-                                    MsgBox("Fehler beim Löschen des Benutzers. ")
+                                        MsgBox("Fehler beim Löschen des Benutzers. ")
 
-                                    My.Application.Log.WriteEntry("Fehler beim Auslesen der Rolle. " & ex.Message + ")", TraceEventType.Error)
+                                        My.Application.Log.WriteEntry("Fehler beim Auslesen der Rolle. " & ex.Message + ")", TraceEventType.Error)
 
-                                End Try
+                                        transaction.Rollback()
+
+                                    End Try
+                                Else
+                                    transaction.Rollback()
+                                End If
 
                             End Using
 
@@ -110,6 +124,7 @@ Public Class ucBenutzerliste
         Dim Passwort As New frmPasswortAendern(angemeldeterBenutzer.BenutzerID, angemeldeterBenutzer.Kuerzel)
 
         Passwort.ShowDialog()
+        Passwort.Dispose()
 
     End Sub
     Public Sub BenutzerPasswortÄndern()
@@ -118,6 +133,7 @@ Public Class ucBenutzerliste
         Dim Passwort As New frmPasswortAendern(idUser, loxkuerzel)
 
         Passwort.ShowDialog()
+        Passwort.Dispose()
 
     End Sub
     ''' <summary>
@@ -171,6 +187,7 @@ Public Class ucBenutzerliste
 
         Dim Benutzer As New frmBenutzer
         Benutzer.ShowDialog()
+        Benutzer.Dispose()
         reloadList()
     End Sub
 
