@@ -270,8 +270,9 @@ Public Class ucBewertungRisiko
                 connection.Open()
                 Using cmd As SqlCommand = New SqlCommand(sql, connection)
                     cmd.Parameters.AddWithValue("@ID_AH", IDAH)
-                    ' GetInt32 and GetString throw on a NULL column. The catch then shows the
-                    ' message, and any controls not yet assigned keep their previous values.
+                    ' A NULL text column is shown as empty. GetInt32 throws on a NULL column; the
+                    ' catch then shows the message, and any controls not yet assigned keep their
+                    ' previous values.
                     Dim reader As SqlDataReader = cmd.ExecuteReader()
                     If reader.HasRows Then
                         ' With several rows for one ID_AH, each row overwrites the controls, so
@@ -279,7 +280,7 @@ Public Class ucBewertungRisiko
                         ' before.
                         While reader.Read()
 
-                            MemoEdit1.Text = reader.GetString(20).ToString
+                            MemoEdit1.Text = If(reader.IsDBNull(20), "", reader.GetString(20))
                             ' The reader ordinals follow the column order of the SELECT above: 4
                             ' to 9 are the RB_ columns, 10 is KR, 11 and 12 are the PH fields, 20
                             ' is Relativ_R_falscher_Darstellungen and 21 is Weitere_Risiken.
@@ -328,7 +329,7 @@ Public Class ucBewertungRisiko
                             End Select
 
 
-                            MemoEdit4.Text = reader.GetString(12).ToString
+                            MemoEdit4.Text = If(reader.IsDBNull(12), "", reader.GetString(12))
 
                             Select Case reader.GetInt32(21)
                                 Case 0
@@ -403,7 +404,7 @@ Public Class ucBewertungRisiko
     End Sub
 
     ''' <summary>
-    ''' EditValue is converted to Boolean. CheckEdit11 is not part of this snapshot.
+    ''' EditValue is converted to Boolean. CheckEdit11 is the last entry of this snapshot.
     ''' </summary>
     Function get_checkEdit_Liste() As List(Of Boolean)
         Dim erg As New List(Of Boolean)
@@ -414,6 +415,7 @@ Public Class ucBewertungRisiko
         erg.Add(CheckEdit4.EditValue)
         erg.Add(CheckEdit5.EditValue)
         erg.Add(CheckEdit7.EditValue)
+        erg.Add(CheckEdit11.EditValue)
         Return erg
 
     End Function
@@ -441,9 +443,9 @@ Public Class ucBewertungRisiko
         End If
 
 
-        ' Indexes 0 to 5 follow the order of get_checkEdit_Liste: CheckEdit1, 2, 3, 4, 5 and 7.
+        ' Indexes 0 to 6 follow the order of get_checkEdit_Liste: CheckEdit1, 2, 3, 4, 5, 7 and 11.
         ' Changing that order silently compares the wrong boxes.
-        If erg = False And _orginhalCheckEdit(0) = CheckEdit1.EditValue And _orginhalCheckEdit(1) = CheckEdit2.EditValue And _orginhalCheckEdit(2) = CheckEdit3.EditValue And _orginhalCheckEdit(3) = CheckEdit4.EditValue And _orginhalCheckEdit(4) = CheckEdit5.EditValue And _orginhalCheckEdit(5) = CheckEdit7.EditValue Then
+        If erg = False And _orginhalCheckEdit(0) = CheckEdit1.EditValue And _orginhalCheckEdit(1) = CheckEdit2.EditValue And _orginhalCheckEdit(2) = CheckEdit3.EditValue And _orginhalCheckEdit(3) = CheckEdit4.EditValue And _orginhalCheckEdit(4) = CheckEdit5.EditValue And _orginhalCheckEdit(5) = CheckEdit7.EditValue And _orginhalCheckEdit(6) = CheckEdit11.EditValue Then
             erg = False
         Else
             erg = True
