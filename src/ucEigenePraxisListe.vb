@@ -60,6 +60,7 @@ Public Class ucEigenePraxisListe
             End Using
         Catch ex As Exception
             MsgBox("Fehler beim Auslesen des Mandanten")
+            Return
         End Try
 
         ' If the count query failed, anzahlpapiere is still 0 and the prompt leaves out the number
@@ -69,8 +70,8 @@ Public Class ucEigenePraxisListe
         Select Case MsgBox(IIf(anzahlpapiere > 0, deleteMsg, "") + "Bitte bestätigen Sie die Löschung mit OK.",
                            MsgBoxStyle.OkCancel, "Bestätigen")
             Case MsgBoxResult.Ok
-                ' Each statement runs on its own, with no transaction. A failing statement shows a
-                ' message and the loop goes on with the next one.
+                ' All statements run in one transaction. A failing statement shows a message, the
+                ' transaction is rolled back and nothing is deleted.
                 Dim datenLöschen As New List(Of String)
                 ' Rows that refer to the practice are removed before the Mandant row itself.
                 datenLöschen.Add(String.Format("delete from Arbeitshilfen where ID_Mandant = {0}", LoeschenID))
@@ -87,24 +88,30 @@ Public Class ucEigenePraxisListe
 
                 Using sqlzw As New SqlClient.SqlConnection(sqlConn)
                     sqlzw.Open()
+                    Dim tx As SqlClient.SqlTransaction = sqlzw.BeginTransaction()
                     For Each sqlString As String In datenLöschen
                         Try
                             Using sqlCmd = New SqlClient.SqlCommand
                                 sqlCmd.Connection = sqlzw
                                 sqlCmd.CommandType = CommandType.Text
                                 sqlCmd.CommandText = sqlString
+                                sqlCmd.Transaction = tx
                                 Try
                                     anzahlpapiere = sqlCmd.ExecuteScalar
                                 Catch ex As Exception
                                     MsgBox("Fehler beim Löschen der Arbeitspapiere (Code 188). ")
                                     My.Application.Log.WriteEntry("Fehler beim Löschen der Arbeitspapiere (Code 188). " &
                                                        ex.Message & ")", TraceEventType.Error)
+                                    tx.Rollback()
+                                    Exit Sub
                                 End Try
                             End Using
 
                         Catch ex As Exception
+                            Exit Sub
                         End Try
                     Next
+                    tx.Commit()
                     sqlzw.Close()
 
                 End Using
@@ -118,6 +125,7 @@ Public Class ucEigenePraxisListe
         ' The form gets the handle and the view so it can read the row itself.
         Dim EigenePraxisDomain As New frmEigenePraxis(_klickedHandle, GridView1)
         EigenePraxisDomain.ShowDialog()
+        EigenePraxisDomain.Dispose()
         Me.anzeigeLaden()
     End Sub
 
@@ -125,6 +133,7 @@ Public Class ucEigenePraxisListe
     Public Sub LogoVerwalten()
         Dim LogoVerwaltenListe As New frmLogoVerwaltenListe
         LogoVerwaltenListe.ShowDialog()
+        LogoVerwaltenListe.Dispose()
     End Sub
 
     Public Sub NeuAuftrag()
@@ -133,6 +142,7 @@ Public Class ucEigenePraxisListe
         Dim NameMandant As String = GridView1.GetRowCellValue(_klickedHandle, colName.FieldName)
         Dim NeuAuftrag As New frmNeuAuftrag(AbschlussStichtag, ID_Mandant, NameMandant, True)
         NeuAuftrag.ShowDialog()
+        NeuAuftrag.Dispose()
         Me.anzeigeLaden()
     End Sub
 
