@@ -105,7 +105,7 @@ Public Class ucHanduch
             ' This runs on every repaint and SetValue below writes the suffix into the node, so an
             ' existing " (AH)" or " (RE)" must stop a second append. InStr is 1-based, e.g. "Plan
             ' (RE)" gives 5.
-            If InStr(Titel, " (AH)") > 1 Or InStr(Titel, " (RE)") > 1 Then Exit Sub
+            If InStr(Titel, " (AH)") > 0 Or InStr(Titel, " (RE)") > 0 Then Exit Sub
 
             ' Art values other than 1 and 0 leave the title unchanged.
             Select Case istArt
