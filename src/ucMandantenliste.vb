@@ -148,6 +148,7 @@ Public Class ucMandantenliste
                 End Using
             Catch ex As Exception
                 MsgBox("Fehler beim Auslesen des Mandanten")
+                Return
             End Try
 
             'Löschen bestätigen
@@ -169,6 +170,7 @@ Public Class ucMandantenliste
                         End Using
                     Catch ex As Exception
                         MsgBox("Fehler beim Auslesen der zu löschenden Arbeitshilfen")
+                        Return
                     End Try
 
                     ' Working paper IDs 12 and 15 become "12, 15".
@@ -191,12 +193,14 @@ Public Class ucMandantenliste
                     sqlStatements.Add(String.Format("delete from [UserMdt] where ID_Mandant in ({0})", mandantIds))
                     sqlStatements.Add(String.Format("delete from Mandant where ID in ({0})", mandantIds))
 
-                    ' Each statement runs on its own, with no transaction. A failing one shows a
-                    ' message and the loop goes on with the next.
+                    ' All statements run in one transaction. A failing one shows a message, rolls
+                    ' the transaction back and ends the deletion.
+                    Dim tran As SqlTransaction = cn.BeginTransaction()
                     For Each s In sqlStatements
                         Try
                             Using cmd As New SqlCommand
                                 cmd.Connection = cn
+                                cmd.Transaction = tran
                                 cmd.CommandType = CommandType.Text
                                 cmd.CommandText = s
                                 Try
@@ -204,12 +208,15 @@ Public Class ucMandantenliste
                                 Catch ex As Exception
                                     MsgBox("Fehler beim Löschen der Arbeitspapiere (Code 188). ")
                                     My.Application.Log.WriteEntry("Fehler beim Löschen der Arbeitspapiere (Code 188). " & ex.Message & ")", TraceEventType.Error)
+                                    tran.Rollback()
+                                    Return
                                 End Try
                             End Using
                         Catch ex2 As Exception
-
+                            Return
                         End Try
                     Next
+                    tran.Commit()
 
                     cn.Close()
                 End Using
@@ -226,12 +233,14 @@ Public Class ucMandantenliste
         ' Passes -1 when no data row was clicked.
         Dim frm As New frmMandanten(_klickedHandle, Me.GridView1, False)
         frm.ShowDialog()
+        frm.Dispose()
 
         reloadList()
     End Sub
     Public Sub OpenEditNeuAuftrag()
         Dim frm As New frmMandanten(_klickedHandle, Me.GridView1, True)
         frm.ShowDialog()
+        frm.Dispose()
         reloadList()
     End Sub
 
@@ -239,6 +248,7 @@ Public Class ucMandantenliste
     Public Sub Mandant_Neu()
         Dim frm As New frmMandanten
         frm.ShowDialog()
+        frm.Dispose()
 
         reloadList()
     End Sub
@@ -261,6 +271,7 @@ Public Class ucMandantenliste
         Dim mandantName As String = Me.GridView1.GetRowCellValue(_klickedHandle, Me.colName.FieldName)
         Dim frmNeuAuftrag As New frmNeuAuftrag(abschlussStichtag, mandantID, mandantName, False)
         frmNeuAuftrag.ShowDialog()
+        frmNeuAuftrag.Dispose()
         reloadList()
     End Sub
 
