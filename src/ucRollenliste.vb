@@ -86,6 +86,7 @@ Public Class ucRollenliste
     Sub Rolle_Neu()
         Dim frmNeu = New frmRolle()
         frmNeu.ShowDialog()
+        frmNeu.Dispose()
 
 
         'Gridlayout speichern
@@ -134,9 +135,11 @@ Public Class ucRollenliste
             Try
                 Using conn As New SqlConnection(strconn)
                     conn.Open()
+                    Dim transaction As SqlTransaction = conn.BeginTransaction()
 
                     Using command As New SqlCommand()
                         command.Connection = conn
+                        command.Transaction = transaction
                         command.CommandType = CommandType.Text
 
                         'Rollen mitglieder löschen
@@ -150,8 +153,10 @@ Public Class ucRollenliste
                         Catch ex As Exception
                             MsgBox("Fehler beim Löschen der Rollenmitglieder. ")
                             My.Application.Log.WriteEntry("Fehler beim Löschen der Rollenmitglieder. " & ex.Message & ")", TraceEventType.Error)
-                            ' Exit Try leaves only this inner Try, so the role deletion below
-                            ' still runs.
+                            ' Exit Try leaves only this inner Try; the role deletion below
+                            ' is skipped because the transaction has been rolled back.
+                            transaction.Rollback()
+                            transaction = Nothing
                             Exit Try
                         End Try
 
@@ -160,10 +165,13 @@ Public Class ucRollenliste
                         command.Parameters.Clear()
                         command.Parameters.AddWithValue("@1", profil_id)
                         Try
+                            If transaction Is Nothing Then Exit Try
                             command.ExecuteScalar()
+                            transaction.Commit()
                         Catch ex As Exception
                             MsgBox("Fehler beim Löschen der Rolle. ")
                             My.Application.Log.WriteEntry("Fehler beim Auslesen der Rolle. " & ex.Message & ")", TraceEventType.Error)
+                            transaction.Rollback()
                             Exit Try
                         End Try
                     End Using
@@ -189,6 +197,7 @@ Public Class ucRollenliste
     Sub RolleBearbeiten()
         Dim frmEdit = New frmRolle(_klickedHandleRolleListe, BandedGridView1)
         frmEdit.ShowDialog()
+        frmEdit.Dispose()
 
 
         'Gridlayout speichern
@@ -239,6 +248,7 @@ Public Class ucRollenliste
     Public Sub RolleNeuAnlegen()
         Dim frmNeu As New frmRolle
         frmNeu.ShowDialog()
+        frmNeu.Dispose()
 
 
         'Gridlayout speichern
