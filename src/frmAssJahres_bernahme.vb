@@ -274,8 +274,8 @@ Public Class frmAssJahresübernahme
     End Sub
 
     Private Sub frmAssJahresübernahme_Resize(sender As Object, e As EventArgs) Handles Me.Resize
-        ' With a panel height of 22, Top becomes (22-39)/2 = -8.5, which rounds to -8.
-        Me.PanelControl1.Height = 22
+        ' The panel is forced back to 22 px on every resize, but never below the button height.
+        Me.PanelControl1.Height = Math.Max(22, Me.BtnAbbrechen.Height)
         Me.BtnAbbrechen.Left = Me.PanelControl1.Width - Me.BtnAbbrechen.Width - 10
         Me.BtnAnmelden.Left = Me.BtnAbbrechen.Left - Me.BtnAnmelden.Width - 20
         Me.BtnAbbrechen.Top = (Me.PanelControl1.Height - Me.BtnAbbrechen.Height) / 2
