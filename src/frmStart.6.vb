@@ -118,6 +118,7 @@ Partial Public Class frmStart
                 MsgBox("Word kann nicht gestartet werden!", MsgBoxStyle.Critical)
             End Try
         End If
+        If objWindowsWord Is Nothing Then Exit Sub
         With objWindowsWord
             .Documents.Open(myAP.DateiPfad)
             inDBspeichern = True
