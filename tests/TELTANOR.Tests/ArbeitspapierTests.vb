@@ -267,6 +267,8 @@ Public Class ArbeitspapierTests
                        File.SetLastWriteTime(ap.DateiPfad, Date.Now.AddMinutes(1))
                        formular.Close()
                        Assert.Equal(geaendert, Daten(id))
+                       ' the save reads a copy of the file and leaves none behind
+                       Assert.Empty(Directory.GetFiles(Path.GetDirectoryName(ap.DateiPfad), "*_" & Path.GetFileName(ap.DateiPfad)))
                    End Sub)
     End Sub
 

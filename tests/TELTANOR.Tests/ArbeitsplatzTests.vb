@@ -216,6 +216,7 @@ Public Class ArbeitsplatzTests
                        DateienFallenLassen(AP.TreeList1.Controls(0), Punkt(Knoten("Risikobeurteilung")), pfad)
                        Assert.Equal("Dateiformat wird nicht unterstützt.", Meldungen(0))
                        Assert.Equal(0, CInt(db.Wert("select count(*) from Arbeitshilfen where Dateiname='Notiz'")))
+                       Assert.Equal({pfad}, Directory.GetFiles(Path.GetDirectoryName(pfad)))
                    End Sub)
     End Sub
 
@@ -263,6 +264,9 @@ Public Class ArbeitsplatzTests
         Ausfuehren(Sub()
                        ImModulJAP()
                        Dim id = PapierImportieren("Mit Kommentar")
+                       ' a paper without a comment opens the editor too
+                       db.Wert("update Arbeitshilfen set Kommentar=NULL where ID=@p0", id)
+                       AP.anzeigeLaden()
                        RechtsklickAufPapier(id)
                        Dialoge.Enqueue(Sub(f)
                                            Dim d = CType(f, frmKommentarEdit)

@@ -63,6 +63,12 @@ Public Class StrategiePapiereTests
                                           bewertung.Close()
                                       End Sub)
                        p2831 = Papier("2_8_3_1")
+                       ' ticking only "ja" on 2.8.2.2 is a change too: closing asks first
+                       Oeffnen(Papier("2_8_2_2"), Sub(f)
+                                                      Klick(CType(f, frm2821).UcBewertungRisiko1.CheckEdit11)
+                                                      f.Close()
+                                                  End Sub)
+                       Assert.Contains("Formular wurde geändert, ohne Speichern schließen?", Meldungen)
                        ' 2.8.3.1 opens in frm2831, a risk is added through frmRisikoHinzufügen
                        Oeffnen(p2831, Sub(f)
                                           Dim aussage = CType(f, frm2831)

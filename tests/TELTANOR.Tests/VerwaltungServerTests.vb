@@ -137,6 +137,9 @@ Public Class VerwaltungServerTests
                                             Assert.Equal({"Lokaler Server kann nicht gefunden werden"}, Meldungen)
                                             Assert.False(angehakt)
                                             Assert.False(TELTANOR.My.Settings.Default.LokalerServerAktiviert)
+                                            ' ticked and saved while it does not answer, it stays off
+                                            Einstellungen(Sub(d) d.CheckEditLokalerServerAktiviert.Checked = True)
+                                            Assert.False(TELTANOR.My.Settings.Default.LokalerServerAktiviert)
                                         End Sub)
                        keiner.Stop()
                    End Sub)
