@@ -44,7 +44,7 @@ Public Class TdsVerbindung
                             Senden(w.ToArray())
                         End Try
                     Case &H6 : Senden(Done(&HFD, &H20, 0, 0))
-                    Case &HE : Senden(Done(&HFD, 0, 0, 0)) ' transaction manager: the program uses no transactions
+                    Case &HE : Senden(Done(&HFD, 0, 0, 0)) ' transaction manager: begin, commit and rollback are answered as done; every statement takes effect at once
                     Case Else : Exit Do
                 End Select
             Loop
