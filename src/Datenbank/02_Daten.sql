@@ -91,7 +91,7 @@ INSERT INTO [dbo].[Baum] ([ID_Index], [ID_Parent], [SuchIndex], [Nummer], [Name]
 INSERT INTO [dbo].[Baum] ([ID_Index], [ID_Parent], [SuchIndex], [Nummer], [Name], [Jahr], [Icon], [Modus], [Dokumente], [Sortindex], [ROOT_Name], [AktualisiertAm], [istSTD], [istSichtbar]) VALUES (7, 3, N'2.2.', N'2.2.', N'Prüfungsbericht Vorlage', 2024, 6, N'OHB', N'4', N'0002.0002...Prüfungsbericht Vorlage', N'Handbuch Organisationshandbuch', GETDATE(), 1, 1)
 GO
 
--- BILMOG_JAP 2024: the audit-strategy papers (issue 15). 2.8.1.1 is a form without a file, as 3.4.2. The Word
+-- BILMOG_JAP 2024: the audit-strategy papers. 2.8.1.1 is a form without a file, as 3.4.2. The Word
 -- templates (2.8.4.1 for a risk at financial-statement level; the papers 3.4.2's Auswerten makes per position and
 -- strategy) are the blank placeholder of 1.1; the S3 ones hold the one table Auswerten marks for ratings 1 and 2
 -- (setStrategie: "A. Auswahl der Prüfungsstrategie", "IKS", a "0" row and the "2/3" row, 8 cells a row). A tree

@@ -326,7 +326,7 @@ Public Class ArbeitspapierTests
         Assert.Equal(name, ExcelZelle(File.ReadAllBytes(Path.Combine(ordner, "4.2 Auswahl Excel.xlsx")), "B1"))
     End Sub
 
-    ''' <summary>Issue 6: the Excel host stand-in with the program's own header code.</summary>
+    ''' <summary>The Excel host stand-in with the program's own header code.</summary>
     <Fact>
     Public Sub Kopfdaten_setzen_Excel_schreibt_den_Kopf_in_die_Arbeitsmappe_im_Excel_Stand_in()
         Dim datei = Path.Combine(Path.GetTempPath(), "ap_kopf_" & Guid.NewGuid().ToString("N") & ".xlsx")

@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports ClosedXML.Excel
 Imports TELTANOR
 
-' Individual handbook papers (issue 15): added under a folder or made from a standard paper in the handbook
+' Individual handbook papers: added under a folder or made from a standard paper in the handbook
 ' tree ("Handbuch individualisieren"), opened from the tree or the list, changed and saved; the JAE handbook's
 ' indexes carry two leading characters the program strips when it shows them.
 <Collection("SqlServer")>
