@@ -1116,7 +1116,7 @@ Public Class Arbeitspapier
     ''' Upserts one JAP_2_8_5 row per selected grid row, keyed by ID_AH. An existing row gets its
     ''' Massnahme_durch_it text replaced; otherwise a row is inserted.
     ''' </summary>
-    Public Sub Arbeitshiilfe_speichere_2_8_5_Massnahme(Zeilen As List(Of Integer), myview As DevExpress.XtraGrid.Views.Grid.GridView)
+    Public Sub Arbeitshilfe_speichere_2_8_5_Massnahme(Zeilen As List(Of Integer), myview As DevExpress.XtraGrid.Views.Grid.GridView)
         Dim isFound As Integer
         Dim Massnahme_durch_it As String
         Dim ID_AH As Integer

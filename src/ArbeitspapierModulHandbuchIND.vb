@@ -57,7 +57,7 @@ Public Class ArbeitspapierModulHandbuchIND
     Private _ParentIDRef As Integer = 0
     Private _ausHistorieLaden As Boolean = False
     Private _ausTCMSAHLaden As Boolean = False
-    Private _ID_Orginal As Integer = 0
+    Private _ID_Original As Integer = 0
     Private _SollzeitenEingehalten As Boolean = False
     Private _Prozess As String = ""
     Private _InBenutzung As Boolean = False

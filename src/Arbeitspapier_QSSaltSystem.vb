@@ -424,7 +424,7 @@ Public Class Arbeitspapier_QSSaltSystem
             ersteBy = _letzteAenderungVon
         End If
 
-        Dim erstellet_Von As String = ersteBy & vbNewLine & ersteDatum
+        Dim erstelltVon As String = ersteBy & vbNewLine & ersteDatum
         Dim DurchgesehenvonAm As String = ""
         Dim gesehenDatum As String
         Dim gesehenBy As String
@@ -449,7 +449,7 @@ Public Class Arbeitspapier_QSSaltSystem
         Dim x As Integer
         Dim y As Double
         Dim i As Integer
-        Dim oldwidht As Integer = 0
+        Dim oldwidth As Integer = 0
         Dim myc As Microsoft.Office.Interop.Excel.Range
 
         ' Switches off the compatibility check that Excel otherwise runs when the workbook is
@@ -464,7 +464,7 @@ Public Class Arbeitspapier_QSSaltSystem
                 If Not oExcel.Application.Selection Is Nothing Then
                     ' The width of the TELTANORLogo range is kept to centre the pictures below. Screen
                     ' updating is only switched off when this range exists.
-                    oldwidht = oExcel.Application.Selection.width
+                    oldwidth = oExcel.Application.Selection.width
                     oExcel.Application.ScreenUpdating = False
                     For x = 1 To oExcel.ActiveSheet.Pictures.count
                         If x > oExcel.ActiveSheet.Pictures.count Then Exit For
@@ -488,7 +488,7 @@ Public Class Arbeitspapier_QSSaltSystem
                             ' Only the shape named Logo gets this Left value. With a range
                             ' width of 200 and a shape width of 120, Left becomes 40.
                             If myshapeworksheet.Shapes.Item(i).Name = "Logo" Then
-                                myshapeworksheet.Shapes.Item(i).Left = (oldwidht - myshapeworksheet.Shapes.Item(i).Width) / 2
+                                myshapeworksheet.Shapes.Item(i).Left = (oldwidth - myshapeworksheet.Shapes.Item(i).Width) / 2
                             End If
                         Next
 
@@ -525,7 +525,7 @@ Public Class Arbeitspapier_QSSaltSystem
                 ' #Setzen von Erstellungsdatum / Name
                 oExcel.Application.Goto("TELTANORErstellt")
                 If Not oExcel.Application.Selection Is Nothing Then
-                    oExcel.ActiveSheet.range("TELTANORErstellt").value = erstellet_Von
+                    oExcel.ActiveSheet.range("TELTANORErstellt").value = erstelltVon
                 End If
             Catch ex As Exception
 
@@ -878,7 +878,7 @@ Public Class Arbeitspapier_QSSaltSystem
     ''' count of zero inserts, and any other count updates every row with that ID_AH. All rows share
     ''' one open connection.
     ''' </summary>
-    Public Sub Arbeitshiilfe_speichere_2_8_5_Massnahme(Zeilen As List(Of Integer), myview As DevExpress.XtraGrid.Views.Grid.GridView)
+    Public Sub Arbeitshilfe_speichere_2_8_5_Massnahme(Zeilen As List(Of Integer), myview As DevExpress.XtraGrid.Views.Grid.GridView)
         '#Dokument in DB speichern
 
         Dim myID_AH As Integer

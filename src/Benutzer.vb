@@ -25,7 +25,7 @@ Public Class Benutzer
     Private _Datumswerte_Kopfdaten_aendern As             Boolean
     Private _AH_sperren As             Boolean
     Private _Zugang_Eigene_Praxis As             Boolean
-    Private _Zugang_Einstellunegn As             Boolean
+    Private _Zugang_Einstellungen As             Boolean
     Private _stdLogoId As Integer = 0
     Private _AHUebernahmeAltSystem As Boolean
     Private _TCMSInhaltverwalten As Boolean
@@ -291,7 +291,7 @@ Public Class Benutzer
                 boolRet = _HandbuecherVerwalten
 
             Case enumBerechtigungsOptionen.brkZugangEinstellungen
-                boolRet = _Zugang_Einstellunegn
+                boolRet = _Zugang_Einstellungen
 
             Case enumBerechtigungsOptionen.brkAHUebernehmenAltsystem
                 boolRet = _AHUebernahmeAltSystem

@@ -8,12 +8,12 @@ Public Class Bewertung282xgmb
     Public Shared Function GetSampleData() As List(Of Bewertung)
         ' The order here is the dropdown order: ID -1 with empty text comes first as the "none"
         ' choice, then 0 to 2 from low to high.
-        Dim larbektliste = New List(Of Bewertung)() From {
+        Dim liste = New List(Of Bewertung)() From {
             New Bewertung(-1, ""),
             New Bewertung(0, "gering"),
             New Bewertung(1, "mittel"),
             New Bewertung(2, "hoch / bedeutsam")}
-        Return larbektliste
+        Return liste
     End Function
     Public ReadOnly Property ID As Integer
         Get

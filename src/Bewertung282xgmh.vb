@@ -8,12 +8,12 @@ Public Class Bewertung282xgmh
     Public Shared Function GetSampleData() As List(Of Bewertung)
         ' The order is the dropdown order: -1 with empty text means none, then 0 to 2 rising. The
         ' top label here is plain "hoch".
-        Dim larbektliste = New List(Of Bewertung)() From {
+        Dim liste = New List(Of Bewertung)() From {
             New Bewertung(-1, ""),
             New Bewertung(0, "gering"),
             New Bewertung(1, "mittel"),
             New Bewertung(2, "hoch")}
-        Return larbektliste
+        Return liste
     End Function
     Public ReadOnly Property ID As Integer
         Get

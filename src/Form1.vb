@@ -100,17 +100,17 @@ Public Class Form1
 	End Function
 
 	Private Function BindToData() As SqlDataSource
-		Dim ConnectionParamter As New MsSqlConnectionParameters()
-		ConnectionParamter.ServerName = "(local)\MYQSS2"
-		ConnectionParamter.DatabaseName = "TELTANOR"
-		ConnectionParamter.UserName = "sa"
-		ConnectionParamter.Password = "<password>"
+		Dim ConnectionParameter As New MsSqlConnectionParameters()
+		ConnectionParameter.ServerName = "(local)\MYQSS2"
+		ConnectionParameter.DatabaseName = "TELTANOR"
+		ConnectionParameter.UserName = "sa"
+		ConnectionParameter.Password = "<password>"
 		' SqlServer authorization logs in with the user name and password above instead of the
 		' Windows account.
-		ConnectionParamter.AuthorizationType = MsSqlAuthorizationType.SqlServer
+		ConnectionParameter.AuthorizationType = MsSqlAuthorizationType.SqlServer
 
 		' Connect to a Microsoft SQL Server database.
-		Dim dataSource As SqlDataSource = New SqlDataSource(ConnectionParamter)
+		Dim dataSource As SqlDataSource = New SqlDataSource(ConnectionParameter)
 		' Create a SQL query.
 		Dim query As CustomSqlQuery = New CustomSqlQuery()
 		' Layout bindings address the query by this name, so renaming it breaks them.

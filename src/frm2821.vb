@@ -75,7 +75,7 @@ Public Class frm2821
 		RBmKA = UcBewertungRisiko1.RB_mK_A
 
 		KontrollRisiko = UcBewertungRisiko1.KontrollRisiko
-		Nichtausreichend = UcBewertungRisiko1.Nichtauseichend
+		Nichtausreichend = UcBewertungRisiko1.Nichtausreichend
 		Nichtausreichend_Begruendung = UcBewertungRisiko1.Risiko_nichtausreichend_Begruendung
 
 		KannIn342 = UcBewertungRisiko1.KannIn342

@@ -29,9 +29,9 @@ Public Class frm2831
     ''' The fonts belong to this form instance and are shared by every control that Load assigns
     ''' them to.
     ''' </summary>
-    Dim myFontFamyly As New FontFamily("Verdana")
-    Dim myFontBold As New Font(myFontFamyly, 10, FontStyle.Bold)
-    Dim myFontRegular As New Font(myFontFamyly, 10, FontStyle.Regular)
+    Dim myFontFamily As New FontFamily("Verdana")
+    Dim myFontBold As New Font(myFontFamily, 10, FontStyle.Bold)
+    Dim myFontRegular As New Font(myFontFamily, 10, FontStyle.Regular)
 
 
     Private Sub frm2831_Load(sender As Object, e As EventArgs) Handles Me.Load

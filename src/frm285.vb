@@ -23,7 +23,7 @@ Public Class frm285
     Private Sub frm285_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         Dim UnicodeFont As New FontFamily("Verdana")
-        Dim fntColumHead As New Font(UnicodeFont, 10, FontStyle.Bold)
+        Dim fntColumnHead As New Font(UnicodeFont, 10, FontStyle.Bold)
         Dim fntRow As New Font(UnicodeFont, 10, FontStyle.Regular)
         Me.GridView1.OptionsBehavior.Editable = True
 
@@ -31,11 +31,11 @@ Public Class frm285
         Me.GridView1.FocusRectStyle = DevExpress.XtraGrid.Views.Grid.DrawFocusRectStyle.CellFocus
         Me.GridView1.RowHeight = 32
         Me.GridView1.GroupRowHeight = 20
-        Me.GridView1.Appearance.GroupRow.Font = fntColumHead
+        Me.GridView1.Appearance.GroupRow.Font = fntColumnHead
         Me.GridView1.Appearance.Row.Font = fntRow
         Me.GridView1.Appearance.Row.Options.UseFont = True
         Me.GridView1.ColumnPanelRowHeight = 20
-        Me.GridView1.Appearance.HeaderPanel.Font = fntColumHead
+        Me.GridView1.Appearance.HeaderPanel.Font = fntColumnHead
         Me.GridView1.OptionsView.ShowGroupPanel = True
 
         Me.RepositoryItemLookUpEdit1.DataSource = TELTANOR.Bewertung285.GetSampleData()
@@ -65,7 +65,7 @@ Public Class frm285
         For Each dataIndex As Int32 In listHandle
             currentHandles.Add(Me.GridView1.GetRowHandle(dataIndex))
         Next
-        _Arbeitspapier.Arbeitshiilfe_speichere_2_8_5_Massnahme(currentHandles, Me.GridView1)
+        _Arbeitspapier.Arbeitshilfe_speichere_2_8_5_Massnahme(currentHandles, Me.GridView1)
         ' Cleared after saving, so the next save only covers rows edited since then.
         listHandle.Clear()
 

@@ -8,7 +8,7 @@ Public Class frmAssExportHandbuch
     '-----------------------
     ' Variablendefinitionen
     '-----------------------
-    Dim meineFreigeschaleteModule As List(Of TELTANORModul)
+    Dim meineFreigeschalteteModule As List(Of TELTANORModul)
 
 
     Protected Overrides Function CreateFormBorderPainter() As DevExpress.Skins.XtraForm.FormPainter
@@ -47,7 +47,7 @@ Public Class frmAssExportHandbuch
         '----------------------
 
         ' Achtung hier laden wir die module aus der registry auf denen er angemeldet ist
-        meineFreigeschaleteModule = frmStart.TELTANORLizenz.getModuleFromReg()
+        meineFreigeschalteteModule = frmStart.TELTANORLizenz.getModuleFromReg()
         load_Handbuecher()
         ' Jahresliste laden
         '----------------------
@@ -57,7 +57,7 @@ Public Class frmAssExportHandbuch
 
     Private Sub load_Handbuecher()
 
-        For Each modul As TELTANORModul In meineFreigeschaleteModule
+        For Each modul As TELTANORModul In meineFreigeschalteteModule
 
             ComboBoxEditHandbuch.Properties.Items.Add(modul.Beschreibung)
 
@@ -126,9 +126,9 @@ Public Class frmAssExportHandbuch
         Dim IDs As New List(Of Integer)
         Dim istSTD As New List(Of Boolean)
         ' Relies on the handbook list having been filled in the order of
-        ' meineFreigeschaleteModule, so that index + 1 equals OrderID. With no handbook selected
+        ' meineFreigeschalteteModule, so that index + 1 equals OrderID. With no handbook selected
         ' the index is -1 and no module matches.
-        Dim myMOdul As TELTANORModul = meineFreigeschaleteModule.Find(Function(p) p.OrderID = ComboBoxEditHandbuch.SelectedIndex + 1)
+        Dim myMOdul As TELTANORModul = meineFreigeschalteteModule.Find(Function(p) p.OrderID = ComboBoxEditHandbuch.SelectedIndex + 1)
         Dim Modus As String = myMOdul.Kuerzel.ToUpper
         Dim Jahr As Integer = CInt(ComboBoxEditJahr.EditValue)
 

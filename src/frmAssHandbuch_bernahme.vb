@@ -7,7 +7,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Public Class frmAssHandbuchübernahme
     Inherits XtraForm
     Private _aktuellerBenutzer As Benutzer
-    Private _meineFreigeschaleteModule As New List(Of TELTANORModul)
+    Private _meineFreigeschalteteModule As New List(Of TELTANORModul)
 
 #Region "Form"
     Sub New(aktuellerBenutzer As Benutzer)
@@ -23,26 +23,26 @@ Public Class frmAssHandbuchübernahme
         If IsNothing(ComboBoxEditModul.EditValue) Then Exit Sub
         If IsNothing(ComboBoxEditJahr.EditValue) Then Exit Sub
         ' The target year is passed along so the query can compare the source versions against it.
-        Dim JahrndHandbuch As String = frmStart.angemeldeterBenutzer.lastModulJahrHandbuch
+        Dim JahrHandbuch As String = frmStart.angemeldeterBenutzer.lastModulJahrHandbuch
         Dim Handbuch As String = ComboBoxEditModul.EditValue.ToString
         Dim Jahr As Integer = ComboBoxEditJahr.EditValue
 
-        Dim qmodulNormal As TELTANORModul = _meineFreigeschaleteModule.Find(Function(p) p.Beschreibung = Handbuch)
+        Dim qmodulNormal As TELTANORModul = _meineFreigeschalteteModule.Find(Function(p) p.Beschreibung = Handbuch)
         If qmodulNormal Is Nothing Then Exit Sub
 
         ' An abbreviation that is not listed here fills nothing, so the grid keeps showing the
         ' last loaded data.
         Select Case qmodulNormal.Kuerzel.ToUpper
             Case "BILMOG_JAP"
-                CheckAPINDHandbuchTableAdapter.FillByJAP(TELTANORDataSet.CheckAPINDHandbuch, Jahr, JahrndHandbuch)
+                CheckAPINDHandbuchTableAdapter.FillByJAP(TELTANORDataSet.CheckAPINDHandbuch, Jahr, JahrHandbuch)
             Case "OHB"
-                CheckAPINDHandbuchTableAdapter.FillByOHB(TELTANORDataSet.CheckAPINDHandbuch, Jahr, JahrndHandbuch)
+                CheckAPINDHandbuchTableAdapter.FillByOHB(TELTANORDataSet.CheckAPINDHandbuch, Jahr, JahrHandbuch)
             Case "BILMOG_JAE"
-                CheckAPINDHandbuchTableAdapter.FillByJAE(TELTANORDataSet.CheckAPINDHandbuch, Jahr, JahrndHandbuch)
+                CheckAPINDHandbuchTableAdapter.FillByJAE(TELTANORDataSet.CheckAPINDHandbuch, Jahr, JahrHandbuch)
             Case "BILMOG_KAP"
-                CheckAPINDHandbuchTableAdapter.FillByKAP(TELTANORDataSet.CheckAPINDHandbuch, Jahr, JahrndHandbuch)
+                CheckAPINDHandbuchTableAdapter.FillByKAP(TELTANORDataSet.CheckAPINDHandbuch, Jahr, JahrHandbuch)
             Case "MABV"
-                CheckAPINDHandbuchTableAdapter.FillByMABV(TELTANORDataSet.CheckAPINDHandbuch, Jahr, JahrndHandbuch)
+                CheckAPINDHandbuchTableAdapter.FillByMABV(TELTANORDataSet.CheckAPINDHandbuch, Jahr, JahrHandbuch)
 
         End Select
         GridControl1.DataSource = TELTANORDataSet.CheckAPINDHandbuch
@@ -107,7 +107,7 @@ Public Class frmAssHandbuchübernahme
 
         ' The licensed modules must be loaded before load_Handbuecher and reload_tabelle, because
         ' both of them look names up in this list.
-        _meineFreigeschaleteModule = frmStart.TELTANORLizenz.getModuleFromReg
+        _meineFreigeschalteteModule = frmStart.TELTANORLizenz.getModuleFromReg
         ' Selecting the first year already fires EditValueChanged. That reload exits early because
         ' no handbook is selected yet.
         load_Jahre()
@@ -123,7 +123,7 @@ Public Class frmAssHandbuchübernahme
         Me.Close()
     End Sub
     Private Sub load_Handbuecher()
-        For Each qmodul As TELTANORModul In _meineFreigeschaleteModule
+        For Each qmodul As TELTANORModul In _meineFreigeschalteteModule
             ComboBoxEditModul.Properties.Items.Add(qmodul.Beschreibung)
         Next
 
@@ -244,7 +244,7 @@ Public Class frmAssHandbuchübernahme
         If IsNothing(ComboBoxEditModul.EditValue) Then Exit Sub
         Dim Handbuch As String = ComboBoxEditModul.EditValue.ToString
         Dim Jahr As Integer = ComboBoxEditJahr.EditValue
-        Dim qmodulNormal As TELTANORModul = _meineFreigeschaleteModule.Find(Function(p) p.Beschreibung = Handbuch)
+        Dim qmodulNormal As TELTANORModul = _meineFreigeschalteteModule.Find(Function(p) p.Beschreibung = Handbuch)
         If qmodulNormal Is Nothing Then Exit Sub
         Dim qmodul As String = qmodulNormal.Kuerzel.ToUpper
         For Each rowhandle In selectedRowHandles

@@ -294,8 +294,8 @@ Public Class frmAssJahresübernahme
         Dim selRows As Integer() = Me.GridView1.GetSelectedRows
         Dim insert_queries As New List(Of String)
         Dim insert_queries_part2 As New List(Of String)
-        Dim neueSequentielleArbeitshieilenID As New List(Of Integer)
-        Dim neueSequentielleArbeitshieilenID_AnzahlAusgabeTabelle As New List(Of Integer)
+        Dim neueSequentielleArbeitshilfenID As New List(Of Integer)
+        Dim neueSequentielleArbeitshilfenID_AnzahlAusgabeTabelle As New List(Of Integer)
         Dim autocommit As New List(Of Boolean)
         ' Placeholders are {0} user ID, {1} client ID, {2} closing date, {3} comment text and {4}
         ' source ID. Approval, review, QS and lock fields start empty, gesperrt is 'False', Logo
@@ -533,7 +533,7 @@ select
                                                              Unterschiedsstring, GridView1.GetRowCellValue(sr, colID).ToString()))
             ' This list must stay in step with insert_queries. Entry n is the source ID whose copy
             ' yields the n-th new ID.
-            neueSequentielleArbeitshieilenID_AnzahlAusgabeTabelle.Add(CInt(Me.GridView1.GetRowCellValue(sr, colID)))
+            neueSequentielleArbeitshilfenID_AnzahlAusgabeTabelle.Add(CInt(Me.GridView1.GetRowCellValue(sr, colID)))
 
         Next
 
@@ -556,7 +556,7 @@ select
                         ' Any other statement placed between the two would change what it returns.
                         cmd1.CommandText = "Select @@IDENTITY"
                         Dim value = cmd1.ExecuteScalar()
-                        neueSequentielleArbeitshieilenID.Add(CInt(value))
+                        neueSequentielleArbeitshilfenID.Add(CInt(value))
 
                     Catch ex As Exception
                         MsgBox("Fehler bei der Jahresübernahme (Code JU356).")
@@ -572,12 +572,12 @@ select
             ' Position i pairs each new Arbeitshilfen ID with the source ID from the same selected
             ' row. Both lists are filled in selection order, and the first loop exits on any
             ' failure, so the two lists always have equal length here.
-            For Each item In neueSequentielleArbeitshieilenID
+            For Each item In neueSequentielleArbeitshilfenID
                 Using cmd As New SqlCommand()
                     cmd.CommandText = String.Format(insert_query_2,
                                                     frmStart.angemeldeterBenutzer.lastMandantID,
                                                     item,
-                                                    neueSequentielleArbeitshieilenID_AnzahlAusgabeTabelle(i))
+                                                    neueSequentielleArbeitshilfenID_AnzahlAusgabeTabelle(i))
                     i += 1
 
                     Try
@@ -597,9 +597,9 @@ select
 
             ' eintragen 2
             i = 0
-            For Each item In neueSequentielleArbeitshieilenID
+            For Each item In neueSequentielleArbeitshilfenID
                 Using cmd As New SqlCommand()
-                    cmd.CommandText = String.Format(insert_query_2_1, item, frmStart.angemeldeterBenutzer.lastMandantID, frmStart.angemeldeterBenutzer.lastMandant.Abschlussstichtag, neueSequentielleArbeitshieilenID_AnzahlAusgabeTabelle(i))
+                    cmd.CommandText = String.Format(insert_query_2_1, item, frmStart.angemeldeterBenutzer.lastMandantID, frmStart.angemeldeterBenutzer.lastMandant.Abschlussstichtag, neueSequentielleArbeitshilfenID_AnzahlAusgabeTabelle(i))
                     i += 1
 
                     Try
@@ -618,9 +618,9 @@ select
 
             ' eintragen 3
             i = 0
-            For Each item In neueSequentielleArbeitshieilenID
+            For Each item In neueSequentielleArbeitshilfenID
                 Using cmd As New SqlCommand()
-                    cmd.CommandText = String.Format(insert_query_2_2, frmStart.angemeldeterBenutzer.lastMandantID, item, neueSequentielleArbeitshieilenID_AnzahlAusgabeTabelle(i))
+                    cmd.CommandText = String.Format(insert_query_2_2, frmStart.angemeldeterBenutzer.lastMandantID, item, neueSequentielleArbeitshilfenID_AnzahlAusgabeTabelle(i))
                     i += 1
 
                     Try
@@ -639,9 +639,9 @@ select
 
             ' eintragen 4
             i = 0
-            For Each item In neueSequentielleArbeitshieilenID
+            For Each item In neueSequentielleArbeitshilfenID
                 Using cmd As New SqlCommand()
-                    cmd.CommandText = String.Format(insert_query_3, item, neueSequentielleArbeitshieilenID_AnzahlAusgabeTabelle(i))
+                    cmd.CommandText = String.Format(insert_query_3, item, neueSequentielleArbeitshilfenID_AnzahlAusgabeTabelle(i))
                     i += 1
 
                     Try

@@ -37,7 +37,7 @@ Public Class frmHandbuchAPNeu
     Protected Overrides Function CreateFormBorderPainter() As DevExpress.Skins.XtraForm.FormPainter
         Return New MyFormPainter(Me, MyBase.LookAndFeel)
     End Function
-    Private Sub frmImportBaumvb_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmHandbuchAPNeu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.ComboBoxEditArt.Properties.Items.Clear()
         Me.ComboBoxEditArt.Properties.Items.Add("Arbeitshilfe")

@@ -33,7 +33,7 @@ Public Class frmImportAH
     Protected Overrides Function CreateFormBorderPainter() As DevExpress.Skins.XtraForm.FormPainter
         Return New MyFormPainter(Me, MyBase.LookAndFeel)
     End Function
-    Private Sub frmImportBaumvb_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmImportAH_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The header shows node cells 0 and 2 joined with " - ".
         SimpleLabelItemOrdner.Text = _Node(0).ToString & " - " & _Node(2).ToString
 

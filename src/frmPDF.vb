@@ -10,7 +10,7 @@ Public Class frmPDF
     ''' <summary>
     ''' When True, FormClosed returns at once, so documents are not closed and nothing is saved.
     ''' </summary>
-    Public BendenOhneSpeichern As Boolean = False
+    Public BeendenOhneSpeichern As Boolean = False
 
     Public Sub New(ByVal meinArbeitspapierausModul As ArbeitspapierModulHandbuchIND, ByVal schreibgeschützt As Boolean, ByVal MandantenName As String)
         _meinArbeitspapierausModulHandbuchIND = meinArbeitspapierausModul
@@ -125,7 +125,7 @@ Public Class frmPDF
             ' The HRESULT is kept locally only. The form still shows, and dateLastModifiedStart
             ' keeps its default Date value; if no document was opened, closing skips the save.
             lngRet = Runtime.InteropServices.Marshal.GetHRForException(ex)
-            If String.IsNullOrEmpty(strPfadDateiThread) Then BendenOhneSpeichern = True
+            If String.IsNullOrEmpty(strPfadDateiThread) Then BeendenOhneSpeichern = True
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -135,7 +135,7 @@ Public Class frmPDF
     ''' </summary>
     Dim dateLastModifiedStart As Date
     Private Sub frmPDF_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
-        If BendenOhneSpeichern = True Then
+        If BeendenOhneSpeichern = True Then
             Exit Sub
         End If
 

@@ -13,9 +13,9 @@ Imports DevExpress.XtraPrinting
 Imports DevExpress.XtraPrintingLinks
 
 Public Class frmRisikostrategieRisiken
-    Private myFontFamyly As New FontFamily("Verdana")
-    Private myFontBold As New Font(myFontFamyly, 10, FontStyle.Bold)
-    Private myFontRegular As New Font(myFontFamyly, 10, FontStyle.Regular)
+    Private myFontFamily As New FontFamily("Verdana")
+    Private myFontBold As New Font(myFontFamily, 10, FontStyle.Bold)
+    Private myFontRegular As New Font(myFontFamily, 10, FontStyle.Regular)
     Private emptyEditor As RepositoryItem
 
     Private _Arbeitspapier_aus_Handbuch As ArbeitspapierModul

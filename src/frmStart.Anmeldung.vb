@@ -159,7 +159,7 @@ Partial Public Class frmStart
 #Region " Arbeitsplatz Kontrolle "
 
     Private Sub BarButtonItemAktu_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarButtonItemAktu.ItemClick
-        AnzeigeArbeitsplatz.APKonbtrolleAktualität()
+        AnzeigeArbeitsplatz.APKontrolleAktualität()
     End Sub
 
 #End Region ' Arbeitsplatz Kontrolle

@@ -181,7 +181,7 @@ Partial Public Class frmStart
                                 AnzeigeMandantenListe = New ucMandantenliste
                                 AnzeigeBenutzerListe = New ucBenutzerliste
                                 AnzeigeRollenListe = New ucRollenliste
-                                AnzeigeHandbuch = New ucHanduch
+                                AnzeigeHandbuch = New ucHandbuch
                                 AnzeigeArbeitsplatzHandbuch = New ucArbeitsplatzHandbuch
                                 AnzeigeEigenePraxisListe = New ucEigenePraxisListe
                                 ' Each module's two ribbon buttons are shown or hidden as a pair.

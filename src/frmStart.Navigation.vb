@@ -180,10 +180,10 @@ Partial Public Class frmStart
     End Sub
 
     ''' <summary>
-    ''' If offeneDocumentePrüfen returns False, logout is cancelled before any UI state changes.
+    ''' If offeneDokumentePrüfen returns False, logout is cancelled before any UI state changes.
     ''' </summary>
     Private Sub abmelden()
-        If Not offeneDocumentePrüfen() Then
+        If Not offeneDokumentePrüfen() Then
             Exit Sub
         End If
 

@@ -69,7 +69,7 @@ Partial Public Class frmStart
     End Sub
 
     ''' <summary>False while a working paper opened from TELTANOR is still open in Word.</summary>
-    Private Function offeneDocumentePrüfen() As Boolean
+    Private Function offeneDokumentePrüfen() As Boolean
         If meineArbeitshilfen.Count + meineArbeitshilfenausModul.Count + meineArbeitshilfenausModulIND.Count + meineArbeitshilfenausModulHandbuchIND.Count = 0 Then Return True
         MsgBox("Es sind noch Dokumente geöffnet. Bitte speichern und schließen Sie diese zuerst.", MsgBoxStyle.Information)
         Return False

@@ -159,10 +159,10 @@ Partial Public Class frmStart
         ' Only visible views are collapsed. Both views are checked independently, so both act if
         ' both are visible.
         If Me.AnzeigeArbeitsplatz.Visible = True Then
-            Me.AnzeigeArbeitsplatz.CollapsAllNodesinTreelist()
+            Me.AnzeigeArbeitsplatz.CollapseAllNodesinTreelist()
         End If
         If Me.AnzeigeArbeitsplatzHandbuch.Visible = True Then
-            Me.AnzeigeArbeitsplatzHandbuch.CollapsAllNodesinTreelist()
+            Me.AnzeigeArbeitsplatzHandbuch.CollapseAllNodesinTreelist()
         End If
     End Sub
     Private Sub BarButtonItem49_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs) Handles BarButtonItem49.ItemClick

@@ -40,7 +40,7 @@ Partial Public Class frmStart
     Private AnzeigeMandantenListe As ucMandantenliste
     Private AnzeigeBenutzerListe As ucBenutzerliste
     Private AnzeigeRollenListe As ucRollenliste
-    Private AnzeigeHandbuch As ucHanduch
+    Private AnzeigeHandbuch As ucHandbuch
     Private AnzeigeEigenePraxisListe As ucEigenePraxisListe
     Private AnzeigeArbeitsplatzHandbuch As ucArbeitsplatzHandbuch
 

@@ -247,7 +247,7 @@ Partial Public Class ucArbeitsplatz
         If setAnzeige Then anzeigeLaden()
     End Sub
 
-    Public Sub CollapsAllNodesinTreelist()
+    Public Sub CollapseAllNodesinTreelist()
         Me.TreeList1.CollapseAll()
     End Sub
     Public Sub ExpandAllNodesinTreelist()
@@ -281,7 +281,7 @@ Partial Public Class ucArbeitsplatz
         cform.Dispose()
         anzeigeLaden()
     End Sub
-    Public Sub APKonbtrolleAktualität()
+    Public Sub APKontrolleAktualität()
         Dim modul As Object = GridView1.GetRowCellValue(_klickedHandle, colModul)
         ' The year box must hold a whole number; CInt throws otherwise.
         Dim jahr As Integer = CInt(ComboBoxEditJahr.Text)

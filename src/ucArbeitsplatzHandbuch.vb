@@ -223,7 +223,7 @@ Public Class ucArbeitsplatzHandbuch
         Me.Refresh()
     End Sub
 
-    Sub CollapsAllNodesinTreelist()
+    Sub CollapseAllNodesinTreelist()
         Me.TreeList1.CollapseAll()
         Me.myTreeListViewState.SaveState()
     End Sub

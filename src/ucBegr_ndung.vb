@@ -2,9 +2,9 @@ Imports System.Data.SqlClient
 Imports System.Drawing.Text
 
 Public Class ucBegründung
-    Dim myFontFamyly As New FontFamily("Verdana")
-    Dim myFontBold As New Font(myFontFamyly, 10, FontStyle.Bold)
-    Dim myFontRegular As New Font(myFontFamyly, 10, FontStyle.Regular)
+    Dim myFontFamily As New FontFamily("Verdana")
+    Dim myFontBold As New Font(myFontFamily, 10, FontStyle.Bold)
+    Dim myFontRegular As New Font(myFontFamily, 10, FontStyle.Regular)
 
     Private Sub ucBegründung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         SimpleLabelItem1.AppearanceItemCaption.Font = myFontBold

@@ -21,7 +21,7 @@ Public Class ucBenutzerliste
 
     Public Sub BenutzerLöschen()
         Dim idUser As Integer = Me.GridView1.GetRowCellValue(_klickedHandleBenutzerListe, "Id")
-        Dim loxkuerzel As String = Me.GridView1.GetRowCellValue(_klickedHandleBenutzerListe, "Nachname")
+        Dim nachname As String = Me.GridView1.GetRowCellValue(_klickedHandleBenutzerListe, "Nachname")
         ' Id 1 is treated as the administrator and is never deleted.
         If idUser = 1 Then
             MsgBox("Der Administrator kann nicht gelöscht werden.", MsgBoxStyle.Critical)
@@ -34,7 +34,7 @@ Public Class ucBenutzerliste
 
 
                 ' The prompt shows the last name, not the short code.
-                If MsgBox(" Soll der Benutzer: " + loxkuerzel + " wirklich gelöscht werden?", MsgBoxStyle.OkCancel, "Bestätigen") = MsgBoxResult.Ok Then
+                If MsgBox(" Soll der Benutzer: " + nachname + " wirklich gelöscht werden?", MsgBoxStyle.OkCancel, "Bestätigen") = MsgBoxResult.Ok Then
 
                     ' The row leaves the grid before the database delete; reloadList at the end
                     ' refetches, so a row whose delete failed shows up again.
@@ -129,8 +129,8 @@ Public Class ucBenutzerliste
     End Sub
     Public Sub BenutzerPasswortÄndern()
         Dim idUser As Integer = Me.GridView1.GetRowCellValue(_klickedHandleBenutzerListe, colId.FieldName)
-        Dim loxkuerzel As String = Me.GridView1.GetRowCellValue(_klickedHandleBenutzerListe, colkuerzel.FieldName)
-        Dim Passwort As New frmPasswortAendern(idUser, loxkuerzel)
+        Dim kuerzel As String = Me.GridView1.GetRowCellValue(_klickedHandleBenutzerListe, colkuerzel.FieldName)
+        Dim Passwort As New frmPasswortAendern(idUser, kuerzel)
 
         Passwort.ShowDialog()
         Passwort.Dispose()

@@ -42,7 +42,7 @@ Public Class ucBewertungRisiko
         End Get
     End Property
 
-    ReadOnly Property Nichtauseichend As Boolean
+    ReadOnly Property Nichtausreichend As Boolean
         Get
             If CheckEdit11.Checked Then
                 Return True
@@ -130,9 +130,9 @@ Public Class ucBewertungRisiko
         End Get
     End Property
 
-    Private myFontFamyly As New FontFamily("Verdana")
-    Private myFontBold As New Font(myFontFamyly, 10, FontStyle.Bold)
-    Private myFontRegular As New Font(myFontFamyly, 10, FontStyle.Regular)
+    Private myFontFamily As New FontFamily("Verdana")
+    Private myFontBold As New Font(myFontFamily, 10, FontStyle.Bold)
+    Private myFontRegular As New Font(myFontFamily, 10, FontStyle.Regular)
     ''' <summary>
     ''' Row handles of grid rows the user edited, each stored once. clear does not empty this list.
     ''' </summary>
@@ -355,8 +355,8 @@ Public Class ucBewertungRisiko
         ' The snapshot is taken even after a failed read, so istgeandert measures changes against
         ' whatever the controls show now.
         _orginhaltMemoEdit = get_Begruendung_Liste
-        _orginhalCheckEdit = get_checkEdit_Liste
-        _orginhalLookUpEdit = get_LookUpEdit_Liste
+        _orginhaltCheckEdit = get_checkEdit_Liste
+        _orginhaltLookUpEdit = get_LookUpEdit_Liste
 
     End Sub
 
@@ -387,14 +387,14 @@ Public Class ucBewertungRisiko
     Public Sub clear()
         ' The snapshot lists are filled by loadAH. Calling clear before any loadAH throws, because
         ' the lists are still Nothing.
-        _orginhalCheckEdit.Clear()
-        _orginhalCheckEdit = get_checkEdit_Liste()
+        _orginhaltCheckEdit.Clear()
+        _orginhaltCheckEdit = get_checkEdit_Liste()
 
         _orginhaltMemoEdit.Clear()
         _orginhaltMemoEdit = get_Begruendung_Liste()
 
-        _orginhalLookUpEdit.Clear()
-        _orginhalLookUpEdit = get_LookUpEdit_Liste()
+        _orginhaltLookUpEdit.Clear()
+        _orginhaltLookUpEdit = get_LookUpEdit_Liste()
 
         ' This accepts the current state as unchanged, so istgeandert returns False until the next
         ' edit.
@@ -421,8 +421,8 @@ Public Class ucBewertungRisiko
     End Function
 
     Dim _orginhaltMemoEdit As List(Of String)
-    Dim _orginhalCheckEdit As List(Of Boolean)
-    Dim _orginhalLookUpEdit As List(Of Integer)
+    Dim _orginhaltCheckEdit As List(Of Boolean)
+    Dim _orginhaltLookUpEdit As List(Of Integer)
     Dim _CellChanged As Boolean
 
     Public Function istgeandert() As Boolean
@@ -445,18 +445,18 @@ Public Class ucBewertungRisiko
 
         ' Indexes 0 to 6 follow the order of get_checkEdit_Liste: CheckEdit1, 2, 3, 4, 5, 7 and 11.
         ' Changing that order silently compares the wrong boxes.
-        If erg = False And _orginhalCheckEdit(0) = CheckEdit1.EditValue And _orginhalCheckEdit(1) = CheckEdit2.EditValue And _orginhalCheckEdit(2) = CheckEdit3.EditValue And _orginhalCheckEdit(3) = CheckEdit4.EditValue And _orginhalCheckEdit(4) = CheckEdit5.EditValue And _orginhalCheckEdit(5) = CheckEdit7.EditValue And _orginhalCheckEdit(6) = CheckEdit11.EditValue Then
+        If erg = False And _orginhaltCheckEdit(0) = CheckEdit1.EditValue And _orginhaltCheckEdit(1) = CheckEdit2.EditValue And _orginhaltCheckEdit(2) = CheckEdit3.EditValue And _orginhaltCheckEdit(3) = CheckEdit4.EditValue And _orginhaltCheckEdit(4) = CheckEdit5.EditValue And _orginhaltCheckEdit(5) = CheckEdit7.EditValue And _orginhaltCheckEdit(6) = CheckEdit11.EditValue Then
             erg = False
         Else
             erg = True
         End If
         If erg = False And
-            _orginhalLookUpEdit(0) = LookUpEdit1.ItemIndex And
-            _orginhalLookUpEdit(1) = LookUpEdit2.ItemIndex And
-            _orginhalLookUpEdit(2) = LookUpEdit3.ItemIndex And
-            _orginhalLookUpEdit(3) = LookUpEdit4.ItemIndex And
-            _orginhalLookUpEdit(4) = LookUpEdit5.ItemIndex And
-            _orginhalLookUpEdit(5) = LookUpEdit6.ItemIndex Then
+            _orginhaltLookUpEdit(0) = LookUpEdit1.ItemIndex And
+            _orginhaltLookUpEdit(1) = LookUpEdit2.ItemIndex And
+            _orginhaltLookUpEdit(2) = LookUpEdit3.ItemIndex And
+            _orginhaltLookUpEdit(3) = LookUpEdit4.ItemIndex And
+            _orginhaltLookUpEdit(4) = LookUpEdit5.ItemIndex And
+            _orginhaltLookUpEdit(5) = LookUpEdit6.ItemIndex Then
             erg = False
         Else
             erg = True
@@ -533,9 +533,9 @@ Public Class ucBewertungRisiko
         _CellChanged = False
         ' These locals shadow the fields of the same names and are used only for the band headers
         ' below.
-        Dim myFontFamyly As New FontFamily("Verdana")
-        Dim myFontBold As New Font(myFontFamyly, 10, FontStyle.Bold)
-        Dim myFontRegular As New Font(myFontFamyly, 10, FontStyle.Regular)
+        Dim myFontFamily As New FontFamily("Verdana")
+        Dim myFontBold As New Font(myFontFamily, 10, FontStyle.Bold)
+        Dim myFontRegular As New Font(myFontFamily, 10, FontStyle.Regular)
 
 
         LookUpEdit1.Properties.DataSource = Bewertung282xgmb.GetSampleData()

@@ -62,14 +62,14 @@ Public Class ucRollenliste
         BandedGridView1.BeginUpdate()
 
         'zeige unten in jeder Spalte einen Filter an
-        Dim orignalFilterActive As Boolean = BandedGridView1.OptionsView.ShowAutoFilterRow
-        If orignalFilterActive = False Then
+        Dim originalFilterActive As Boolean = BandedGridView1.OptionsView.ShowAutoFilterRow
+        If originalFilterActive = False Then
             BandedGridView1.OptionsView.ShowAutoFilterRow = True
         End If
         'setze Focus auf AutoFilterrowCell (Sollte hierdurch höchstens auf erster Zeile tun && TOppostion = true)
         BandedGridView1.FocusedRowHandle = DevExpress.XtraGrid.GridControl.AutoFilterRowHandle
         'entferne AutoFilterRow , wenn diese nicht originalerweise angezeigt wurde 
-        If orignalFilterActive = False Then
+        If originalFilterActive = False Then
             BandedGridView1.OptionsView.ShowAutoFilterRow = False
         End If
 

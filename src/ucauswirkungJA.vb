@@ -1,7 +1,7 @@
 Public Class ucauswirkungJA
-    Dim myFontFamyly As FontFamily = New FontFamily("Verdana")
-    Dim myFontBold As Font = New Font(myFontFamyly, 10, FontStyle.Bold)
-    Dim myFontRegular As Font = New Font(myFontFamyly, 10, FontStyle.Regular)
+    Dim myFontFamily As FontFamily = New FontFamily("Verdana")
+    Dim myFontBold As Font = New Font(myFontFamily, 10, FontStyle.Bold)
+    Dim myFontRegular As Font = New Font(myFontFamily, 10, FontStyle.Regular)
     Private _orgStatus As New List(Of Boolean)
     Dim _PrüfungsID As New List(Of Integer)
     Dim _Prueffeld_Name As String = ""

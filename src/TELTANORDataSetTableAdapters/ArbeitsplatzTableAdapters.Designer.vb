@@ -30,7 +30,7 @@ Namespace TELTANORDataSetTableAdapters
         End Function
     End Class
 
-    ''' <summary>ucHanduch binds its table Handbuch_Baum_OHB but fills its tree through its own query.</summary>
+    ''' <summary>ucHandbuch binds its table Handbuch_Baum_OHB but fills its tree through its own query.</summary>
     Public Class Handbuch_BaumTableAdapter
         Inherits TELTANORTableAdapter
     End Class

@@ -42,7 +42,7 @@ Public Module Programm
         SetzeFeld("AnzeigeMandantenListe", New ucMandantenliste)
         SetzeFeld("AnzeigeBenutzerListe", New ucBenutzerliste)
         SetzeFeld("AnzeigeRollenListe", New ucRollenliste)
-        SetzeFeld("AnzeigeHandbuch", New ucHanduch)
+        SetzeFeld("AnzeigeHandbuch", New ucHandbuch)
         SetzeFeld("AnzeigeArbeitsplatzHandbuch", New ucArbeitsplatzHandbuch)
         SetzeFeld("AnzeigeEigenePraxisListe", New ucEigenePraxisListe)
         f.test = New DBBaumUpdate

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class ucHanduch
+Partial Class ucHandbuch
     Inherits DevExpress.XtraEditors.XtraUserControl
 
     'UserControl overrides dispose to clean up the component list.
@@ -20,7 +20,7 @@ Partial Class ucHanduch
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ucHanduch))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ucHandbuch))
         Dim MsSqlConnectionParameters1 As DevExpress.DataAccess.ConnectionParameters.MsSqlConnectionParameters = New DevExpress.DataAccess.ConnectionParameters.MsSqlConnectionParameters()
         Dim CustomSqlQuery1 As DevExpress.DataAccess.Sql.CustomSqlQuery = New DevExpress.DataAccess.Sql.CustomSqlQuery()
         Me.HandbuchBaumBindingSource = New System.Windows.Forms.BindingSource(Me.components)
@@ -439,7 +439,7 @@ Partial Class ucHanduch
         Me.colVersionLo.Visible = True
         Me.colVersionLo.VisibleIndex = 17
         '
-        'ucHanduch
+        'ucHandbuch
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -448,7 +448,7 @@ Partial Class ucHanduch
         Me.Controls.Add(Me.barDockControlRight)
         Me.Controls.Add(Me.barDockControlBottom)
         Me.Controls.Add(Me.barDockControlTop)
-        Me.Name = "ucHanduch"
+        Me.Name = "ucHandbuch"
         Me.Size = New System.Drawing.Size(899, 150)
         CType(Me.HandbuchBaumBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.TELTANORDataSet, System.ComponentModel.ISupportInitialize).EndInit()

@@ -1,7 +1,7 @@
 Imports DevExpress.XtraBars
 Imports DevExpress.XtraTreeList
 
-Public Class ucHanduch
+Public Class ucHandbuch
 
     Private _DBModulName As String
     Private nodeIDsToDelete As New List(Of Integer)
@@ -64,7 +64,7 @@ Public Class ucHanduch
         Dim value As Integer
     End Sub
 
-    Private Sub ucHanduch_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ucHandbuch_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Call refresh_ModulTree()
 

@@ -1,9 +1,9 @@
 Imports System.Data.SqlClient
 
-Public Class ucBewertun283x
-    Dim myFontFamyly As New FontFamily("Verdana")
-    Dim myFontBold As Font = New Font(myFontFamyly, 10, FontStyle.Bold)
-    Dim myFontRegular As Font = New Font(myFontFamyly, 10, FontStyle.Regular)
+Public Class ucBewertung283x
+    Dim myFontFamily As New FontFamily("Verdana")
+    Dim myFontBold As Font = New Font(myFontFamily, 10, FontStyle.Bold)
+    Dim myFontRegular As Font = New Font(myFontFamily, 10, FontStyle.Regular)
     Dim _Risiko_PH_nicht_ausreichend As Integer
     Dim _IKS_Gesamtrisiko As Integer = -1
     Dim _klickedHandle As Integer = -1
@@ -319,7 +319,7 @@ Public Class ucBewertun283x
     End Sub
 
 
-    Private Sub ucBewertun283x_LocationChanged(sender As Object, e As EventArgs) Handles MyBase.LocationChanged
+    Private Sub ucBewertung283x_LocationChanged(sender As Object, e As EventArgs) Handles MyBase.LocationChanged
     End Sub
 
     Private Sub CheckEdit1_EditValueChanging(sender As Object, e As DevExpress.XtraEditors.Controls.ChangingEventArgs) Handles CheckEdit1.EditValueChanging
