@@ -76,7 +76,7 @@ Partial Public Class frmRisikostrategieTabelle2024
                 End If
 
                 '' positioniert die Range hinter das gefundene Element
-                .Collapse(0)
+                .Collapse(Word.WdCollapseDirection.wdCollapseEnd)
                 .Find.Execute()
             End While
         End With
@@ -121,7 +121,7 @@ Partial Public Class frmRisikostrategieTabelle2024
                 End If
 
                 '' positioniert die Range hinter das gefundene Element
-                .Collapse(0)
+                .Collapse(Word.WdCollapseDirection.wdCollapseEnd)
                 .Find.Execute()
             End While
         End With

@@ -59,7 +59,7 @@ Partial Public Class frmRisikostrategieTabelle2024
 
                 ' Collapsing to the end moves the next search past this match. Without it, the
                 ' same text would be found again and the loop would never end.
-                .Collapse(0)
+                .Collapse(Word.WdCollapseDirection.wdCollapseEnd)
                 With .Find
 
                     .Execute()
@@ -199,7 +199,7 @@ Partial Public Class frmRisikostrategieTabelle2024
                     End With
                 End If
 
-                .Collapse(0)
+                .Collapse(Word.WdCollapseDirection.wdCollapseEnd)
                 With .Find
 
                     .Execute()

@@ -50,7 +50,7 @@ Partial Public Class frmRisikostrategieTabelle2024
             End If
             ' Collapses to the end of the hit so the next Execute continues past it instead of
             ' finding the same match again.
-            Bereich.Collapse(0)
+            Bereich.Collapse(Microsoft.Office.Interop.Word.WdCollapseDirection.wdCollapseEnd)
             Bereich.Find.Execute()
         Loop
         'Objektvariablen freigeben
