@@ -93,7 +93,7 @@ Public Class Ablage
                     con.Open()
 
                     CMD.Parameters.Clear()
-                    CMD.Parameters.Add("@ID", SqlDbType.Int).Value = CInt(_Datei_ID)
+                    CMD.Parameters.Add("@ID", SqlDbType.Int).Value = _Datei_ID
 
                     ' SequentialAccess streams each row, so the columns must be read in order:
                     ' Dateiname (0) before Daten (1), and Daten only through GetBytes.
@@ -101,7 +101,7 @@ Public Class Ablage
 
                     Do While reader.Read()
 
-                        Dateiname = RemoveInvalidChars(reader.GetString(0).ToString)
+                        Dateiname = RemoveInvalidChars(reader.GetString(0))
                         _Dateiname = Dateiname
                         ' GetExtension includes the dot, for example ".pdf", and gives an empty
                         ' string when there is no extension.

@@ -997,7 +997,7 @@ Public Class ArbeitspapierModul
                 Bemerkung = view.GetRowCellValue(rownum, "Bemerkung").ToString
                 ' The save replaces any earlier row for this position and paper, so saving the
                 ' grid twice does not duplicate rows.
-                saveJAP342_2022(_geöffnetVonBenutzer.lastMandantID, CInt(ID_Vorlage), _intArbeitshilfeID, Betrag, Prozent, PHdokumentiert_Nein, Nachweis_NachKontrolle, Bewertung_NachKontrolle, Ausweis_NachKontrolle, IKS_NachKontrolle, STD_S0, STD_S1, CInt(STD_Nachweis), STD_Bewertung, STD_Ausweis, STD_IKS, Anpassung_Nachweis, Anpassung_Bewertung, Anpassung_Ausweis, Anpassung_IKS, Ausgewertet, PHdokumentiert_JA, Bemerkung)
+                saveJAP342_2022(_geöffnetVonBenutzer.lastMandantID, ID_Vorlage, _intArbeitshilfeID, Betrag, Prozent, PHdokumentiert_Nein, Nachweis_NachKontrolle, Bewertung_NachKontrolle, Ausweis_NachKontrolle, IKS_NachKontrolle, STD_S0, STD_S1, STD_Nachweis, STD_Bewertung, STD_Ausweis, STD_IKS, Anpassung_Nachweis, Anpassung_Bewertung, Anpassung_Ausweis, Anpassung_IKS, Ausgewertet, PHdokumentiert_JA, Bemerkung)
             Next
             myconn.Close()
         End Using
@@ -2222,7 +2222,7 @@ Public Class ArbeitspapierModul
                 'check IF MuliSonderOP exists
                 If myGC.sDocument_Index.IndexOf("__") > 0 Then
                     myGroup = myGC.sDocument_Index.Split("_").GetValue(3)
-                    myGroup += CType("_", String) & myGC.sDocument_Index.Split("_").GetValue(4)
+                    myGroup += "_" & myGC.sDocument_Index.Split("_").GetValue(4)
                     ' Module and index are put into the text as literals. Each single quote is
                     ' doubled so the value stays inside its quotes.
                     myGroup2 = "select top 1 [ROOT_Name] from BAUM where [SuchIndex]='" & myGroup.Replace("'", "''") & "' and MODUS = '" & myGC.sModul.Replace("'", "''") & "' order By Jahr desc"

@@ -291,7 +291,7 @@ Public Class DBBaumUpdate
                                         ' get_maxID. If the maximum is 40, the first row inserted
                                         ' here gets 41 and the next 42; the table is not re-read
                                         ' between inserts.
-                                        mymax = CInt(mymax) + 1
+                                        mymax = mymax + 1
                                         ' The new row copies every column of the current node
                                         ' except ID_Index and Dokumente, which holds the single
                                         ' token, so it sits beside the current node under the same
@@ -310,7 +310,7 @@ Public Class DBBaumUpdate
                                            ,[ROOT_Name])
                                      VALUES
                                            ({0},'{1}','{2}','{3}',{4},{5},'{6}','{7}',{8},'{9}','{10}')",
-                                                                             mymax, Replace(tmpSuchIndex, "'", "''"), Replace(tmpNummer, "'", "''"), Replace(tmpName, "'", "''"), Jahr, tmpIcon, Replace(tmpModus, "'", "''"), Replace(tmpitemtoken, "'", "''"), CInt(tmpID_Parent), Replace(tmpSortindex, "'", "''"), Replace(tmpROOT_Name, "'", "''")))
+                                                                             mymax, Replace(tmpSuchIndex, "'", "''"), Replace(tmpNummer, "'", "''"), Replace(tmpName, "'", "''"), Jahr, tmpIcon, Replace(tmpModus, "'", "''"), Replace(tmpitemtoken, "'", "''"), tmpID_Parent, Replace(tmpSortindex, "'", "''"), Replace(tmpROOT_Name, "'", "''")))
 
                                         ' {0} inside this interpolated string is the literal 0, so
                                         ' the node whose ID_Index equals ID_Parent in this Modus

@@ -332,7 +332,7 @@ Public Class JAP282X
                             _RB_MK_A = reader2.GetInt32(9)
                             _KR = reader2.GetInt32(10)
                             _Risiko_PH_nicht_ausreichend = reader2.GetInt32(11)
-                            _Risiko_PH_nicht_ausreichend_Begruendung = reader2.GetString(12).ToString()
+                            _Risiko_PH_nicht_ausreichend_Begruendung = reader2.GetString(12)
                             _BRB_Vollstaendigkeit = reader2.GetString(13)
                             _BRB_Eintritt = reader2.GetString(14)
                             _BRB_Periodenabgrenzung = reader2.GetString(15)

@@ -454,7 +454,7 @@ Public Class ClassSendEmail
         message.To.Add(New System.Net.Mail.MailAddress([To]))
         message.From = New System.Net.Mail.MailAddress(From)
         message.Subject = Subject
-        message.Body = Body.ToString
+        message.Body = Body
 
         Using client As System.Net.Mail.SmtpClient = New System.Net.Mail.SmtpClient(SmtpServer, SmtpPort)
         client.EnableSsl = EnableSsl

@@ -59,7 +59,7 @@ Public Class frmEinstellungen
             connection.Open()
             Using command As SqlCommand = New SqlCommand(sql_Query, connection)
                 command.Parameters.Clear()
-                command.Parameters.AddWithValue("@1", CType(istAktiv, Boolean))
+                command.Parameters.AddWithValue("@1", istAktiv)
                 command.ExecuteScalar()
             End Using
             connection.Close()

@@ -129,8 +129,8 @@ Public Class frmHandbuchAPVerschieben
                         ' the new row's ID_Parent, Sortindex prefix and ROOT_Name. If several
                         ' folders match, the last row read wins.
                         ID_Parent = myReader.GetInt32(0).ToString
-                        root = myReader.GetString(1).ToString
-                        ID_Index = myReader.GetString(2).ToString
+                        root = myReader.GetString(1)
+                        ID_Index = myReader.GetString(2)
                     Loop
                 End If
                 myReader.Close()

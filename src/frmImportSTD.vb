@@ -63,7 +63,7 @@ Public Class frmImportSTD
 
             Using cmd As New SqlClient.SqlCommand(sql, con2)
                 cmd.Parameters.Clear()
-                cmd.Parameters.Add("@1", SqlDbType.Int).Value = CInt(txtID.Text.ToString)
+                cmd.Parameters.Add("@1", SqlDbType.Int).Value = CInt(txtID.Text)
                 Try
                     newID = CInt(cmd.ExecuteScalar)
                 Catch ex As Exception
@@ -78,10 +78,10 @@ Public Class frmImportSTD
 
             Using cmd As New SqlClient.SqlCommand(sql, con2)
                 cmd.Parameters.Clear()
-                cmd.Parameters.Add("@1", SqlDbType.Int).Value = CInt(newID.ToString)
+                cmd.Parameters.Add("@1", SqlDbType.Int).Value = newID
                 ' The size is set to the array length so the whole file is sent as one value.
                 cmd.Parameters.Add("@2", SqlDbType.Image, b.Length).Value = b
-                cmd.Parameters.Add("@3", SqlDbType.Int).Value = CInt(txtID.Text.ToString)
+                cmd.Parameters.Add("@3", SqlDbType.Int).Value = CInt(txtID.Text)
                 Try
                     cmd.ExecuteNonQuery()
                 Catch ex As Exception
@@ -95,9 +95,9 @@ Public Class frmImportSTD
 
             Using cmd As New SqlClient.SqlCommand(sql, con2)
                 cmd.Parameters.Clear()
-                cmd.Parameters.Add("@1", SqlDbType.Int).Value = CInt(txtID.Text.ToString)
-                cmd.Parameters.Add("@2", SqlDbType.Int).Value = CInt(txtJahr.Text.ToString)
-                cmd.Parameters.Add("@3", SqlDbType.Int).Value = CInt(newID.ToString)
+                cmd.Parameters.Add("@1", SqlDbType.Int).Value = CInt(txtID.Text)
+                cmd.Parameters.Add("@2", SqlDbType.Int).Value = CInt(txtJahr.Text)
+                cmd.Parameters.Add("@3", SqlDbType.Int).Value = newID
                 Try
                     cmd.ExecuteNonQuery()
                 Catch ex As Exception
@@ -110,10 +110,10 @@ Public Class frmImportSTD
 
             Using cmd As New SqlClient.SqlCommand(sql, con2)
                 cmd.Parameters.Clear()
-                cmd.Parameters.Add("@1", SqlDbType.NVarChar).Value = txtTabelle.Text.ToString
-                cmd.Parameters.Add("@2", SqlDbType.Int).Value = CInt(txtJahr.Text.ToString)
-                cmd.Parameters.Add("@3", SqlDbType.Int).Value = CInt(txtID.Text.ToString)
-                cmd.Parameters.Add("@4", SqlDbType.Int).Value = CInt(newID.ToString)
+                cmd.Parameters.Add("@1", SqlDbType.NVarChar).Value = txtTabelle.Text
+                cmd.Parameters.Add("@2", SqlDbType.Int).Value = CInt(txtJahr.Text)
+                cmd.Parameters.Add("@3", SqlDbType.Int).Value = CInt(txtID.Text)
+                cmd.Parameters.Add("@4", SqlDbType.Int).Value = newID
                 Try
                     cmd.ExecuteNonQuery()
                 Catch ex As Exception

@@ -42,7 +42,7 @@ Public Class frmImportSTDWechselnAP
                 Dim MEndung As String = System.IO.Path.GetExtension(MLastEntry).TrimStart("."c)
 
                 cmd.Parameters.Clear()
-                cmd.Parameters.Add("@1", SqlDbType.Int).Value = CInt(iD.ToString)
+                cmd.Parameters.Add("@1", SqlDbType.Int).Value = iD
                 cmd.Parameters.Add("@2", SqlDbType.Image, file.Length).Value = file
                 cmd.Parameters.Add("@3", SqlDbType.NVarChar).Value = MEndung
 

@@ -49,7 +49,6 @@ Public Class frmInfo
     ''' leading zeros are dropped, e.g. "1.2.3" gives "001002003" and then "1002003".
     ''' </summary>
     Private Function FormatVersionString(ByVal isDBVersion As String) As String
-        Dim tempString As String
         Dim tmpVersion As String = ""
         Dim splitText() As String
         splitText = isDBVersion.Split("."c)
@@ -60,11 +59,7 @@ Public Class frmInfo
             tmpVersion = tmpVersion + CInt(s).ToString("000")
         Next
 
-        tmpVersion = CInt(tmpVersion).ToString
-
-        tempString = tmpVersion
-
-        Return tempString
+        Return CInt(tmpVersion).ToString
     End Function
 
     Private Sub frmInfo_Load(sender As Object, e As EventArgs) Handles Me.Load

@@ -304,7 +304,7 @@ Partial Public Class frmStart
                         strTMPliste.Add(String.Format("{0}/{1}", partString(1), partString(2)))
                     Else
                         'update without sql
-                        strTMPliste.Add(String.Format("{0}", partString(2)))
+                        strTMPliste.Add(partString(2))
                     End If
                 End If
             Next

@@ -44,11 +44,7 @@ Public Class ucBewertungRisiko
 
     ReadOnly Property Nichtausreichend As Boolean
         Get
-            If CheckEdit11.Checked Then
-                Return True
-            Else
-                Return False
-            End If
+            Return CheckEdit11.Checked
 
         End Get
     End Property

@@ -112,10 +112,10 @@ Public Class ucHandbuch
 
                 Case 1
 
-                    e.Node.SetValue("Titel", New [String](CType(Titel & " (RE)", Char())))
+                    e.Node.SetValue("Titel", Titel & " (RE)")
                 Case 0
 
-                    e.Node.SetValue("Titel", New [String](CType(Titel & " (AH)", Char())))
+                    e.Node.SetValue("Titel", Titel & " (AH)")
 
             End Select
 

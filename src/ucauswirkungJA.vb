@@ -97,7 +97,7 @@ Public Class ucauswirkungJA
                         ' In this variant the field ID is read as a decimal and converted to
                         ' Integer.
                         Prueffeld_ID = Convert.ToInt32(reader.GetDecimal(0))
-                        _Prueffeld_Name = reader.GetString(1).ToString()
+                        _Prueffeld_Name = reader.GetString(1)
                     Loop
                 Else
                     nodFix = True
@@ -233,7 +233,7 @@ Public Class ucauswirkungJA
                     Do While reader.Read
                         ' With several link rows, the last one read wins.
                         Prueffeld_ID = reader.GetInt32(0)
-                        _Prueffeld_Name = reader.GetString(1).ToString()
+                        _Prueffeld_Name = reader.GetString(1)
                     Loop
                 Else
                     nodFix = True
