@@ -404,24 +404,9 @@ Public Class frmHandbuchAPNeu
         End Using
 
     End Sub
-    ''' <summary>
-    ''' This reads the whole file into one array. Convert.ToInt32 on the length throws
-    ''' OverflowException for files larger than Int32.MaxValue bytes.
-    ''' </summary>
+    ''' <summary>Reads the whole file into one array.</summary>
     Public Function GetFile(filePath As String) As Byte()
-        'Read file into FileStream
-        Using fs As New FileStream(filePath, FileMode.Open, FileAccess.Read)
-            'Read the FileStream into a Binary Reader
-            Using binaryReader As New BinaryReader(fs)
-                'Read the binary reader into a byte array
-                Dim bytes As Byte() = binaryReader.ReadBytes(Convert.ToInt32(fs.Length))
-                'Close the FileStream and BinaryReader
-                binaryReader.Close()
-                fs.Close()
-                ' Return the Binary array
-                Return bytes
-            End Using
-        End Using
+        Return modFunction.GetFile(filePath)
     End Function
 
     Private Sub SimpleButton3_Click_1(sender As Object, e As EventArgs) Handles SimpleButton3.Click

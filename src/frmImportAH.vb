@@ -95,22 +95,9 @@ Public Class frmImportAH
     Private Sub SimpleButton2_Click(sender As Object, e As EventArgs)
         Me.Close()
     End Sub
-    ''' <summary>
-    ''' The whole file is loaded into memory; Convert.ToInt32 throws OverflowException for files of
-    ''' 2 GB or more.
-    ''' </summary>
+    ''' <summary>Reads the whole file into one array.</summary>
     Public Function GetFile(ByVal filePath As String) As Byte()
-
-        Using stream As New FileStream(filePath, FileMode.Open, FileAccess.Read)
-            Using reader As New BinaryReader(stream)
-                Dim photo As Byte() = reader.ReadBytes(Convert.ToInt32(stream.Length))
-
-                reader.Close()
-                stream.Close()
-
-                Return photo
-            End Using
-        End Using
+        Return modFunction.GetFile(filePath)
     End Function
 
     Private Sub SimpleButton3_Click_1(sender As Object, e As EventArgs) Handles SimpleButton3.Click
