@@ -717,6 +717,7 @@ Public Class Benutzer
       ,max( convert(integer, [AH_sperren]))
       ,max( convert(integer, [Zugang_Eigene_Praxis]))
     ,max( convert(integer, [AH_Uebernahme_altSystem])) 
+      ,max( convert(integer, [Zugang_Einstellungen]))
   From [dbo].[UserProfile] a , [dbo].[userprofilmembers] b  WHERE a.profil_id = b.profil_id and b.user_id=@ID"
         Try
             Using connection As New SqlConnection(strConnection)
@@ -739,6 +740,7 @@ Public Class Benutzer
                             _AH_sperren = CBool(myDR1.GetInt32(8))
                             _Zugang_Eigene_Praxis = CBool(myDR1.GetInt32(9))
                             _AHUebernahmeAltSystem = CBool(myDR1.GetInt32(10))
+                            _Zugang_Einstellungen = CBool(myDR1.GetInt32(11))
                         Loop
                     End If
                     myDR1.Close()

@@ -53,6 +53,7 @@ Public Class DevExpressVerhaltenTests
                                            Dim d = CType(f, frmRolle)
                                            angehakt = String.Join(",", d.ComboBoxEditBenutzer.Properties.Items.Where(Function(i) i.CheckState = CheckState.Checked).Select(Function(i) CStr(i.Value)))
                                            d.CheckEditF.Checked = True
+                                           d.CheckEditE.Checked = True
                                            d.BtnAnmelden.PerformClick()
                                        End Sub)
                        Start.BarButtonItem39.PerformClick()
@@ -64,6 +65,7 @@ Public Class DevExpressVerhaltenTests
                        ' tests left open would keep the program from signing out)
                        Dim mitglied As New TELTANOR.Benutzer
                        Assert.Equal("", mitglied.ladeBenutzer(neu, "rolle1"))
+                       Assert.True(mitglied.hatBerechtigung(TELTANOR.Benutzer.enumBerechtigungsOptionen.brkZugangEinstellungen))
                        mitglied.abmelden()
                    End Sub)
     End Sub
