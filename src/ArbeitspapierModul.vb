@@ -193,6 +193,12 @@ Public Class ArbeitspapierModul
         End Get
     End Property
 
+    Public ReadOnly Property ausHandbuchJahr As String
+        Get
+            Return _ausHandbuchJahr
+        End Get
+    End Property
+
     ''' <summary>Header data of this paper in Word, as Arbeitspapier.Kopfdaten_setzen_Word.</summary>
     Public Sub Kopfdaten_setzen_Word(ByRef oWord As Microsoft.Office.Interop.Word.Document)
         Arbeitspapier.Kopfdaten_Word(oWord, _LogoID, Kopfdaten())

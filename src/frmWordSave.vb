@@ -129,8 +129,9 @@ Public Class frmWordSave
 
             If modusSpeichernUnterNewIndex = True Then
                 ' Loads the tree only in the special mode, with folder rows for the paper's
-                ' module. ClearBeforeFill replaces any rows already in TELTANORDataSet.Baum.
-                BaumTableAdapter.FillByModulJahrNurOrdner(TELTANORDataSet.Baum, _aktuellesArbeitspapierAusModul.Modul, 2024)
+                ' module and handbook year. ClearBeforeFill replaces any rows already in
+                ' TELTANORDataSet.Baum.
+                BaumTableAdapter.FillByModulJahrNurOrdner(TELTANORDataSet.Baum, _aktuellesArbeitspapierAusModul.Modul, _aktuellesArbeitspapierAusModul.ausHandbuchJahr)
                 TreeListLookUpEdit1.Refresh()
             End If
 

@@ -218,6 +218,24 @@ Public Class ArbeitspapierTests
     End Sub
 
     <Fact>
+    Public Sub Aktennotiz_1_7_8_bietet_beim_Speichern_die_Ordner_ihres_Handbuchjahres()
+        db.Wert("INSERT INTO Baum (ID_Index, ID_Parent, SuchIndex, Nummer, Name, Jahr, Icon, Modus, Dokumente, Sortindex, ROOT_Name, istSTD, istSichtbar) VALUES (9001, 0, '1.', '1.', 'Ordner 2025', 2025, 0, 'BILMOG_JAP', '0', '0001', 'Handbuch', 1, 1)")
+        Dim id = db.Wert(Of Integer)("INSERT INTO BILMOG_JAP_Handbuch (Daten, Dateiname, Modul, Art, Document_Index, Endung, name, STD, GueltigAb, GueltigBis, Eingespielt, letzteAenderung, VersionUp, VersionLo, Logo, Vorgaenger) " &
+                                     "SELECT Daten, 'Aktennotiz', Modul, 'AH', '1_7_8', Endung, 'Aktennotiz', 1, GueltigAb, GueltigBis, GETDATE(), GETDATE(), 1, 0, 0, 0 FROM BILMOG_JAP_Handbuch WHERE Document_Index = '1_1'; SELECT SCOPE_IDENTITY()")
+        Try
+            Ausfuehren(Sub()
+                           AngemeldetAls(True)
+                           Using f As New frmWordSave(New ArbeitspapierModul("BILMOG_JAP", id, frmStart.angemeldeterBenutzer, "2025", True))
+                               f.Show()
+                               Assert.Equal({"Ordner 2025"}, f.TELTANORDataSet.Baum.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Name"))))
+                           End Using
+                       End Sub)
+        Finally
+            db.Wert("DELETE FROM Baum WHERE Jahr = 2025; DELETE FROM BILMOG_JAP_Handbuch WHERE ID = @p0", id)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Mandantenpapier_Word_wird_geaendert_und_ueber_DocumentBeforeSave_zurueckgespeichert()
         Ausfuehren(Sub()
                        ArbeitsplatzOeffnen()
