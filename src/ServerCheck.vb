@@ -111,8 +111,8 @@ Public Class ServerCheck
     End Sub
 
     ''' <summary>
-    ''' Tries the server connection string with its DataSource replaced by ServerNameAlt and every
-    ''' "24" replaced by 23, then 22. It returns True on the first one that opens. conTest is never
+    ''' Tries the server connection string with every "24" replaced by 23, then 22, and its
+    ''' DataSource replaced by ServerNameAlt. It returns True on the first one that opens. conTest is never
     ''' opened; it only supplies the DataSource.
     ''' </summary>
     Public Function besteht_AltenServerVerbindung(ServerNameAlt As String) As Boolean
@@ -124,8 +124,9 @@ Public Class ServerCheck
 
         Do While AltPW >= 22
 
-            ' Replace("24", ...) acts on every occurrence of "24" anywhere in the string.
-            myServerConnectionAlt = _strConnectionStringServer.Replace(conTest.DataSource, ServerNameAlt).Replace("24", AltPW.ToString)
+            ' Replace("24", ...) acts on every occurrence of "24" in the string, the DataSource
+            ' included, so it runs before ServerNameAlt is put in.
+            myServerConnectionAlt = _strConnectionStringServer.Replace("24", AltPW.ToString).Replace(conTest.DataSource.Replace("24", AltPW.ToString), ServerNameAlt)
             sql = "select count(ID) from Mandant"
             Using cn As New SqlConnection(myServerConnectionAlt)
 
@@ -1381,9 +1382,9 @@ myCN.DataSource.Replace("MYQSS2", "MYQSS").Replace("'", "''") &
 
         End Try
 
-        ' This builds the old-system connection string by swapping the DataSource for the stored
-        ' server and every "24" for the stored Pass value.
-        _strConnectionStringServerAlt = strConnectionString.Replace(aktuellerServer, _QSSaltServer).Replace("24", _Passwort.ToString)
+        ' This builds the old-system connection string by swapping every "24" for the stored Pass
+        ' value, then the DataSource for the stored server.
+        _strConnectionStringServerAlt = strConnectionString.Replace("24", _Passwort.ToString).Replace(aktuellerServer.Replace("24", _Passwort.ToString), _QSSaltServer)
 
     End Sub
 
@@ -1549,7 +1550,7 @@ myCN.DataSource.Replace("MYQSS2", "MYQSS").Replace("'", "''") &
         For PW = 23 To 21 Step -1
 
             Try
-                Using cn As New SqlConnection(strConnectionString.Replace(aktuellerServer, _QSSaltServer).Replace("24", PW.ToString))
+                Using cn As New SqlConnection(strConnectionString.Replace("24", PW.ToString).Replace(aktuellerServer.Replace("24", PW.ToString), _QSSaltServer))
                     cn.Open()
                     connected = True
                     _Passwort = PW
@@ -1569,7 +1570,7 @@ myCN.DataSource.Replace("MYQSS2", "MYQSS").Replace("'", "''") &
                 Dim sqlSetServer As String = "Update Server set Pass = @Pass, aktiv = 1"
                 Using cn As New SqlConnection(strConnectionString)
 
-                    _strConnectionStringServerAlt = strConnectionString.Replace(aktuellerServer, _QSSaltServer).Replace("24", _Passwort.ToString)
+                    _strConnectionStringServerAlt = strConnectionString.Replace("24", _Passwort.ToString).Replace(aktuellerServer.Replace("24", _Passwort.ToString), _QSSaltServer)
 
                     cn.Open()
 

@@ -76,10 +76,11 @@ Public Class frmEinstellungen
         Dim i As Integer = 0
         Dim currentPort As Integer
 
-        ' Each try swaps the main server's DataSource for Serverpath and replaces every "24" in
-        ' the connection string with the port.
+        ' Each try replaces every "24" in the connection string with the port, then swaps the
+        ' main server's DataSource (as that replace left it) for Serverpath, so Serverpath stays
+        ' as typed.
         For currentPort = 23 To 22 Step -1
-            Dim strIPConnection As String = strConnection.Replace(conn.DataSource, Serverpath).Replace("24", currentPort.ToString)
+            Dim strIPConnection As String = strConnection.Replace("24", currentPort.ToString).Replace(conn.DataSource.Replace("24", currentPort.ToString), Serverpath)
 
             Using connection As New SqlConnection(strIPConnection)
                 Try

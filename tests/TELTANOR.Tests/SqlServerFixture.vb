@@ -5,8 +5,8 @@ Imports System.Net
 Imports System.Net.Sockets
 
 ''' <summary>
-''' A SQL Server stand-in (stubs/SqlServer, built beforehand) on a free port, one whose number does not hold the
-''' text ohne, with a fresh database file made from src/Datenbank.
+''' A SQL Server stand-in (stubs/SqlServer, built beforehand) on a free port, one whose number holds the text mit
+''' where given, with a fresh database file made from src/Datenbank.
 ''' </summary>
 Public Class SqlServerStandIn
     Implements IDisposable
@@ -16,9 +16,9 @@ Public Class SqlServerStandIn
     Private ReadOnly prozess As Process
     Private ReadOnly datei As String = Path.Combine(Path.GetTempPath(), "teltanor-" & Guid.NewGuid().ToString("N") & ".db")
 
-    Public Sub New(Optional ohne As String = Nothing)
+    Public Sub New(Optional mit As String = Nothing)
         Dim port As Integer
-        prozess = StandInStarten(datei, port, ohne)
+        prozess = StandInStarten(datei, port, mit)
         Adresse = "127.0.0.1," & port
         Verbindung = $"Data Source={Adresse};Initial Catalog=TELTANOR;User ID=sa;Password=sa;Pooling=false"
     End Sub
@@ -41,10 +41,10 @@ Public Class SqlServerStandIn
         Return If(r Is Nothing OrElse r Is DBNull.Value, Nothing, CType(r, T))
     End Function
 
-    Private Shared Function StandInStarten(datei As String, ByRef port As Integer, Optional ohne As String = Nothing) As Process
+    Private Shared Function StandInStarten(datei As String, ByRef port As Integer, Optional mit As String = Nothing) As Process
         Do
             port = FreierPort()
-        Loop While ohne IsNot Nothing AndAlso port.ToString().Contains(ohne)
+        Loop While mit IsNot Nothing AndAlso Not port.ToString().Contains(mit)
         Return Starten("SqlServer", $"{port} ""{datei}"" ""{Path.Combine(Repository(), "src", "Datenbank")}""", port)
     End Function
 

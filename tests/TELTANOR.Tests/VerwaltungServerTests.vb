@@ -8,7 +8,8 @@ Imports TELTANOR
 Public Class ZweiterSqlServer
     Inherits SqlServerStandIn
 
-    ' The old-system connection string has every "24" replaced by the Pass value (ServerCheck.ladeQSSaltServerDaten).
+    ' Its port holds "24": the old-system connection string has every "24" replaced by the Pass value
+    ' (ServerCheck.ladeQSSaltServerDaten), and the old server's address must stay as typed.
     Public Sub New()
         MyBase.New("24")
     End Sub
