@@ -218,7 +218,7 @@ Public Class frmAssJahresübernahme
 
     End Sub
 
-    Private Sub ComboBoxEditHandbuch_EditValueChanged(sender As Object, e As EventArgs) Handles ComboBoxEditHandbuch.EditValueChanged
+    Private Sub ComboBoxEditHandbuch_EditValueChanged(sender As Object, e As EventArgs) Handles ComboBoxEditHandbuch.EditValueChanged, ComboBoxEditVergleichJahr.EditValueChanged
         Call load_vergleich(Me.ComboBoxEditHandbuch.EditValue)
     End Sub
 
@@ -541,12 +541,14 @@ select
 
         Using conn As New SqlConnection(Settings.Default.TELTANOR_ConnectionString)
             conn.Open()
+            Dim tran As SqlTransaction = conn.BeginTransaction()
 
             Using cmd1 As New SqlCommand()
                 cmd1.Connection = conn
+                cmd1.Transaction = tran
                 cmd1.CommandType = CommandType.Text
-                ' Every statement runs on its own, with no transaction. On a failure the form
-                ' closes, and rows inserted by earlier statements or loops stay in the database.
+                ' All statements run in one transaction. On a failure it is rolled back and the
+                ' form closes, so no copy is left half done.
                 For Each insert_query As String In insert_queries
                     cmd1.CommandText = insert_query
                     Try
@@ -561,6 +563,7 @@ select
                     Catch ex As Exception
                         MsgBox("Fehler bei der Jahresübernahme (Code JU356).")
                         My.Application.Log.WriteEntry("Fehler bei der Jahresübernahme (Code JU356, " & ex.Message & ")", TraceEventType.Error)
+                        tran.Rollback()
                         Me.Close()
                         Exit Sub
                     End Try
@@ -582,12 +585,14 @@ select
 
                     Try
                         cmd.Connection = conn
+                        cmd.Transaction = tran
                         cmd.CommandType = CommandType.Text
                         cmd.ExecuteNonQuery()
 
                     Catch ex As Exception
                         MsgBox("Fehler bei der Jahresübernahme (Code JU356).")
                         My.Application.Log.WriteEntry("Fehler bei der Jahresübernahme (Code JU356, " & ex.Message & ")", TraceEventType.Error)
+                        tran.Rollback()
                         Me.Close()
                         Exit Sub
                     End Try
@@ -604,12 +609,14 @@ select
 
                     Try
                         cmd.Connection = conn
+                        cmd.Transaction = tran
                         cmd.CommandType = CommandType.Text
                         cmd.ExecuteNonQuery()
 
                     Catch ex As Exception
                         MsgBox("Fehler bei der Jahresübernahme (Code JU356).")
                         My.Application.Log.WriteEntry("Fehler bei der Jahresübernahme (Code JU356, " & ex.Message & ")", TraceEventType.Error)
+                        tran.Rollback()
                         Me.Close()
                         Exit Sub
                     End Try
@@ -625,12 +632,14 @@ select
 
                     Try
                         cmd.Connection = conn
+                        cmd.Transaction = tran
                         cmd.CommandType = CommandType.Text
                         cmd.ExecuteNonQuery()
 
                     Catch ex As Exception
                         MsgBox("Fehler bei der Jahresübernahme (Code JU356).")
                         My.Application.Log.WriteEntry("Fehler bei der Jahresübernahme (Code JU356, " & ex.Message & ")", TraceEventType.Error)
+                        tran.Rollback()
                         Me.Close()
                         Exit Sub
                     End Try
@@ -646,18 +655,21 @@ select
 
                     Try
                         cmd.Connection = conn
+                        cmd.Transaction = tran
                         cmd.CommandType = CommandType.Text
                         cmd.ExecuteNonQuery()
 
                     Catch ex As Exception
                         MsgBox("Fehler bei der Jahresübernahme (Code JU356).")
                         My.Application.Log.WriteEntry("Fehler bei der Jahresübernahme (Code JU356, " & ex.Message & ")", TraceEventType.Error)
+                        tran.Rollback()
                         Me.Close()
                         Exit Sub
                     End Try
                 End Using
             Next
 
+            tran.Commit()
             conn.Close()
 
             ' done

@@ -276,18 +276,27 @@ Public Class PapierkorbHandbuchTests
     Public Sub Jahresuebernahme_kopiert_die_gewaehlten_Papiere_zum_Mandanten()
         Ausfuehren(Sub()
                        Dim id = PapierImportieren("Übernahme")
+                       ' the paper stands for the handbook's 1.1, which the tree of 2024 holds and that of 2023 does not
+                       db.Wert("update Arbeitshilfen set Document_Index='1_1', Art='AH' where ID=@p0", id)
+                       db.Wert("insert into Baum (ID_Index, ID_Parent, SuchIndex, Nummer, Name, Jahr, Icon, Modus, Dokumente, Sortindex, ROOT_Name, istSTD, istSichtbar) values (1, 0, '', '', 'Jahresabschlussprüfung', 2023, 0, 'BILMOG_JAP', '0', '0000', 'Handbuch', 1, 1)")
                        Meldungen.Clear()
+                       Dim mit2023 = True
                        Dialoge.Enqueue(Sub(f)
                                            Dim d = CType(f, frmAssJahresübernahme)
                                            d.ComboBoxEditMandantenName.ItemIndex = 0
                                            d.ComboBoxEditMandantenNameJahr.ItemIndex = 0
                                            d.ComboBoxEditHandbuch.EditValue = "BILMOG_JAP"
+                                           d.ComboBoxEditVergleichJahr.EditValue = "2023"
+                                           mit2023 = d.TELTANORDataSet.CheckAP.Rows.Cast(Of DataRow).Any(Function(r) CInt(r("ID")) = id)
+                                           d.ComboBoxEditVergleichJahr.EditValue = "2024"
                                            Dim v = d.GridView1
                                            v.ClearSelection()
                                            v.SelectRow(Enumerable.Range(0, v.RowCount).First(Function(h) CInt(v.GetRowCellValue(h, "ID")) = id))
                                            d.BtnAnmelden.PerformClick()
                                        End Sub)
                        Start.BarButtonItemAssJahresübernahme.PerformClick()
+                       db.Wert("delete from Baum where Jahr=2023")
+                       Assert.False(mit2023)
                        Assert.Contains("Jahresübernahme abgeschlossen.", Meldungen)
                        Assert.Equal(2, CInt(db.Wert("select count(*) from Arbeitshilfen where Dateiname=N'Übernahme' and ID_Mandant=@p0 and inPapierkorb=0", frmStart.angemeldeterBenutzer.lastMandantID)))
                        Assert.Equal(33, CInt(db.Wert("select prozent from Arbeitshilfen where ID=(select max(ID) from Arbeitshilfen where Dateiname=N'Übernahme')")))
