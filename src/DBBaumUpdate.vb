@@ -260,6 +260,8 @@ Public Class DBBaumUpdate
 
                         While _sqlreader_dokumente.Read
                             tmpID_Index = _sqlreader_dokumente.GetInt32(0)
+                            tmpSuchIndex = ""
+                            tmpSortindex = ""
                             If Not _sqlreader_dokumente.IsDBNull(1) Then
                                 tmpSuchIndex = _sqlreader_dokumente.GetString(1)
                             End If
@@ -474,12 +476,12 @@ Public Class DBBaumUpdate
                                 myIcon = "7"
                             End If
 
-                            ' The update matches on Dokumente alone. Every Baum row in any Modus
-                            ' and Jahr whose Dokumente equals this Handbuch ID as text gets the
+                            ' The update matches on Dokumente within this Modus. Every Baum row of
+                            ' any Jahr whose Dokumente equals this Handbuch ID as text gets the
                             ' same Icon and Name, and rows whose Dokumente holds several IDs do
                             ' not match.
                             mySQLQuerylist.Add(String.Format("Update [dbo].[Baum]
-                                           set [Icon] = {0}, [Name]='{1}' where [Dokumente]='{2}'", myIcon, Replace(_sqlreader_Handbuch.GetString(1), "'", "''"), _sqlreader_Handbuch.GetInt32(0).ToString))
+                                           set [Icon] = {0}, [Name]='{1}' where [Dokumente]='{2}' and [Modus]='{3}'", myIcon, Replace(_sqlreader_Handbuch.GetString(1), "'", "''"), _sqlreader_Handbuch.GetInt32(0).ToString, Replace(ModulDBName, "'", "''")))
 
                         End While
 
@@ -865,6 +867,7 @@ Public Class DBBaumUpdate
                     End While
 
                 End If
+                _sqlreader_subnodes.Close()
             End Using
 
             ' A node that names itself as parent ends the walk, which keeps such a row from
