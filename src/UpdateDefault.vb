@@ -106,7 +106,7 @@ Values
                         SQLCommand.Parameters.AddWithValue("@ID_Parent", Baum._ID_Parent)
                         SQLCommand.Parameters.AddWithValue("@Sortindex", Baum._Sortindex)
                         SQLCommand.Parameters.AddWithValue("@ROOT_Name", Baum._ROOT_Name)
-                        SQLCommand.Parameters.AddWithValue("@AktualisiertAm", Baum._AktualisiertAm)
+                        SQLCommand.Parameters.AddWithValue("@AktualisiertAm", If(Baum._AktualisiertAm = DateTime.MinValue, DBNull.Value, CObj(Baum._AktualisiertAm)))
                         SQLCommand.Parameters.AddWithValue("@istSTD", Baum._istSTD)
                         SQLCommand.Parameters.AddWithValue("@istSichtbar", Baum._istSichtbar)
 
@@ -267,7 +267,7 @@ Values
                         SQLCommand.Parameters.AddWithValue("@ID_Parent", Baum._ID_Parent)
                         SQLCommand.Parameters.AddWithValue("@Sortindex", Baum._Sortindex)
                         SQLCommand.Parameters.AddWithValue("@ROOT_Name", Baum._ROOT_Name)
-                        SQLCommand.Parameters.AddWithValue("@AktualisiertAm", Baum._AktualisiertAm)
+                        SQLCommand.Parameters.AddWithValue("@AktualisiertAm", If(Baum._AktualisiertAm = DateTime.MinValue, DBNull.Value, CObj(Baum._AktualisiertAm)))
                         SQLCommand.Parameters.AddWithValue("@istSTD", Baum._istSTD)
                         SQLCommand.Parameters.AddWithValue("@istSichtbar", Baum._istSichtbar)
 
@@ -395,8 +395,7 @@ Values
                             My_Baum._Sortindex = SqlriaNamen.GetString(10)
                             My_Baum._ROOT_Name = SqlriaNamen.GetString(11)
                             ' Only this column is null-checked. A null date leaves
-                            ' DateTime.MinValue, which the SQL datetime parameter used for the
-                            ' insert cannot hold, so that row fails with an AH280 error.
+                            ' DateTime.MinValue, which the inserts write back as NULL.
                             If Not SqlriaNamen.IsDBNull(12) Then
                                 My_Baum._AktualisiertAm = SqlriaNamen.GetDateTime(12)
                             End If
