@@ -112,8 +112,8 @@ Public Class ServerCheck
 
     ''' <summary>
     ''' Tries the server connection string with every "24" replaced by 23, then 22, and its
-    ''' DataSource replaced by ServerNameAlt. It returns True on the first one that opens. conTest is never
-    ''' opened; it only supplies the DataSource.
+    ''' DataSource replaced by ServerNameAlt. It returns True on the first one that opens. conTest
+    ''' is never opened; it only supplies the DataSource.
     ''' </summary>
     Public Function besteht_AltenServerVerbindung(ServerNameAlt As String) As Boolean
         Dim conTest As New SqlConnection(_strConnectionStringServer)
